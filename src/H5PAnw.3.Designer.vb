@@ -1,0 +1,55 @@
+Partial Class H5PAnw
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblAnwEMail As System.Windows.Forms.Label
+    Friend WithEvents TxtAnwEMail As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuBuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchZahl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuchLoe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrManA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStVKto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStTermigO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStWordgO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents MnuAnwErf As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MnuAnwLoe As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MnuAnwEnde As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents LblAnwNrHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblAnwSpEnde As System.Windows.Forms.Label
+    Friend WithEvents ListViewAnwNr As System.Windows.Forms.ListView
+    Friend WithEvents MnuAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusEinz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusObjAu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusEinUeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusVorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusMwSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuJourAlle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuJourHaus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+End Class

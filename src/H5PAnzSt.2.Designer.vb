@@ -1,0 +1,49 @@
+Partial Class H5PAnzSt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStVKto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStTermigO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStWordgO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchZahl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuchLoe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusObjAu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinUeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusVorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusMwSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrManA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListViewObjNr As System.Windows.Forms.ListView
+    Friend WithEvents ListViewAnzeige As System.Windows.Forms.ListView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioAnzStLeerstand As System.Windows.Forms.RadioButton
+End Class

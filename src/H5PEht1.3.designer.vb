@@ -1,0 +1,49 @@
+Partial Class H5PEht1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents TxtEht1Tab2Z1Nr As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2Proz2 As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2Proz1 As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2StpAnz As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2GarAnz As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2NFl As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2QM As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab2EhtAnz As System.Windows.Forms.TextBox
+    Public WithEvents LblEht1Tab2ObjSuProz2 As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2ObjSuProz1 As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2ObjSuStpAnz As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2ObjSuGarAnz As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2ObjSuNFl As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2ObjSuQM As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2ObjSuEhtAnz As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebObjSumme As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebEhtAnteil As System.Windows.Forms.Label
+    Public WithEvents LblEHt1Tab2Ueb1 As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z5Verbrauch As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z4Verbrauch As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z3Verbrauch As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z2Verbrauch As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z1Verbrauch As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebZ15Verbrauch As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z5Bez As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z4Bez As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z3Bez As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z2Bez As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Z1Bez As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebZ15End As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebZ15Anf As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebZ15Nr As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2UebZ15Bez As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Proz2 As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2Proz1 As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2StpAnz As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2GarAnz As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2NFl As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2QM As System.Windows.Forms.Label
+    Public WithEvents LblEht1Tab2EhtAnz As System.Windows.Forms.Label
+    Public WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents TxtEht1Tab3Pers3cAnz As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab3Pers3bAnz As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab3Pers3aAnz As System.Windows.Forms.TextBox
+    Public WithEvents TxtEht1Tab3Pers2cAnz As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class H5PJourHaus
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblJourHausAnzahl As Label
+    Friend WithEvents LblJourHausVonHilfe As Label
+    Public WithEvents LblJourHausUeb1 As Label
+    Public WithEvents LblJourHausVon As Label
+    Friend WithEvents LblListViewAnzeigeHilfe As Label
+    Friend WithEvents ListViewObjNr As ListView
+    Friend WithEvents ListViewAnzeige As ListView
+    Friend WithEvents ButtonJourHausAnzNeu As Button
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents PageSetupDialog1 As PageSetupDialog
+    Friend WithEvents PrintDocument1 As Printing.PrintDocument
+    Friend WithEvents DTPJourHausVon As DateTimePicker
+    Public WithEvents MnuJourHausLoe As ToolStripMenuItem
+    Public WithEvents MnuJourHausDruStart As ToolStripMenuItem
+    Friend WithEvents SeiteEinrichten As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As ToolStripSeparator
+    Friend WithEvents Druckerschrift As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As ToolStripSeparator
+    Friend WithEvents Druckvorschau As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As ToolStripSeparator
+    Friend WithEvents Drucken As ToolStripMenuItem
+    Public WithEvents MnuJourHausEnde As ToolStripMenuItem
+    Friend WithEvents DTPJourHausBis As DateTimePicker
+    Public WithEvents LblJourHausNachBisDatum As Label
+    Public WithEvents LblJourHausVorVonDatum As Label
+    Public WithEvents LblJourHausBis As Label
+    Public WithEvents MenuStrip2 As MenuStrip
+    Friend WithEvents PrintPreviewDialog1 As PrintPreviewDialog
+    Friend WithEvents LblListViewObjNrHilfe As Label
+    Friend WithEvents MnuSt As ToolStripMenuItem
+    Friend WithEvents MnuStObj As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents MnuStEht As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents MnuStVKto As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents MnuStAnw As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents MnuStAnz As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents MnuStTermigO As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents MnuStWordgO As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents MnuBuch As ToolStripMenuItem
+    Friend WithEvents MnuBuchZahl As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents MnuBuchLoe As ToolStripMenuItem
+    Friend WithEvents MnuAus As ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class H5PManA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DTPManAVon As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DTPManABis As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStVKto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStTermigO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStWordgO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchZahl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchLoe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusObjAu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusEinUeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusVorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusMWSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeiteEinrichten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Druckerschrift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Druckvorschau As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Drucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents LblManABisHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblManASuHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblManABereitsHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblManASpHilfe As System.Windows.Forms.Label
+    Friend WithEvents ButtonManAAnzNeu As System.Windows.Forms.Button
+End Class
