@@ -367,7 +367,7 @@ FehlerSub:
         ' carries the key "E1" instead of a date.
         LVItemLohnanteileAnstellungen.BackColor = Color.Gainsboro
         LVItemLohnanteileAnstellungen.ForeColor = Color.Black
-        LVItemLohnanteileAnstellungen.SubItems.Add(Nothing)
+        LVItemLohnanteileAnstellungen.SubItems.Add(vbNullString)
         LVItemLohnanteileAnstellungen.SubItems.Add("Summe")
         '
         HNumD = HSuLohnanteileAnstellungenAusgaben
@@ -381,7 +381,7 @@ FehlerSub:
 20:     LVItemLohnanteileDienstleistungen = ListViewLohnanteileDienstleistungen.Items.Add("E1")
         LVItemLohnanteileDienstleistungen.BackColor = Color.Gainsboro
         LVItemLohnanteileDienstleistungen.ForeColor = Color.Black
-        LVItemLohnanteileDienstleistungen.SubItems.Add(Nothing)
+        LVItemLohnanteileDienstleistungen.SubItems.Add(vbNullString)
         LVItemLohnanteileDienstleistungen.SubItems.Add("Summe")
         '
         HNumD = HSuLohnanteileDienstleistungenAusgaben
@@ -395,7 +395,7 @@ FehlerSub:
 40:     LVItemLohnanteileHandwerker = ListViewLohnanteileHandwerker.Items.Add("E1")
         LVItemLohnanteileHandwerker.BackColor = Color.Gainsboro
         LVItemLohnanteileHandwerker.ForeColor = Color.Black
-        LVItemLohnanteileHandwerker.SubItems.Add(Nothing)
+        LVItemLohnanteileHandwerker.SubItems.Add(vbNullString)
         LVItemLohnanteileHandwerker.SubItems.Add("Summe")
         '
         HNumD = HSuLohnanteileHandwerkerAusgaben

@@ -198,7 +198,7 @@ Partial Friend Class H5PAbr4
                     ' above, so SubItem 8 is column "von" and SubItem 10 is "Tage". Each row gets
                     ' empty item text plus SubItems 1 to 41, in column order. Later code reads
                     ' SubItems 2, 3, 8, 9 and 10 by position.
-                    LVItemEhtNr = ListViewEhtNr.Items.Add(Nothing)
+                    LVItemEhtNr = ListViewEhtNr.Items.Add(vbNullString)
 
                     HFunAnz1 = HEhtNr1
                     HFunAnz2 = HEhtNr2
@@ -301,8 +301,8 @@ Partial Friend Class H5PAbr4
                         ' The empty branch still adds two subitems so every later column of the
                         ' row keeps its position. Every person-type block must add exactly two,
                         ' whichever branch runs.
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 11 = Anzahl Personen-Typ 1a gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 12 = Datei EHT: Anzahl Typ 1a
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 11 = Anzahl Personen-Typ 1a gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 12 = Datei EHT: Anzahl Typ 1a
                     End If
 
                     ' Personen-Typ 1b erfassen
@@ -352,8 +352,8 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers1TT = HEhtSuPers1TT + HWohPersTT * HEhtPers1bAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers1bAnz.ToString)   ' 14 = Datei EHT: Anzahl Typ 1b
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 13 = Anzahl Personen-Typ 1b gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 14 = Datei EHT: Anzahl Typ 1b
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 13 = Anzahl Personen-Typ 1b gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 14 = Datei EHT: Anzahl Typ 1b
                     End If
 
                     ' Personen-Typ 1c erfassen
@@ -406,8 +406,8 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers1TT = HEhtSuPers1TT + HWohPersTT * HEhtPers1cAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers1cAnz.ToString)   ' 16 = Datei EHT: Anzahl Typ 1c
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 15 = Anzahl Personen-Typ 1c gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 16 = Datei EHT: Anzahl Typ 1c
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 15 = Anzahl Personen-Typ 1c gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 16 = Datei EHT: Anzahl Typ 1c
                     End If
 
                     ' Personen-Typ 2a erfassen
@@ -457,8 +457,8 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers2TT = HEhtSuPers2TT + HWohPersTT * HEhtPers2aAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers2aAnz.ToString)   ' 18 = Datei EHT: Anzahl Typ 2a
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 17 = Anzahl Personen-Typ 2a gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 18 = Datei EHT: Anzahl Typ 2a
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 17 = Anzahl Personen-Typ 2a gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 18 = Datei EHT: Anzahl Typ 2a
                     End If
 
                     ' Personen-Typ 2b erfassen
@@ -508,8 +508,8 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers2TT = HEhtSuPers2TT + HWohPersTT * HEhtPers2bAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers2bAnz.ToString)   ' 20 = Datei EHT: Anzahl Typ 2b
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 19 = Anzahl Personen-Typ 2b gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 20 = Datei EHT: Anzahl Typ 2b
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 19 = Anzahl Personen-Typ 2b gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 20 = Datei EHT: Anzahl Typ 2b
                     End If
 
                     ' Personen-Typ 2c erfassen
@@ -560,8 +560,8 @@ Partial Friend Class H5PAbr4
                         ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers2cAnz.ToString)   ' 22 = Datei EHT: Anzahl Typ 2c
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 21 = Anzahl Personen-Typ 2c gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 22 = Datei EHT: Anzahl Typ 2c
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 21 = Anzahl Personen-Typ 2c gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 22 = Datei EHT: Anzahl Typ 2c
                     End If
 
                     ' Personen-Typ 3a erfassen
@@ -611,8 +611,8 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers3TT = HEhtSuPers3TT + HWohPersTT * HEhtPers3aAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers3aAnz.ToString)   ' 24 = Datei EHT: Anzahl Typ 3a
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 23 = Anzahl Personen-Typ 3a gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 24 = Datei EHT: Anzahl Typ 3a
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 23 = Anzahl Personen-Typ 3a gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 24 = Datei EHT: Anzahl Typ 3a
                     End If
 
                     ' Personen-Typ 3b erfassen
@@ -664,8 +664,8 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers3TT = HEhtSuPers3TT + HWohPersTT * HEhtPers3bAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers3bAnz.ToString)   ' 26 = Datei EHT: Anzahl Typ 3b
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 25 = Anzahl Personen-Typ 3b gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 26 = Datei EHT: Anzahl Typ 3b
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 25 = Anzahl Personen-Typ 3b gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 26 = Datei EHT: Anzahl Typ 3b
                     End If
 
                     ' Personen-Typ 3c erfassen
@@ -715,12 +715,12 @@ Partial Friend Class H5PAbr4
                         HEhtSuPers3TT = HEhtSuPers3TT + HWohPersTT * HEhtPers3cAnz    ' Anzahl ausgegebener Personen
                         LVItemEhtNr.SubItems.Add(HEhtPers3cAnz.ToString)   ' 28 = Datei EHT: Anzahl Typ 3c
                     Else
-                        LVItemEhtNr.SubItems.Add(Nothing) ' 27 = Anzahl Personen-Typ 3c gemäß Abrechnungszeitraum
-                        LVItemEhtNr.SubItems.Add(Nothing)   ' 28 = Datei EHT: Anzahl Typ 3c
+                        LVItemEhtNr.SubItems.Add(vbNullString) ' 27 = Anzahl Personen-Typ 3c gemäß Abrechnungszeitraum
+                        LVItemEhtNr.SubItems.Add(vbNullString)   ' 28 = Datei EHT: Anzahl Typ 3c
                     End If
 
                     ' Restliche Spalten im ListView eintragen - nicht genutzt - Platzhalter
-                    LVItemEhtNr.SubItems.Add(Nothing)
+                    LVItemEhtNr.SubItems.Add(vbNullString)
 
                     HFunAnz1 = HEhtNr1
                     HFunAnz2 = HEhtNr2
@@ -730,8 +730,8 @@ Partial Friend Class H5PAbr4
                     LVItemEhtNr.SubItems.Add(HText1)
                     ' SubItems 29, 31 and 32 stay empty but must still be added to keep the
                     ' positions that follow.
-                    LVItemEhtNr.SubItems.Add(Nothing)
-                    LVItemEhtNr.SubItems.Add(Nothing)
+                    LVItemEhtNr.SubItems.Add(vbNullString)
+                    LVItemEhtNr.SubItems.Add(vbNullString)
 
                     ' Sortierhilfe absteigend auf Einheitennummer
                     HFunAnz1 = 1000 - HEhtNr1

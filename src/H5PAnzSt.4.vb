@@ -213,12 +213,12 @@ Partial Class H5PAnzSt
                     ' Zwischenwert Vertragsbeginn sortieren Auf- als Zahl 
                     ' Erster gültiger-Tag ist der 01.01.1900, das ist Tag 1 
                     ' Datum mit dem Zähler 
-                    HNumI = DateAndTime.DateDiff(DateInterval.Day, HDate1900, HEhtVBeg)
+                    HNumI = DateAndTime.DateDiff(DateInterval.Day, HDate1900, CDate(HEhtVBeg))
                     ' Funktionsaufruf
                     HZwEhtVBegSortAuf = FunNumDru60(HNumI)
 
                     ' Datum mit dem Zähler 
-                    HNumI = DateAndTime.DateDiff(DateInterval.Day, HEhtVBeg, HDate2100)
+                    HNumI = DateAndTime.DateDiff(DateInterval.Day, CDate(HEhtVBeg), HDate2100)
                     ' Funktionsaufruf
                     HZwEhtVBegSortAb = FunNumDru60(HNumI)
 
@@ -227,12 +227,12 @@ Partial Class H5PAnzSt
                     ' Vertragsende <> leer 
                     If IsDate(HEhtVEnd) = True Then
                         ' Datum mit dem Zähler 
-                        HNumI = DateAndTime.DateDiff(DateInterval.Day, HDate1900, HEhtVEnd)
+                        HNumI = DateAndTime.DateDiff(DateInterval.Day, HDate1900, CDate(HEhtVEnd))
                         ' Funktionsaufruf
                         HZwEhtVEndSortAuf = FunNumDru60(HNumI)
 
                         ' Datum mit dem Zähler 
-                        HNumI = DateAndTime.DateDiff(DateInterval.Day, HEhtVEnd, HDate2100)
+                        HNumI = DateAndTime.DateDiff(DateInterval.Day, CDate(HEhtVEnd), HDate2100)
                         ' Funktionsaufruf
                         HZwEhtVEndSortAb = FunNumDru60(HNumI)
 
@@ -310,14 +310,14 @@ Partial Class H5PAnzSt
                     ' when the end date is valid.
                     If RadioAnzStMieterAlle.Checked = True Then
                         If IsDate(HEhtVEnd) = False Then
-                            LVItemAnzeige.SubItems.Add(Nothing)            ' 16
+                            LVItemAnzeige.SubItems.Add(vbNullString)            ' 16
                         Else
                             LVItemAnzeige.SubItems.Add(HEhtVEnd)           ' 16
                         End If
                     Else
                         ' In the current-tenant mode every record reaching here has no valid end
                         ' date (filtered above), so the cell would be blank either way.
-                        LVItemAnzeige.SubItems.Add(Nothing)            ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)            ' 16
                     End If
                     '----------------------------------------------
                     '----------------------------------------------
@@ -359,11 +359,11 @@ Partial Class H5PAnzSt
                         ' repeat the tenant's keys, so the row carries the same key values as the
                         ' first row.
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName2))       ' 4
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                         '-----------------------------------
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -376,7 +376,7 @@ Partial Class H5PAnzSt
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
                         ' Only the tenant's first row shows the end date. Continuation rows leave
                         ' index 15 blank but still carry the end keys in 16 and 17.
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                         '----------------------------------------------
                         '----------------------------------------------
                         If RadioAnzStMieterAlle.Checked = True Then
@@ -408,11 +408,11 @@ Partial Class H5PAnzSt
                     ' The postal line is always added, even if PLZ and Ort are both empty. The
                     ' cell then holds a single space.
                     LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtPLZ) & Space(1) & Trim(HEhtOrt))       ' 4
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                     '-----------------------------------
                     LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -423,7 +423,7 @@ Partial Class H5PAnzSt
                     LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                     LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                     LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                     '----------------------------------------------
                     '----------------------------------------------
                     If RadioAnzStMieterAlle.Checked = True Then
@@ -459,11 +459,11 @@ Partial Class H5PAnzSt
                         ' The street line is added only when the trimmed street passes
                         ' FunAlphaFeldPruefen.
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtStr))       ' 4
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                         '-----------------------------------
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -474,7 +474,7 @@ Partial Class H5PAnzSt
                         LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                         LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                         '----------------------------------------------
                         '----------------------------------------------
                         If RadioAnzStMieterAlle.Checked = True Then
@@ -532,11 +532,11 @@ Partial Class H5PAnzSt
                     ' each, so an empty first number leaves the cell starting with two spaces.
                     If ZTele > 0 Then
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtTele1) & Space(2) & Trim(HEhtTele2))       ' 4
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                         '-----------------------------------
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -547,7 +547,7 @@ Partial Class H5PAnzSt
                         LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                         LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                         '----------------------------------------------
                         '----------------------------------------------
                         If RadioAnzStMieterAlle.Checked = True Then
@@ -602,11 +602,11 @@ Partial Class H5PAnzSt
                     ' least one passes the check, both joined with two spaces.
                     If ZHandy > 0 Then
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtHandy1) & Space(2) & Trim(HEhtHandy2))       ' 4
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                         '-----------------------------------
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -617,7 +617,7 @@ Partial Class H5PAnzSt
                         LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                         LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                         '----------------------------------------------
                         '----------------------------------------------
                         If RadioAnzStMieterAlle.Checked = True Then
@@ -653,11 +653,11 @@ Partial Class H5PAnzSt
                     If FunAlphaFeldPruefen(HZwAlphaFeld) Then
 
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtEMail1))       ' 4
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                         '-----------------------------------
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -668,7 +668,7 @@ Partial Class H5PAnzSt
                         LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                         LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                         '----------------------------------------------
                         '----------------------------------------------
                         If RadioAnzStMieterAlle.Checked = True Then
@@ -706,11 +706,11 @@ Partial Class H5PAnzSt
                     If FunAlphaFeldPruefen(HZwAlphaFeld) Then
 
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtEMail2))       ' 4
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                         '-----------------------------------
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -721,7 +721,7 @@ Partial Class H5PAnzSt
                         LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                         LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                        LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                        LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                         '----------------------------------------------
                         '----------------------------------------------
                         If RadioAnzStMieterAlle.Checked = True Then
@@ -755,11 +755,11 @@ Partial Class H5PAnzSt
                     ' A blank row closes each tenant's block. It has the same item text and hidden
                     ' keys as the tenant's other rows, so sorting keeps it with that flat.
                     LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)      ' Aufsteigend sortieren durch Positionierung 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 2 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 3 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 4
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 5
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 6
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 2 
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 3 
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 4
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 5
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 6
                     '-----------------------------------
                     LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))        ' 7 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtLage))             ' 8 
@@ -770,7 +770,7 @@ Partial Class H5PAnzSt
                     LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)           ' 13
                     LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)           ' 14
                     LVItemAnzeige.SubItems.Add(Trim(HEhtName1))            ' 15 
-                    LVItemAnzeige.SubItems.Add(Nothing)           ' 16
+                    LVItemAnzeige.SubItems.Add(vbNullString)           ' 16
                     '----------------------------------------------
                     '----------------------------------------------
                     If RadioAnzStMieterAlle.Checked = True Then

@@ -21,8 +21,8 @@ Partial Class H5PAnzSt
         Try
 
 6:          HColTextGes = ListViewAnzeige.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = Strings.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = Strings.Right(HColTextGes, 1)
 
 100:        If RadioAnzStMieterBetr.Checked = True Then
                 ' In this view the descending keys 16 to 23 pair with the ascending keys 0 and 9
@@ -662,11 +662,11 @@ Partial Class H5PAnzSt
                 ' button is checked, no branch runs: the clicked header gets its old text back,
                 ' arrow included, and the list is not re-sorted.
                 HSortSpalte1 = ListViewAnzeige.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = Strings.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = "▲" Or HSortSpalte2 = "▼" Then
                     ' Exactly one character is removed, matching the single arrow appended by the
                     ' branches above.
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = Strings.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewAnzeige.Columns(Z1).Text = HSortSpalte1
                 End If
             Next Z1

@@ -377,7 +377,7 @@ Partial Class H5PBuLoe
                 LVItemAnzeige.SubItems.Add(HZalAbMo)
 
                 'nun: Anfang D - Sortierung
-                HNumI = DateDiff(DateInterval.Month, HDate1900, HZalAbMo)
+                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HZalAbMo))
                 ' The same pair of counts is built in months for the month paid for.
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
 

@@ -87,14 +87,14 @@ Partial Friend Class H5PBuLoe
                 ' Each shown value is followed by hidden sort keys: a count up from HDate1900 for
                 ' ascending order and a count down to HDate2100 for descending order. A payment 3
                 ' days later gets an ascending key 3 higher and a descending key 3 lower.
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
-                HNumI = DateDiff(DateInterval.Day, HZalDat, HDate2100)
+                HNumI = DateDiff(DateInterval.Day, CDate(HZalDat), HDate2100)
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                 LVItemAnzeige.SubItems.Add(HZalAbMo)
-                HNumI = DateDiff(DateInterval.Month, HDate1900, HZalAbMo)
+                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HZalAbMo))
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
-                HNumI = DateDiff(DateInterval.Month, HZalAbMo, HDate2100)
+                HNumI = DateDiff(DateInterval.Month, CDate(HZalAbMo), HDate2100)
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
 
                 ' The order of these subitems has to follow the columns of ListViewAnzeige

@@ -21,8 +21,8 @@ Partial Class H5PEinUeb
             End If
 
 6:          HColTextGes = ListViewObjNr.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = Strings.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = Strings.Right(HColTextGes, 1)
 
 10:         Select Case e.Column
                 Case Is = 1 'Objekt-Ort
@@ -141,9 +141,9 @@ Partial Class H5PEinUeb
                 ' only afterwards. Moving that assignment above the loop would remove the new
                 ' arrow again.
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = Strings.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = "▲" Or HSortSpalte2 = "▼" Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = Strings.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next

@@ -15,6 +15,7 @@ Module H5PKonst
     ''' </summary>
     Public Const HProgVer As String = "HausM.3.0 "
     Public Const HVers1 As String = "Testversion vom 21.09.2024"
+    Public HProgIndClassicAHK As Integer
 
 
     '------------------
@@ -207,6 +208,7 @@ Module H5PKonst
     Public HH60, HH66, HH75, HH120, HH150 As Integer
     Public HH180, HH300, HH360, HH400, HH450 As Integer
     Public HH510, HH540, HH600, HH650, HH700 As Integer
+    Public HEins As Integer
     'Festlegen der Konstanten für die einzugebenden und auszudruckenden 'Ganzen Zahlen'(3-stellig) entsprechend der Eingabebreite
     Public HWUmr As Decimal
     Public HW3, HW6, HW9, HW18, HW24 As Integer

@@ -44,7 +44,7 @@ Partial Class H5PManA
                 'übergebene Daten aus Objekt-Stammdaten Abrechnung (Klasse Objekt)
                 'aufbereiten = in Klassen-Variablen kopieren
                 '1 Tag zum letzten Abrechnungstag addieren = ist der von-Monat
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, CDate(HObjlNKAbr))
                 ' Worked example: a last settlement of 31.12.2008 gives von 01.01.2009 and bis
                 ' 31.12.2009, and 30.11.2008 gives von 01.12.2008 and bis 30.11.2009. DateAdd by
                 ' months keeps the day where it can and otherwise uses the month's last day, so
@@ -54,7 +54,7 @@ Partial Class H5PManA
                 ' changed, and each change rebuilds the unit list through DTPManABis_TextChanged.
                 DTPManAVon.Enabled = False
                 '12 Monate zum letzten Abrechnungstag addieren = ist der bis-Monat (von 1 Jahr)
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Month, 12, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Month, 12, CDate(HObjlNKAbr))
                 ' Setting Value to a different date raises DTPManABis_TextChanged, which clears
                 ' ListViewEhtNr and calls SubManAGrundst. This assignment therefore has to stay
                 ' ahead of SubListViewEhtNrFuellen below, or the freshly filled list would be

@@ -8,31 +8,31 @@ Partial Friend Class H5PMwSt
             LVItemAnzeige = ListViewAnzeige.Items.Add(HZwZalDatSortAuf) 'SortBeginn
             ' Empty subitems keep each value at its column index; adding or removing one shifts
             ' every later column.
-            LVItemAnzeige.SubItems.Add(Nothing) 'TextKursiv
+            LVItemAnzeige.SubItems.Add(vbNullString) 'TextKursiv
             LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAuf) 'AbMon
-            LVItemAnzeige.SubItems.Add(Nothing) 'Kennz1
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Kennz1
             LVItemAnzeige.SubItems.Add(HZalText2oder3) 'Text
             ' SubSortBetrAuf returns its result in the shared HSortBetrAusgabeStr, so it must be
             ' added before the next sort call overwrites it.
             HSortBetrAuf = Hilf2 'SollHaben1
             SubSortBetrAuf(HSortBetrAuf)
             LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) 'Hilf1
-            LVItemAnzeige.SubItems.Add(Nothing) 'Hilf2
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Hilf2
             HSortBetrAuf = HZalMMwSt 'Betrag vortragen Feld 10
             SubSortBetrAuf(HSortBetrAuf)
             LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) 'Betrag vortragen Feld 10
-            LVItemAnzeige.SubItems.Add(Nothing) 'Hilf4
-            LVItemAnzeige.SubItems.Add(Nothing) 'VorjIstNA
-            LVItemAnzeige.SubItems.Add(Nothing) 'Kennz2
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Hilf4
+            LVItemAnzeige.SubItems.Add(vbNullString) 'VorjIstNA
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Kennz2
             LVItemAnzeige.SubItems.Add(HZwZalEhtNr12SortAuf) 'EheNr
-            LVItemAnzeige.SubItems.Add(Nothing) 'Kennz6
-            LVItemAnzeige.SubItems.Add(Nothing) 'SollHabenPKZ
-            LVItemAnzeige.SubItems.Add(Nothing) 'BkTr
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Kennz6
+            LVItemAnzeige.SubItems.Add(vbNullString) 'SollHabenPKZ
+            LVItemAnzeige.SubItems.Add(vbNullString) 'BkTr
             HFunAnz1 = HZalVKtoNr
             LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1)) 'VKtoNr
-            LVItemAnzeige.SubItems.Add(Nothing) 'VKtoNrHilf
+            LVItemAnzeige.SubItems.Add(vbNullString) 'VKtoNrHilf
             LVItemAnzeige.SubItems.Add(TVKtoKurz(HZalVKtoNr)) 'VKtoText
-            LVItemAnzeige.SubItems.Add(Nothing) 'Kennz3
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Kennz3
             LVItemAnzeige.SubItems.Add(HZalText1) 'Text1
             LVItemAnzeige.SubItems.Add(HZwZalDatSortAb) 'SortEnd
             LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAb) 'BisMon
@@ -47,9 +47,9 @@ Partial Friend Class H5PMwSt
             HSortBetrAb = HZalMMwSt 'Betrag rückvortragen Feld 10
             SubSortBetrAb(HSortBetrAb)
             LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) 'Betrag rückvortragen Feld 10
-            LVItemAnzeige.SubItems.Add(Nothing) 'Hilf5
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Hilf5
             LVItemAnzeige.SubItems.Add(HZwZalEhtNr12SortAb) 'EhtNrBis
-            LVItemAnzeige.SubItems.Add(Nothing) 'Kennz7
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Kennz7
             ' Reversed account number for the descending sort column, e.g. account 7 gives 93 and
             ' 12 gives 88, so ascending order here lists 12 before 7; numbers above 100 turn
             ' negative.
@@ -58,7 +58,7 @@ Partial Friend Class H5PMwSt
             HSortAlphaFeldAbVorgabe = TVKtoKurz(HZalVKtoNr)
             SubSortAlphaFeldAb()
             LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe) 'AlphaFeldBis
-            LVItemAnzeige.SubItems.Add(Nothing) 'Kennz8
+            LVItemAnzeige.SubItems.Add(vbNullString) 'Kennz8
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Name & ".SubListViewAnzeigeAufbauText23 !" & vbCrLf & "Fehlerzeile = " & (Err.Erl)
             SubFehlerMeldung()

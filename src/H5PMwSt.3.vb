@@ -121,7 +121,7 @@ Partial Class H5PMwSt
                 ' still sorting ascending. For example, unit 3/1 becomes 997/99.
                 HFunAnz1 = (1000 - HZalEhtNr1) : HFunAnz2 = (100 - HZalEhtNr2) : HZwZalEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
 
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
 
 170:
                 HZwZalDatSortAuf = FunNumDru60(HNumI)
@@ -133,7 +133,7 @@ Partial Class H5PMwSt
                 LVItemAnzeige.SubItems.Add(HZalDat)
 
                 'Anz 2
-                HNumI = DateDiff(DateInterval.Month, HDate1900, HZalAbMo)
+                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HZalAbMo))
                 HZwZalAbMoSortAuf = FunNumDru60(HNumI)
                 LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAuf)
 
@@ -199,14 +199,14 @@ Partial Class H5PMwSt
                 LVItemAnzeige.SubItems.Add(HZalText1)
 
                 'Anz 9
-                HNumI = DateDiff(DateInterval.Day, HZalDat, HDate2100)
+                HNumI = DateDiff(DateInterval.Day, CDate(HZalDat), HDate2100)
                 ' Counting days up to HDate2100 gives a key whose ascending order is descending
                 ' date order.
                 HZwZalDatSortAb = FunNumDru60(HNumI)
                 LVItemAnzeige.SubItems.Add(HZwZalDatSortAb)
 
                 'Anz 10
-                HNumI = DateDiff(DateInterval.Month, HZalAbMo, HDate2100)
+                HNumI = DateDiff(DateInterval.Month, CDate(HZalAbMo), HDate2100)
                 HZwZalAbMoSortAb = FunNumDru60(HNumI)
                 LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAb)
 
@@ -591,5 +591,17 @@ Partial Class H5PMwSt
         End Try
 
     End Sub
+
+    Friend Class CompareByColumnA
+        Implements IComparer
+
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer _
+        Implements System.Collections.IComparer.Compare
+
+            Compare = String.Compare( _
+                CType(x, ListViewItem).SubItems(HSortSpalte).Text, _
+                CType(y, ListViewItem).SubItems(HSortSpalte).Text)
+        End Function
+    End Class
 
 End Class

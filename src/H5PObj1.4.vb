@@ -179,4 +179,16 @@ Partial Friend Class H5PObj1
 
     End Sub
 
+    Friend Class CompareByColumnA
+        Implements IComparer
+
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer _
+        Implements System.Collections.IComparer.Compare
+
+            Compare = String.Compare( _
+                CType(x, ListViewItem).SubItems(HSortSpalte).Text, _
+                CType(y, ListViewItem).SubItems(HSortSpalte).Text)
+        End Function
+    End Class
+
 End Class

@@ -185,7 +185,7 @@ FehlerId122:
         DTPObj1Tab0lNKAbr.Value = H5PKonst.HDateHilfTTMMJJJJ
         ' Takes the first 10 characters of the culture-formatted date. This relies on the short
         ' date being exactly 10 characters long.
-        H5PKonst.HObjlNKAbr = Left(CStr(DTPObj1Tab0lNKAbr.Value), 10)
+        H5PKonst.HObjlNKAbr = Strings.Left(CStr(DTPObj1Tab0lNKAbr.Value), 10)
 
         H5PKonst.HObjUstIdNr = TxtObj1Tab0UStIdNr.Text
         H5PKonst.HObjBkBez = TxtObj1Tab0BkBez.Text
@@ -194,7 +194,7 @@ FehlerId122:
         H5PKonst.HObjBkBIC = TxtObj1Tab0BkBIC.Text
         H5PKonst.HObjBem1 = TxtObj1Tab0Bem1.Text
         If DTPObj1Tab0Termi1.Checked = True Then
-            H5PKonst.HObjTermi1 = Left(CStr(DTPObj1Tab0Termi1.Value), 10)
+            H5PKonst.HObjTermi1 = Strings.Left(CStr(DTPObj1Tab0Termi1.Value), 10)
         Else
             ' An unchecked picker means no date. Ten spaces keep this field the same width as a
             ' filled date.
@@ -202,13 +202,13 @@ FehlerId122:
         End If
         H5PKonst.HObjBem2 = TxtObj1Tab0Bem2.Text
         If DTPObj1Tab0Termi2.Checked = True Then
-            H5PKonst.HObjTermi2 = Left(CStr(DTPObj1Tab0Termi2.Value), 10)
+            H5PKonst.HObjTermi2 = Strings.Left(CStr(DTPObj1Tab0Termi2.Value), 10)
         Else
             H5PKonst.HObjTermi2 = Space(10)
         End If
         H5PKonst.HObjBem3 = TxtObj1Tab0Bem3.Text
         If DTPObj1Tab0Termi3.Checked = True Then
-            H5PKonst.HObjTermi3 = Left(CStr(DTPObj1Tab0Termi3.Value), 10)
+            H5PKonst.HObjTermi3 = Strings.Left(CStr(DTPObj1Tab0Termi3.Value), 10)
         Else
             H5PKonst.HObjTermi3 = Space(10)
         End If
@@ -351,10 +351,10 @@ FehlerId120:
         ' is passed on for the sort.
         For H5PKonst.Z1 = 0 To ListViewObjNr.Columns.Count - 1
             H5PKonst.HSortSpalte1 = ListViewObjNr.Columns(H5PKonst.Z1).Text
-            H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+            H5PKonst.HSortSpalte2 = Strings.Right(H5PKonst.HSortSpalte1, 1)
             If H5PKonst.HSortSpalte2 = "▲" Or H5PKonst.HSortSpalte2 = "▼" Then
 
-                H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                H5PKonst.HSortSpalte1 = Strings.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                 ListViewObjNr.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 Exit For
             End If

@@ -41,7 +41,7 @@ Public Class H5PObjAuAnz
 220:
             ' The range starts with the month after the last settlement; a settlement in month 6
             ' makes month 7 the first month shown.
-            HEingabeAbMoVonDate = DateAdd(DateInterval.Month, 1, HObjlNKAbr)
+            HEingabeAbMoVonDate = DateAdd(DateInterval.Month, 1, CDate(HObjlNKAbr))
             HEingabeAbMoVonString = HEingabeAbMoVonDate.ToString ' Format wird im Formatzahl-Monat angepasst
             ' This relies on the date text starting with a two-digit day and a dot, so characters
             ' 4 to 10 hold month and year.
@@ -236,7 +236,7 @@ NAechsterSatz:
                     SubZalGetH()
                     FileClose(DNr6Zal)
                     ' The payment date is turned into a day number that serves as its sort key.
-                    HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+                    HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                     LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
                     HFunAnz1 = HUebergabeVKtoNr
                     LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1))

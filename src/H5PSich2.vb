@@ -620,19 +620,19 @@ Friend Class H5PSich2
                             ' Days from HDate1900 to the date, so later dates give larger numbers.
                             ' The week arguments of DateDiff only affect week intervals and do
                             ' nothing with DateInterval.Day.
-                            HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlZahl, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                            HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlZahl), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                             HausMStart.LVItemObjNr.SubItems.Add(FunNumDru60(HNumI))
                         Else
                             HausMStart.LVItemObjNr.SubItems.Add(HZwSortEndeString)
                         End If
                         If IsDate(HObjlSich) Then
-                            HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlSich, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                            HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlSich), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                             HausMStart.LVItemObjNr.SubItems.Add(FunNumDru60(HNumI))
                         Else
                             HausMStart.LVItemObjNr.SubItems.Add(HZwSortEndeString)
                         End If
                         If IsDate(HObjlNKAbr) Then
-                            HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlNKAbr, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                            HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                             HausMStart.LVItemObjNr.SubItems.Add(FunNumDru60(HNumI))
                         Else
                             HausMStart.LVItemObjNr.SubItems.Add(HZwSortEndeString)

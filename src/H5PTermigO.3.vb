@@ -22,8 +22,8 @@ Partial Class H5PTermigO
                     LVItemAnzeige.SubItems.Add(Trim(HObjStr))
                     ' The two empty cells take the places of unit number and alpha code, which
                     ' only unit rows fill, so all rows keep the same column positions.
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(HObjBem1)
 
                     ' This is a reverse key: the days from the date to HDate2100. A later date
@@ -61,8 +61,8 @@ Partial Class H5PTermigO
                     LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
                     LVItemAnzeige.SubItems.Add(HObjTermi2)
                     LVItemAnzeige.SubItems.Add(Trim(HObjStr))
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(HObjBem2)
                     HNumI = DateDiff(DateInterval.Day, CDate(HObjTermi2), HDate2100)
                     LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
@@ -89,8 +89,8 @@ Partial Class H5PTermigO
                     LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
                     LVItemAnzeige.SubItems.Add(HObjTermi3)
                     LVItemAnzeige.SubItems.Add(Trim(HObjStr))
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(HObjBem3)
                     HNumI = DateDiff(DateInterval.Day, CDate(HObjTermi3), HDate2100)
                     LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))

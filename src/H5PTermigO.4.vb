@@ -216,8 +216,8 @@ Partial Friend Class H5PTermigO
             '   Sortierpfeil vorbereiten aufnehmen
             '---------------------------------------
 6:          H5PKonst.HColTextGes = ListViewObjNr.Columns(e.Column).Text
-7:          H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
-8:          H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+7:          H5PKonst.HColTextOhneSortPfeil = Strings.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+8:          H5PKonst.HColZeichenRechts = Strings.Right(H5PKonst.HColTextGes, 1)
             'Am Ende gibt es 2 Möglichkeiten:
             '----------------------------------
             '       ich sortiere Text neu, um den Sortierpfeil aufzunehmen    
@@ -279,9 +279,9 @@ Partial Friend Class H5PTermigO
                 ' The clicked header's new text is already in HColTextGes and is written after the
                 ' loop, so only that header ends up with an arrow.
                 H5PKonst.HSortSpalte1 = ListViewObjNr.Columns(H5PKonst.Z1).Text
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+                H5PKonst.HSortSpalte2 = Strings.Right(H5PKonst.HSortSpalte1, 1)
                 If H5PKonst.HSortSpalte2 = "▲" Or H5PKonst.HSortSpalte2 = "▼" Then
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = Strings.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ListViewObjNr.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If
             Next
@@ -391,8 +391,8 @@ Partial Friend Class H5PTermigO
             '   Sortierpfeil vorbereiten aufnehmen
             '---------------------------------------
 6:          H5PKonst.HColTextGes = ListViewAnzeige.Columns(e.Column).Text
-7:          H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
-8:          H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+7:          H5PKonst.HColTextOhneSortPfeil = Strings.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+8:          H5PKonst.HColZeichenRechts = Strings.Right(H5PKonst.HColTextGes, 1)
             'Am Ende gibt es 2 Möglichkeiten:
             '----------------------------------
             '       ich sortiere Text neu, um den Sortierpfeil aufzunehmen    
@@ -500,9 +500,9 @@ Partial Friend Class H5PTermigO
                 ' As in the house list, all arrows are removed first, and then only the clicked
                 ' header gets its new text.
                 H5PKonst.HSortSpalte1 = ListViewAnzeige.Columns(H5PKonst.Z1).Text
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+                H5PKonst.HSortSpalte2 = Strings.Right(H5PKonst.HSortSpalte1, 1)
                 If H5PKonst.HSortSpalte2 = "▲" Or H5PKonst.HSortSpalte2 = "▼" Then
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = Strings.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ListViewAnzeige.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If
             Next

@@ -360,12 +360,12 @@ Friend Class H5PTestdatenCopy
                     HausMStart.LVItemObjNr = HausMStart.ListViewObjNr.Items.Add(FunAnz3N(HFunAnz1))
                     HausMStart.LVItemObjNr.SubItems.Add(Z1.ToString)
 230:                HausMStart.LVItemObjNr.SubItems.Add(Trim(HObjStr))
-                    HausMStart.LVItemObjNr.SubItems.Add(Nothing) 'datum geprüft
+                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft
                     HausMStart.LVItemObjNr.SubItems.Add(HObjlZahl)
-                    HausMStart.LVItemObjNr.SubItems.Add(Nothing) 'datum geprüft Zahlung 
+                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft Zahlung 
                     HausMStart.LVItemObjNr.SubItems.Add(HObjlSich)
                     HausMStart.LVItemObjNr.SubItems.Add(HObjlNKAbr)
-                    HausMStart.LVItemObjNr.SubItems.Add(Nothing) 'datum geprüft Nkabr
+                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft Nkabr
                     ' Each branch adds exactly one sub-item. The position of every sub-item is its
                     ' column in the main window list, so the order of these adds must not change.
                     If IsDate(HObjlZahl) = True Then
@@ -373,20 +373,20 @@ Friend Class H5PTestdatenCopy
                         ' in date order, e.g. "15.03.2021" gives "2021" & "03" & "15" =
                         ' "20210315". The slicing only works for exactly this ten-character
                         ' layout.
-                        HText1 = Right(HObjlZahl, 4) & Mid(HObjlZahl, 4, 2) & Left(HObjlZahl, 2)
+                        HText1 = Strings.Right(HObjlZahl, 4) & Mid(HObjlZahl, 4, 2) & Strings.Left(HObjlZahl, 2)
                         HausMStart.LVItemObjNr.SubItems.Add(HText1)
                     Else
                         HausMStart.LVItemObjNr.SubItems.Add("20983112")
                     End If
-                    HausMStart.LVItemObjNr.SubItems.Add(Nothing) 'datum geprüft Sicherung
+                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft Sicherung
                     If IsDate(HObjlSich) = True Then
-                        HText1 = Right(HObjlSich, 4) & Mid(HObjlSich, 4, 2) & Left(HObjlSich, 2)
+                        HText1 = Strings.Right(HObjlSich, 4) & Mid(HObjlSich, 4, 2) & Strings.Left(HObjlSich, 2)
                         HausMStart.LVItemObjNr.SubItems.Add(HText1)
                     Else
                         HausMStart.LVItemObjNr.SubItems.Add("20981231")
                     End If
                     If IsDate(HObjlNKAbr) = True Then
-                        HText1 = Right(HObjlNKAbr, 4) & Mid(HObjlNKAbr, 4, 2) & Left(HObjlNKAbr, 2)
+                        HText1 = Strings.Right(HObjlNKAbr, 4) & Mid(HObjlNKAbr, 4, 2) & Strings.Left(HObjlNKAbr, 2)
                         HausMStart.LVItemObjNr.SubItems.Add(HText1)
                     Else
                         HausMStart.LVItemObjNr.SubItems.Add("20981231")

@@ -309,12 +309,12 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
 
         ' Drops the last character whether or not it is an arrow; the result is only used in the ▲
         ' and ▼ cases, where that character is the arrow.
-        HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+        HColTextOhneSortPfeil = Strings.Left(HColTextGes, Len(HColTextGes) - 1)
 
 
 8:
         On Error GoTo ListViewVKto1_ColumnClick_Error
-        HColZeichenRechts = Right(HColTextGes, 1)
+        HColZeichenRechts = Strings.Right(HColTextGes, 1)
 
 
 10:
@@ -417,9 +417,9 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
         ' before the new header text is written, or it would strip the new arrow again.
         For Z1 = 0 To ListViewVKto1.Columns.Count - 1
             HSortSpalte1 = ListViewVKto1.Columns(Z1).Text
-            HSortSpalte2 = Right(HSortSpalte1, 1)
+            HSortSpalte2 = Strings.Right(HSortSpalte1, 1)
             If HSortSpalte2 = "▲" Or HSortSpalte2 = "▼" Then
-                HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                HSortSpalte1 = Strings.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                 ListViewVKto1.Columns(Z1).Text = HSortSpalte1
             End If
         Next Z1

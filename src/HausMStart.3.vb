@@ -14,9 +14,9 @@ Partial Friend Class HausMStart
 7:
             ' This assumes the header text has at least one character. It is cut without checking
             ' whether the last character really is an arrow.
-            H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+            H5PKonst.HColTextOhneSortPfeil = Strings.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
 8:
-            H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+            H5PKonst.HColZeichenRechts = Strings.Right(H5PKonst.HColTextGes, 1)
 
 10:
             Select Case e.Column
@@ -164,9 +164,9 @@ Partial Friend Class HausMStart
             'bereits vorhandene Sortierungspfeile löschen
             For H5PKonst.Z1 = 0 To ListViewObjNr.Columns.Count - 1
                 H5PKonst.HSortSpalte1 = ListViewObjNr.Columns(H5PKonst.Z1).Text
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+                H5PKonst.HSortSpalte2 = Strings.Right(H5PKonst.HSortSpalte1, 1)
                 If H5PKonst.HSortSpalte2 = "▲" Or H5PKonst.HSortSpalte2 = "▼" Then
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = Strings.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ListViewObjNr.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If
             Next
