@@ -128,11 +128,11 @@ Partial Friend Class HausMStart
         End If
     End Sub
 
-    Private Sub MnuStAnw_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStAnw_Click(sender As Object, e As EventArgs) Handles MnuStAnw.Click
         H5PAnw.Show()
     End Sub
 
-    Private Sub MnuStAnz_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStAnz_Click(sender As Object, e As EventArgs) Handles MnuStAnz.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
         Else
@@ -140,7 +140,7 @@ Partial Friend Class HausMStart
         End If
     End Sub
 
-    Private Sub MnuStEht_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStEht_Click(sender As Object, e As EventArgs) Handles MnuStEht.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
         Else
@@ -148,11 +148,11 @@ Partial Friend Class HausMStart
         End If
     End Sub
 
-    Private Sub MnuStObj_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStObj_Click(sender As Object, e As EventArgs) Handles MnuStObj.Click
         H5PObj1.Show()
     End Sub
 
-    Private Sub MnuStTermigO_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStTermigO_Click(sender As Object, e As EventArgs) Handles MnuStTermigO.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
         Else
@@ -160,11 +160,11 @@ Partial Friend Class HausMStart
         End If
     End Sub
 
-    Private Sub MnuStVKto_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStVKto_Click(sender As Object, e As EventArgs) Handles MnuStVKto.Click
         H5PVKto1.Show()
     End Sub
 
-    Private Sub MnuStWordgO_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStWordgO_Click(sender As Object, e As EventArgs) Handles MnuStWordgO.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
         Else
@@ -172,7 +172,7 @@ Partial Friend Class HausMStart
         End If
     End Sub
 
-    Private Sub MnuEnde_Click(sender As Object, e As EventArgs)
+    Private Sub MnuEnde_Click(sender As Object, e As EventArgs) Handles MnuEnde.Click
 12:
         Try
             ' Open files are closed before the form closes, because End skips the usual shutdown
@@ -189,17 +189,17 @@ Partial Friend Class HausMStart
         End Try
     End Sub
 
-    Private Sub MnuHilf1_Click(sender As Object, e As EventArgs)
+    Private Sub MnuHilf1_Click(sender As Object, e As EventArgs) Handles MnuHilf1.Click
         H5PHilf1.Show()
     End Sub
 
-    Private Sub ButtonWebBrowser1Ende_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonWebBrowser1Ende_Click(sender As Object, e As EventArgs) Handles ButtonWebBrowser1Ende.Click
         ' The browser and its close button are always shown and hidden together.
         WebBrowser1.Visible = False  ' WebBrowser1-panel
         ButtonWebBrowser1Ende.Visible = False  ' Ende-Button
     End Sub
 
-    Private Sub LblTestBestellungINet_Click(sender As Object, e As EventArgs)
+    Private Sub LblTestBestellungINet_Click(sender As Object, e As EventArgs) Handles LblTestBestellungINet.Click
 34:
         Try
             SubTestFalse()
@@ -220,7 +220,7 @@ Partial Friend Class HausMStart
         End Try
     End Sub
 
-    Private Sub MnuHandbuchDownload_Click(sender As Object, e As EventArgs)
+    Private Sub MnuHandbuchDownload_Click(sender As Object, e As EventArgs) Handles MnuHandbuchDownload.Click
 45:
         Try
             SubTestFalse()
@@ -237,7 +237,7 @@ Partial Friend Class HausMStart
         End Try
     End Sub
 
-    Private Sub ListViewAnwNr_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
+    Private Sub ListViewAnwNr_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles ListViewAnwNr.ColumnClick
         Try
             ' Column 0 only holds the "►" selection marker and is not sortable.
             If e.Column = 0 Then Exit Sub
@@ -317,7 +317,7 @@ Partial Friend Class HausMStart
         End Try
     End Sub
 
-    Private Sub ListViewAnwNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewAnwNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewAnwNr.SelectedIndexChanged
         Try
 100:
             ' This also fires when the selection is cleared. In that case the second loop runs

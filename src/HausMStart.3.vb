@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic
 Partial Friend Class HausMStart
     Inherits System.Windows.Forms.Form
 
-    Private Sub ListViewObjNr_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewObjNr_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewObjNr.ColumnClick
         Try
             ' Column 0 holds only the ► selection marker and is never sorted.
             If e.Column = 0 Then Exit Try
@@ -191,7 +191,7 @@ Partial Friend Class HausMStart
         End Try
     End Sub
 
-    Private Sub ListViewObjNr_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewObjNr.SelectedIndexChanged
 
         Try
 
@@ -246,27 +246,27 @@ Partial Friend Class HausMStart
 
         End Try
     End Sub
-    Private Sub ButtonWebBrowser1Ende_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonWebBrowser1Ende_MouseEnter(sender As Object, e As EventArgs) Handles ButtonWebBrowser1Ende.MouseEnter
         ' The hover colours are taken from the LblColorEnter and LblColorLeave labels, so changing
         ' those labels recolours all controls.
         ButtonWebBrowser1Ende.BackColor = LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonWebBrowser1Ende_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonWebBrowser1Ende_MouseLeave(sender As Object, e As EventArgs) Handles ButtonWebBrowser1Ende.MouseLeave
         ButtonWebBrowser1Ende.BackColor = LblColorLeave.BackColor
     End Sub
 
-    Private Sub ButtonHausMTestEndeOben_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonHausMTestEndeOben_Click(sender As Object, e As EventArgs) Handles ButtonTestEndeOben.Click
         SubTestFalse()
     End Sub
-    Private Sub ButtonHausMTestEndeOben_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonHausMTestEndeOben_MouseEnter(sender As Object, e As EventArgs) Handles ButtonTestEndeOben.MouseEnter
         ButtonTestEndeOben.BackColor = LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonHausMTestEndeOben_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonHausMTestEndeOben_MouseLeave(sender As Object, e As EventArgs) Handles ButtonTestEndeOben.MouseLeave
         ButtonTestEndeOben.BackColor = LblColorLeave.BackColor
     End Sub
-    Private Sub LblAnwNrHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblAnwNrHilfe_Click(sender As Object, e As EventArgs) Handles LblAnwNrHilfe.Click
         'Hilfeeingabefenster 1
         H5PKonst.Hilfe = "Ihre Hausverwalterdaten bearbeiten Sie über das Programm "
         ' ChrW(32) repeated four times pads the menu text so the path reads as separate steps.
@@ -277,7 +277,7 @@ Partial Friend Class HausMStart
         System.Windows.Forms.Help.ShowPopup(Me, H5PKonst.Hilfe, LblAnwNr.PointToScreen(New Point(400, 20)))
     End Sub
 
-    Private Sub LblObjNrHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblObjNrHilfe_Click(sender As Object, e As EventArgs) Handles LblObjNrHilfe.Click
         'Hilfeeingabefenster 2
         H5PKonst.Hilfe = "Hier sehen Sie die bereits gespeicherten Häuser."
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbNewLine & "Sollte noch kein Haus erfasst sein, beginnen Sie mit dem Aufruf "
@@ -286,28 +286,28 @@ Partial Friend Class HausMStart
             & New String(CChar(ChrW(32)), 3) & "Haus erfassen<"
         System.Windows.Forms.Help.ShowPopup(Me, H5PKonst.Hilfe, LblObjNr.PointToScreen(New Point(700, 20)))
     End Sub
-    Private Sub LblObjNrHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblObjNrHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblObjNrHilfe.MouseEnter
         LblObjNrHilfe.BackColor = LblColorEnter.BackColor
     End Sub
-    Private Sub LblAnwNrHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAnwNrHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAnwNrHilfe.MouseEnter
         LblAnwNrHilfe.BackColor = LblColorEnter.BackColor
     End Sub
 
 
-    Private Sub LblAnwNrHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAnwNrHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAnwNrHilfe.MouseLeave
         LblAnwNrHilfe.BackColor = LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblObjNrHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblObjNrHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblObjNrHilfe.MouseLeave
         LblObjNrHilfe.BackColor = LblColorLeave.BackColor
     End Sub
-    Private Sub MnuStTestDatenEcht_Click(sender As Object, e As EventArgs)
+    Private Sub MnuStTestDatenEcht_Click(sender As Object, e As EventArgs) Handles MnuStTestDatenCopy.Click
 
 
         H5PTestdatenCopy.Show()
 
     End Sub
-    Private Sub MnuAnzEhtSuAbr_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnzEhtSuAbr_Click(sender As Object, e As EventArgs) Handles MnuAnzEhtSuAbr.Click
 10:
         Try
 
@@ -352,7 +352,7 @@ Partial Friend Class HausMStart
 
         End Try
     End Sub
-    Private Sub MnuJourHaus_Click(sender As Object, e As EventArgs)
+    Private Sub MnuJourHaus_Click(sender As Object, e As EventArgs) Handles MnuJourHaus.Click
 
         ' The journals open only once at least one house is listed.
         If ListViewObjNr.Items.Count = 0 Then
@@ -364,7 +364,7 @@ Partial Friend Class HausMStart
             H5PJourHaus.Show()
         End If
     End Sub
-    Private Sub MnuJourAlle_Click(sender As Object, e As EventArgs)
+    Private Sub MnuJourAlle_Click(sender As Object, e As EventArgs) Handles MnuJourAlle.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbNewLine _
                        & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine _
@@ -374,7 +374,7 @@ Partial Friend Class HausMStart
             H5PJourAlle.Show()
         End If
     End Sub
-    Private Sub MnuAnzStObj_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnzStObj_Click(sender As Object, e As EventArgs) Handles MnuAnzStObj.Click
 10:
         Try
 
@@ -417,68 +417,68 @@ Partial Friend Class HausMStart
 
         End Try
     End Sub
-    Private Sub MnuAnsichtBsBackColor_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsBackColor.Click
         ' The two-letter code tells the shared H5PComDia1 which setting to change.
         H5PKonst.HComDia1 = "HF"
         H5PComDia1.Show()
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsFontFelder.Click
         H5PKonst.HComDia1 = "FE"
         H5PComDia1.Show()
         ' Show returns immediately, so SubBsFelderAkt runs while H5PComDia1 is still open.
         SubBsFelderAkt()
     End Sub
 
-    Private Sub MnuAnsichtBsFontMenus_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsFontMenus.Click
         H5PKonst.HComDia1 = "ME"
         H5PComDia1.Show()
         SubBsFelderAkt()
     End Sub
 
-    Private Sub ListViewAnwNr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ListViewAnwNr_MouseEnter(sender As Object, e As EventArgs) Handles ListViewAnwNr.MouseEnter
 
         ListViewAnwNr.BackColor = LblColorEnter.BackColor
 
     End Sub
-    Private Sub ListViewAnwNr_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ListViewAnwNr_MouseLeave(sender As Object, e As EventArgs) Handles ListViewAnwNr.MouseLeave
 
         ListViewAnwNr.BackColor = LblColorLeave.BackColor
 
     End Sub
 
-    Private Sub ListViewObjNr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_MouseEnter(sender As Object, e As EventArgs) Handles ListViewObjNr.MouseEnter
 
         ListViewObjNr.BackColor = LblColorEnter.BackColor
 
     End Sub
-    Private Sub ListViewObjNr_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_MouseLeave(sender As Object, e As EventArgs) Handles ListViewObjNr.MouseLeave
 
         ListViewObjNr.BackColor = LblColorLeave.BackColor
 
     End Sub
 
-    Private Sub ListViewObjNr_Leave(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_Leave(sender As Object, e As EventArgs) Handles ListViewObjNr.Leave
         ListViewObjNr.BackColor = LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewAnwNr_Leave(sender As Object, e As EventArgs)
+    Private Sub ListViewAnwNr_Leave(sender As Object, e As EventArgs) Handles ListViewAnwNr.Leave
         ListViewAnwNr.BackColor = LblColorLeave.BackColor
 
     End Sub
-    Private Sub ListViewAnwNr_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewAnwNr_Enter(sender As Object, e As EventArgs) Handles ListViewAnwNr.Enter
 
         ListViewAnwNr.BackColor = LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewObjNr_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_Enter(sender As Object, e As EventArgs) Handles ListViewObjNr.Enter
 
         ' Keyboard focus uses the same colour as mouse hover.
         ListViewObjNr.BackColor = LblColorEnter.BackColor
 
 
     End Sub
-    Private Sub MnuBestellung_Click(sender As Object, e As EventArgs)
+    Private Sub MnuBestellung_Click(sender As Object, e As EventArgs) Handles MnuBestellung.Click
 53:
         Try
 
@@ -497,7 +497,7 @@ Partial Friend Class HausMStart
 
         End Try
     End Sub
-    Private Sub MnuVersion_Click(sender As Object, e As EventArgs)
+    Private Sub MnuVersion_Click(sender As Object, e As EventArgs) Handles MnuVersion.Click
         ' The form's own Text serves as the message box title.
         MsgBox("HausM.3.0 " & vbNewLine _
                     & "Testversion vom 21.09.2024" & vbNewLine _
