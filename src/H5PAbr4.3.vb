@@ -9,7 +9,7 @@ Partial Class H5PAbr4
 
 #Region "Zusatzberichte"
 
-    Private Sub DruckenZus_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DruckenZus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DruckenZus.Click
 
         ' Assign the document before showing the dialog, so the printer chosen there ends up in
         ' PrintDocumentZus's settings used by Print.
@@ -26,7 +26,7 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub MnuAbr4ZusKontrolleWoh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusKontrolleWoh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusKontrolleWoh.Click
 
         ' Refill the evaluation table before the flat check, so it never reports stale data.
         SubAbr4InternAlle() 'Auswertetabelle füllen
@@ -35,7 +35,7 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub MnuAbr4ZusListeAbrErgebnisse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusListeAbrErgebnisse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusListeAbrErgebnisse.Click
 
         ' The results list depends on the same freshly filled evaluation table.
         SubAbr4InternAlle() 'Auswertetabelle füllen
@@ -45,7 +45,7 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub MnuAbr4ZusPersTage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusPersTage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusPersTage.Click
         SubAbr4ZusPersTage()
     End Sub
 
@@ -59,7 +59,7 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub MnuAbr4ZusZ1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusZ1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusZ1.Click
         HAnzeigeZusZaehler = 1
         SubAbr4ZusZaehler15()
     End Sub
@@ -72,7 +72,7 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub MnuAbr4ZusZ2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusZ2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusZ2.Click
         HAnzeigeZusZaehler = 2
         SubAbr4ZusZaehler15()
     End Sub
@@ -85,13 +85,13 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub MnuAbr4ZusZ3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusZ3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusZ3.Click
         HAnzeigeZusZaehler = 3
         SubAbr4ZusZaehler15()
     End Sub
 
 
-    Private Sub MnuAbr4ZusZ4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbr4ZusZ4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr4ZusZ4.Click
         HAnzeigeZusZaehler = 4
         SubAbr4ZusZaehler15()
     End Sub
@@ -106,7 +106,7 @@ Partial Class H5PAbr4
 #End Region
 
 
-    Private Sub DruckvorschauAbr_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DruckvorschauAbr_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DruckvorschauAbr.Click
         Const errlabel As String = "DruckvorschauAbr.Click" 'Name dieser Prozedur
 133:    On Error GoTo Fehler
 

@@ -2,7 +2,7 @@ Partial Class H5PAbr4
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub ListViewEhtNr_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewEhtNr_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewEhtNr.ColumnClick
 4:      Try
             ' Column 0 holds the selection marker written in ListViewEhtNr_SelectedIndexChanged,
             ' so it is never sorted.
@@ -171,7 +171,7 @@ Partial Class H5PAbr4
         End Try
     End Sub
 
-    Private Sub ListViewEhtNr_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewEhtNr.SelectedIndexChanged
 20:     Try
             ' The detail lists are emptied before SubAbr4Woh1 runs for the new selection.
             ListViewNKAbr.Items.Clear()
@@ -201,7 +201,7 @@ Partial Class H5PAbr4
 
 
 
-    Private Sub ButtonListViewZusEnde_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewZusEnde_Click(sender As Object, e As EventArgs) Handles ButtonListViewZusEnde.Click
         ' Hides the overlay list and its label and empties both.
         ButtonListViewZusEnde.Visible = False
         LblListViewZus.Visible = False
@@ -211,45 +211,45 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub TxtAbr4IhrAnsprechZ1_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ1_Enter(sender As Object, e As EventArgs) Handles TxtAbr4IhrAnsprechZ1.Enter
         ' Blanks around the text are trimmed on entry. The highlight color is read from a label on
         ' HausMStart, so changing that label's BackColor changes every highlight here.
         TxtAbr4IhrAnsprechZ1.Text = Trim(TxtAbr4IhrAnsprechZ1.Text)
         TxtAbr4IhrAnsprechZ1.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4IhrAnsprechZ2_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ2_Enter(sender As Object, e As EventArgs) Handles TxtAbr4IhrAnsprechZ2.Enter
         TxtAbr4IhrAnsprechZ2.Text = Trim(TxtAbr4IhrAnsprechZ2.Text)
         TxtAbr4IhrAnsprechZ2.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4IhrAnsprechZ3_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ3_Enter(sender As Object, e As EventArgs) Handles TxtAbr4IhrAnsprechZ3.Enter
         TxtAbr4IhrAnsprechZ3.Text = Trim(TxtAbr4IhrAnsprechZ3.Text)
         TxtAbr4IhrAnsprechZ3.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4Z1_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4Z1_Enter(sender As Object, e As EventArgs) Handles TxtAbr4Z1.Enter
         TxtAbr4Z1.Text = Trim(TxtAbr4Z1.Text)
         TxtAbr4Z1.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4Z2_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4Z2_Enter(sender As Object, e As EventArgs) Handles TxtAbr4Z2.Enter
         TxtAbr4Z2.Text = Trim(TxtAbr4Z2.Text)
         TxtAbr4Z2.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4Z3_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4Z3_Enter(sender As Object, e As EventArgs) Handles TxtAbr4Z3.Enter
         TxtAbr4Z3.Text = Trim(TxtAbr4Z3.Text)
         TxtAbr4Z3.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4Z4_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4Z4_Enter(sender As Object, e As EventArgs) Handles TxtAbr4Z4.Enter
         TxtAbr4Z4.Text = Trim(TxtAbr4Z4.Text)
         TxtAbr4Z4.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
 
-    Private Sub LblFraAbr4NeueVorausJNHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblFraAbr4NeueVorausJNHilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4FraNeueVorausJNHilfe.Click
         Hilfe = "Die neuen monatl. Vorauszahlungen werden"
         Hilfe = Hilfe & vbCrLf & "unter der Abrechnung gedruckt."
         ' PointToScreen turns the offset inside the group box into screen coordinates, so the
@@ -257,26 +257,26 @@ Partial Class H5PAbr4
         Help.ShowPopup(Me, Hilfe, GroupAbr4NeueVorausJN.PointToScreen(New Point(10, 40)))
     End Sub
 
-    Private Sub LblFraAbr4IhreZaehlerJNHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblFraAbr4IhreZaehlerJNHilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4FraIhreZaehlerJNHilfe.Click
         Hilfe = "Die Zählerstände werden "
         Hilfe = Hilfe & vbCrLf & "unter der Abrechnung gedruckt."
         Help.ShowPopup(Me, Hilfe, GroupAbr4IhreZaehlerJN.PointToScreen(New Point(10, 40)))
     End Sub
 
-    Private Sub LblFraAbr4IhreEinzJNHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblFraAbr4IhreEinzJNHilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4FraIhreEinzJNHilfe.Click
         Hilfe = "Die Vorauszahlungen des Mieters werden"
         Hilfe = Hilfe & vbCrLf & "zusätzlich gedruckt."
         Help.ShowPopup(Me, Hilfe, GroupAbr4IhreEinzJN.PointToScreen(New Point(10, 40)))
     End Sub
 
-    Private Sub LblFraAbr4LohnanteileJNHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblFraAbr4LohnanteileJNHilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4FraLohnanteileJNHilfe.Click
         Hilfe = "Die Lohnanteile für haushaltsnahe Beschäftigungen"
         Hilfe = Hilfe & vbCrLf & "und Dienstleistungen nach § 35a EStG"
         Hilfe = Hilfe & vbCrLf & "werden zusätzlich gedruckt."
         Help.ShowPopup(Me, Hilfe, GroupAbr4LohnanteileJN.PointToScreen(New Point(10, 40)))
     End Sub
 
-    Private Sub LblTxtAbr4Z1Hilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblTxtAbr4Z1Hilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4TxtZ1Hilfe.Click
         Hilfe = "Hier sind 4 Textzeilen unter der Abrechnung vorgesehen,"
         Hilfe = Hilfe & vbCrLf & "z. B. Zahlungstermine, Belegprüfung oder Rückfragen."
         Help.ShowPopup(Me, Hilfe, TxtAbr4Z1.PointToScreen(New Point(400, 20)))
@@ -287,7 +287,7 @@ Partial Class H5PAbr4
     ''' Prints one statement for the selected unit. The entered number is used as is, while
     ''' DruckenAbrA_Click lowers it by one before counting.
     ''' </summary>
-    Private Sub DruckenAbr1_Click(sender As Object, e As EventArgs)
+    Private Sub DruckenAbr1_Click(sender As Object, e As EventArgs) Handles DruckenAbr1.Click
 34:     Try
             If RadioAbr4RechNrJ.Checked = True Then
                 If IsNumeric(TxtAbr4RechNr.Text) = True Then
@@ -320,7 +320,7 @@ Partial Class H5PAbr4
     ''' Prints one statement per unit in the current list order, with running invoice numbers when
     ''' numbering is on.
     ''' </summary>
-    Private Sub DruckenAbrA_Click(sender As Object, e As EventArgs)
+    Private Sub DruckenAbrA_Click(sender As Object, e As EventArgs) Handles DruckenAbrA.Click
 233:    Try
             If RadioAbr4RechNrJ.Checked = True Then
                 If IsNumeric(TxtAbr4RechNr.Text) = True Then
@@ -367,23 +367,23 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub LblIhrAnsprechDruJNHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblIhrAnsprechDruJNHilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4IhrAnsprechDruJNHilfe.Click
         Hilfe = "Sie können auf der Abrechnung einen Ansprechpartner angeben,"
         Hilfe = Hilfe & vbCrLf & "evtl. mit Tel. und E-Mail."
         Help.ShowPopup(Me, Hilfe, GroupAbr4IhrAnsprechDruJN.PointToScreen(New Point(10, 40)))
     End Sub
 
-    Private Sub MnuAbr4ZusNeueVoraus_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAbr4ZusNeueVoraus_Click(sender As Object, e As EventArgs) Handles MnuAbr4ZusNeueVoraus.Click
         SubAbr4InternAlle()
         SubAbr4ZusNeueVoraus()
     End Sub
 
-    Private Sub TxtAbr4RechNr_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4RechNr_Enter(sender As Object, e As EventArgs) Handles TxtAbr4RechNr.Enter
         TxtAbr4RechNr.Text = Trim(TxtAbr4RechNr.Text)
         TxtAbr4RechNr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAbr4RechNr_Leave(sender As Object, e As EventArgs)
+    Private Sub TxtAbr4RechNr_Leave(sender As Object, e As EventArgs) Handles TxtAbr4RechNr.Leave
         TxtAbr4RechNr.BackColor = HausMStart.LblColorLeave.BackColor
         ' Any state other than RadioAbr4RechNrN checked is treated as numbering on.
         If RadioAbr4RechNrN.Checked = True Then
@@ -399,24 +399,24 @@ Partial Class H5PAbr4
         End If
     End Sub
 
-    Private Sub ButtonAbr4Zurueck_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonAbr4Zurueck_MouseEnter(sender As Object, e As EventArgs) Handles ButtonAbr4Zurueck.MouseEnter
         ButtonAbr4Zurueck.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonAbr4Zurueck_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonAbr4Zurueck_MouseLeave(sender As Object, e As EventArgs) Handles ButtonAbr4Zurueck.MouseLeave
         ButtonAbr4Zurueck.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ButtonListViewZusEnde_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewZusEnde_MouseEnter(sender As Object, e As EventArgs) Handles ButtonListViewZusEnde.MouseEnter
         ButtonListViewZusEnde.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonListViewZusEnde_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewZusEnde_MouseLeave(sender As Object, e As EventArgs) Handles ButtonListViewZusEnde.MouseLeave
         ButtonListViewZusEnde.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
 
-    Private Sub RadioAbr4IhrAnsprechDruJ_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioAbr4IhrAnsprechDruJ_CheckedChanged(sender As Object, e As EventArgs) Handles RadioAbr4IhrAnsprechDruJ.CheckedChanged
         ' CheckedChanged fires for both buttons of the group, so each handler acts only when its
         ' own button becomes checked.
         If RadioAbr4IhrAnsprechDruJ.Checked = True Then
@@ -426,7 +426,7 @@ Partial Class H5PAbr4
         End If
     End Sub
 
-    Private Sub RadioAbr4IhrAnsprechDruN_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioAbr4IhrAnsprechDruN_CheckedChanged(sender As Object, e As EventArgs) Handles RadioAbr4IhrAnsprechDruN.CheckedChanged
         If RadioAbr4IhrAnsprechDruN.Checked = True Then
             TxtAbr4IhrAnsprechZ1.Enabled = False
             TxtAbr4IhrAnsprechZ2.Enabled = False
@@ -435,66 +435,66 @@ Partial Class H5PAbr4
     End Sub
 
 
-    Private Sub LblAbr4FraIhreEinzJNHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraIhreEinzJNHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4FraIhreEinzJNHilfe.MouseEnter
         LblAbr4FraIhreEinzJNHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblAbr4FraIhreZaehlerJNHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraIhreZaehlerJNHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4FraIhreZaehlerJNHilfe.MouseEnter
         LblAbr4FraIhreZaehlerJNHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblAbr4FraLohnanteileJNHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraLohnanteileJNHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4FraLohnanteileJNHilfe.MouseEnter
         LblAbr4FraLohnanteileJNHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblAbr4FraNeueVorausJNHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraNeueVorausJNHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4FraNeueVorausJNHilfe.MouseEnter
         LblAbr4FraNeueVorausJNHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
 
-    Private Sub LblAbr4IhrAnsprechDruJNHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4IhrAnsprechDruJNHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4IhrAnsprechDruJNHilfe.MouseEnter
         LblAbr4IhrAnsprechDruJNHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblAbr4RechNrJNHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblAbr4RechNrJNHilfe_Click(sender As Object, e As EventArgs) Handles LblAbr4RechNrJNHilfe.Click
         Hilfe = "Hier können Sie den Startwert für eine Rechnungsnummer eingeben."
         Help.ShowPopup(Me, Hilfe, GroupAbr4RechNrJN.PointToScreen(New Point(10, 40)))
     End Sub
 
-    Private Sub LblAbr4RechNrJNHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4RechNrJNHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4RechNrJNHilfe.MouseEnter
         LblAbr4RechNrJNHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblAbr4RechNrJNHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4RechNrJNHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4RechNrJNHilfe.MouseLeave
         LblAbr4RechNrJNHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAbr4TxtZ1Hilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAbr4TxtZ1Hilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAbr4TxtZ1Hilfe.MouseEnter
         LblAbr4TxtZ1Hilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
 
-    Private Sub LblAbr4FraIhreEinzJNHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraIhreEinzJNHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4FraIhreEinzJNHilfe.MouseLeave
         LblAbr4FraIhreEinzJNHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAbr4FraIhreZaehlerJNHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraIhreZaehlerJNHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4FraIhreZaehlerJNHilfe.MouseLeave
         LblAbr4FraIhreZaehlerJNHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAbr4FraLohnanteileJNHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraLohnanteileJNHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4FraLohnanteileJNHilfe.MouseLeave
         LblAbr4FraLohnanteileJNHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAbr4FraNeueVorausJNHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4FraNeueVorausJNHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4FraNeueVorausJNHilfe.MouseLeave
         LblAbr4FraNeueVorausJNHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAbr4IhrAnsprechDruJNHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4IhrAnsprechDruJNHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4IhrAnsprechDruJNHilfe.MouseLeave
         LblAbr4IhrAnsprechDruJNHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAbr4TxtZ1Hilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAbr4TxtZ1Hilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAbr4TxtZ1Hilfe.MouseLeave
         LblAbr4TxtZ1Hilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 

@@ -22,170 +22,170 @@ Partial Friend Class H5PAbr4
     Public WithEvents TxtAbr4Z1 As System.Windows.Forms.TextBox
 
     '                                       Leave
-    Private Sub TxtAbr4IhrAnsprechZ1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ1.Leave
         ' Highlight colours are taken from labels on HausMStart, so changing those labels'
         ' BackColor changes every focus and hover colour in this form.
         TxtAbr4IhrAnsprechZ1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4IhrAnsprechZ2_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ2.Leave
         TxtAbr4IhrAnsprechZ2.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4IhrAnsprechZ3_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ3.Leave
         TxtAbr4IhrAnsprechZ3.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z1.Leave
         TxtAbr4Z1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z2_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z2.Leave
         TxtAbr4Z2.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z3_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z3.Leave
         TxtAbr4Z3.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z4_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z4.Leave
         TxtAbr4Z4.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
     '                                       TextBox MouseEnter
-    Private Sub TxtAbr4IhrAnsprechZ1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ1.MouseEnter
         ' Hovering uses the same colour as focus, and leaving restores the normal colour from
         ' HausMStart.LblColorLeave.
         TxtAbr4IhrAnsprechZ1.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4IhrAnsprechZ2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ2.MouseEnter
         TxtAbr4IhrAnsprechZ2.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4IhrAnsprechZ3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ3.MouseEnter
         TxtAbr4IhrAnsprechZ3.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4IhrAnsprechZ3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ3.MouseLeave
         TxtAbr4IhrAnsprechZ3.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4RechNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4RechNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4RechNr.MouseEnter
         TxtAbr4RechNr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4Z1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z1.MouseEnter
         TxtAbr4Z1.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4Z2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z2.MouseEnter
         TxtAbr4Z2.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4Z3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z3.MouseEnter
         TxtAbr4Z3.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtAbr4Z4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z4.MouseEnter
         TxtAbr4Z4.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
     '                                       TextBox MouseLeave
-    Private Sub TxtAbr4IhrAnsprechZ1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ1.MouseLeave
         TxtAbr4IhrAnsprechZ1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4IhrAnsprechZ2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4IhrAnsprechZ2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4IhrAnsprechZ2.MouseLeave
         TxtAbr4IhrAnsprechZ2.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4RechNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4RechNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4RechNr.MouseLeave
         TxtAbr4RechNr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z1.MouseLeave
         TxtAbr4Z1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z3.MouseLeave
         TxtAbr4Z3.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z2.MouseLeave
         TxtAbr4Z2.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtAbr4Z4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAbr4Z4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAbr4Z4.MouseLeave
         TxtAbr4Z4.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
     '                                       RadioButton MouseEnter
-    Private Sub RadioAbr4IhrAnsprechDruJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhrAnsprechDruJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhrAnsprechDruJ.MouseEnter
         RadioAbr4IhrAnsprechDruJ.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4IhrAnsprechDruN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhrAnsprechDruN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhrAnsprechDruN.MouseEnter
         RadioAbr4IhrAnsprechDruN.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4IhreEinzJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreEinzJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreEinzJ.MouseEnter
         RadioAbr4IhreEinzJ.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4IhreEinzN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreEinzN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreEinzN.MouseEnter
         RadioAbr4IhreEinzN.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4IhreZaehlerJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreZaehlerJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreZaehlerJ.MouseEnter
         RadioAbr4IhreZaehlerJ.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4IhreZaehlerN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreZaehlerN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreZaehlerN.MouseEnter
         RadioAbr4IhreZaehlerN.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4IhreZaehlerN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreZaehlerN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreZaehlerN.MouseLeave
         RadioAbr4IhreZaehlerN.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4LohnanteileJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4LohnanteileJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4LohnanteileJ.MouseEnter
         RadioAbr4LohnanteileJ.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4LohnanteileN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4LohnanteileN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4LohnanteileN.MouseEnter
         RadioAbr4LohnanteileN.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4NeueVorausJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4NeueVorausJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4NeueVorausJ.MouseEnter
         RadioAbr4NeueVorausJ.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4NeueVorausN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4NeueVorausN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4NeueVorausN.MouseEnter
         RadioAbr4NeueVorausN.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub RadioAbr4RechNrJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4RechNrJ_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4RechNrJ.MouseEnter
         RadioAbr4RechNrJ.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub RadioAbr4RechNrN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4RechNrN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4RechNrN.CheckedChanged
         If RadioAbr4RechNrN.Checked Then
             ' Choosing "no invoice number" clears the number field. Setting Text to Nothing leaves
             ' an empty string.
             TxtAbr4RechNr.Text = Nothing
         End If
     End Sub
-    Private Sub RadioAbr4RechNrN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4RechNrN_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4RechNrN.MouseEnter
         RadioAbr4RechNrN.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
     '                                       RadioButton MouseLeave
-    Private Sub RadioAbr4IhrAnsprechDruJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhrAnsprechDruJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhrAnsprechDruJ.MouseLeave
         RadioAbr4IhrAnsprechDruJ.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4IhrAnsprechDruN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhrAnsprechDruN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhrAnsprechDruN.MouseLeave
         RadioAbr4IhrAnsprechDruN.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4IhreEinzJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreEinzJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreEinzJ.MouseLeave
         RadioAbr4IhreEinzJ.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4IhreEinzN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreEinzN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreEinzN.MouseLeave
         RadioAbr4IhreEinzN.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4IhreZaehlerJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4IhreZaehlerJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4IhreZaehlerJ.MouseLeave
         RadioAbr4IhreZaehlerJ.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4LohnanteileJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4LohnanteileJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4LohnanteileJ.MouseLeave
         RadioAbr4LohnanteileJ.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4LohnanteileN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4LohnanteileN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4LohnanteileN.MouseLeave
         RadioAbr4LohnanteileN.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4NeueVorausJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4NeueVorausJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4NeueVorausJ.MouseLeave
         RadioAbr4NeueVorausJ.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4NeueVorausN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4NeueVorausN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4NeueVorausN.MouseLeave
         RadioAbr4NeueVorausN.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4RechNrJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4RechNrJ_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4RechNrJ.MouseLeave
         RadioAbr4RechNrJ.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub RadioAbr4RechNrN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioAbr4RechNrN_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAbr4RechNrN.MouseLeave
         RadioAbr4RechNrN.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
     '                                       Menue  --  Ansicht  BackColor (Hintergrundf.) festlegen
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
         ' HComDia1 selects what H5PComDia1 edits: "HF" background colour, "FE" field font, "ME"
         ' menu font. Show does not wait, so the next line copies whatever HausMStart.BackColor
         ' holds at that moment.
@@ -194,20 +194,20 @@ Partial Friend Class H5PAbr4
         Me.BackColor = HausMStart.BackColor
     End Sub
     '                                       Menue  --  Ansicht  Font Eingabefelder festlegen
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
         HComDia1 = "FE"
         H5PComDia1.Show()
         ' Fields are refreshed so the chosen font is applied to this form.
         SubBsFelderAkt()
     End Sub
     '                                       Menue  --  Ansicht  Font Menuefelder festlegen
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
         HComDia1 = "ME"
         H5PComDia1.Show()
         SubBsFelderAkt()
     End Sub
     '                                       Menue  --  Anzeigen  Stammdaten Objekt
-    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
         ' Building numbers are valid only from 1 to 999. Outside that range a critical message is
         ' shown and no master data is opened.
         If H6ObjNr < 1 Or H6ObjNr > 999 Then
@@ -222,7 +222,7 @@ Partial Friend Class H5PAbr4
         Me.Enabled = False
         H5PObj1Anz.ShowDialog()
     End Sub
-    Private Sub MnuAnzEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzEhtStamm.Click
         Try
 112:        If ListViewEhtNr.Items.Count < 2 Then Exit Sub
             ' Together with the count check above, nothing happens when the list has fewer than
@@ -267,16 +267,16 @@ Partial Friend Class H5PAbr4
     End Sub
 
     '                                      ListViewEhtNr -- Enter und MouseEnter
-    Private Sub ListViewEhtNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Enter
         '                                                                                   HausMStart.LblColorEnter notw.
         ListViewEhtNr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseEnter
         '                                                                                   HausMStart.LblColorEnter notw.
         ListViewEhtNr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
     '                                      ListViewEhtNr -- Leave und MouseLeave
-    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Leave
         ListViewEhtNr.BackColor = HausMStart.LblColorLeave.BackColor
         ' On leaving, the list shrinks back to its small height, and the selected row is scrolled
         ' into the smaller view.
@@ -286,11 +286,11 @@ Partial Friend Class H5PAbr4
             ListViewEhtNr.Items.Item(HListViewEhtNrIndex).EnsureVisible()
         End If
     End Sub
-    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseLeave
         ListViewEhtNr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
     '                                       ListViewEhtNr -- Click
-    Private Sub ListViewEhtNr_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Click
         Try
 22:         If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ' The list's height is its only open/closed state: at full height a click
