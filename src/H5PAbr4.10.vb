@@ -46,8 +46,7 @@ Partial Friend Class H5PAbr4
                 MsgBox("Keine Abrechnung angezeigt, bitte einen Mieter markieren !", MsgBoxStyle.Information, HProgBez)
                 Exit Sub
             End If
-            PrintDocumentAbr.DefaultPageSettings.Landscape = False 'immer Hochformat
-            HDruckenLandscape = False
+            HDruckenLandscape = False 'Hochformat
             SubDruVorbereitung()
             e.Graphics.PageUnit = Drawing.GraphicsUnit.Millimeter
             Fontb = New Drawing.Font(HausMStart.LblDruSchriftFontBold.Font.Name, HausMStart.LblDruSchriftFontBold.Font.Size, HausMStart.LblDruSchriftFontBold.Font.Style)
@@ -267,8 +266,7 @@ NeueSeite:
                 MsgBox("Keine Zusatzauswertung angezeigt !", MsgBoxStyle.Information, HProgBez)
                 Exit Sub
             End If
-            PrintDocumentZus.DefaultPageSettings.Landscape = False 'immer Hochformat
-            HDruckenLandscape = False
+            HDruckenLandscape = False 'Hochformat
             SubDruVorbereitung()
             e.Graphics.PageUnit = Drawing.GraphicsUnit.Millimeter
             Fontb = New Drawing.Font(HausMStart.LblDruSchriftFontBold.Font.Name, HausMStart.LblDruSchriftFontBold.Font.Size, HausMStart.LblDruSchriftFontBold.Font.Style)

@@ -877,7 +877,7 @@ CEWN20:         ' hier geht es nach Beendigung der Suchkrieterien weiter bei der
 
             ' Abrechnungstage je Wohnung prüfen
 440:        Z1 = 1
-            ' Only first unit numbers 1 to 9 are checked. All rows with the same HEhtNr1 add their
+            ' Unit numbers 1 to 999 are checked. All rows with the same HEhtNr1 add their
             ' days together, whatever their HEhtNr2. CShort raises on a non-numeric SubItem 2, and
             ' the handler then ends the application.
             Do
@@ -903,7 +903,7 @@ CEWN20:         ' hier geht es nach Beendigung der Suchkrieterien weiter bei der
                     HFehlKzEhtNrFuellen = False
                 End If
                 Z1 = Z1 + 1
-            Loop Until Z1 > 9
+            Loop Until Z1 > 999
 
             ' Pflicht-Eingaben prüfen
             ' Prozentanteile an dem Billing-Objekt gefüllt

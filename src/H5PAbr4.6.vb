@@ -224,9 +224,9 @@ Partial Friend Class H5PAbr4
     End Sub
     Private Sub MnuAnzEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzEhtStamm.Click
         Try
-112:        If ListViewEhtNr.Items.Count < 2 Then Exit Sub
-            ' Together with the count check above, nothing happens when the list has fewer than
-            ' two entries or nothing is selected.
+112:        If ListViewEhtNr.Items.Count = 0 Then Exit Sub
+            ' Together with the count check above, nothing happens when the list is empty or
+            ' nothing is selected.
             If ListViewEhtNr.SelectedItems.Count = 0 Then Exit Sub
 
             ' LVItemEhtNr is the class field, reused here as the loop variable.
@@ -281,6 +281,7 @@ Partial Friend Class H5PAbr4
         ' On leaving, the list shrinks back to its small height, and the selected row is scrolled
         ' into the smaller view.
         ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
+        If ListViewEhtNr.SelectedIndices.Count = 0 Then Exit Sub
         HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
         If HListViewEhtNrIndex >= 0 Then
             ListViewEhtNr.Items.Item(HListViewEhtNrIndex).EnsureVisible()
@@ -296,6 +297,7 @@ Partial Friend Class H5PAbr4
                 ' The list's height is its only open/closed state: at full height a click
                 ' collapses it and scrolls the selection into view.
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
+                If ListViewEhtNr.SelectedIndices.Count = 0 Then Exit Sub
 310:            HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
                 If HListViewEhtNrIndex >= 0 Then
 312:                ListViewEhtNr.Items.Item(HListViewEhtNrIndex).EnsureVisible()
