@@ -96,6 +96,7 @@ Fehler_Renamed:
         MenuStrip2.Height = HausMStart.MenuStrip2.Height
         MenuStrip2.Width = HausMStart.MenuStrip2.Width
 
+        HProgBez = "HausM.3.0 " & HausMStart.MnuStAnw.Text
         Me.Text = "HausM.3.0 " & HausMStart.MnuStAnw.Text
         Me.Icon = HausMStart.Icon
         MnuSt.BackColor = HausMStart.LblFarbeGelbHMLogo.BackColor '19.01.2016

@@ -361,7 +361,10 @@ FehlerId120:
         Next
 300:
         ' If no header has an arrow, the loop leaves Z1 at Columns.Count, one past the last
-        ' column.
+        ' column; the list is then sorted by the house number (column 1), as H5PAnw does.
+        If H5PKonst.Z1 = ListViewObjNr.Columns.Count Then
+            H5PKonst.Z1 = 1
+        End If
         H5PKonst.HMarkierteSpalte = H5PKonst.Z1
 
 310:

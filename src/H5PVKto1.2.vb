@@ -26,7 +26,7 @@ Partial Friend Class H5PVKto1
 	''' FileClose() with no argument closes every file opened through FileOpen. The form is then
 	''' closed. The other menu handlers follow the same order before showing their section.
 	''' </summary>
-	Public Sub MnuVKto1Ende_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuVKto1Ende_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuVKto1Ende.Click
 		FileClose()
 		Close()
 	End Sub
@@ -34,14 +34,14 @@ Partial Friend Class H5PVKto1
 	''' Entry mode: the account buffer and screen are cleared, the first processing type is
 	''' preselected, and the mode flag is set to "E".
 	''' </summary>
-	Public Sub MnuVKto1Erf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuVKto1Erf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuVKto1Erf.Click
 		Call SubVKtoMForm()
 		SubVKto1BildschirmLoe()
 		CboVKto1Ver.SelectedIndex = 0
 		HVKto1ErfAend = "E"
 		TxtVKto1Nr.Focus()
 	End Sub
-	Public Sub MnuVKto1Loe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuVKto1Loe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuVKto1Loe.Click
 		Try
 20:			If ListViewVKtoNr.Items.Count = 0 Then
 				MsgBox("Die Stammdaten für die HausM-Konten fehlen in diesem Haus !" & vbNewLine & "Keine weitere Verarbeitung möglich !" & vbNewLine & "nur Aufruf " & MnuVKto1Erf.Text & " möglich!", MsgBoxStyle.Critical, HProgBez)
@@ -131,7 +131,7 @@ BearbNZal3Test:
 	''' <summary>
 	''' Surrounding blanks are trimmed when the field gains focus, before editing begins.
 	''' </summary>
-	Private Sub TxtVKto1Kurz_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TxtVKto1Kurz_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtVKto1Kurz.Enter
 		TxtVKto1Kurz.Text = Trim(TxtVKto1Kurz.Text)
 		TxtVKto1Kurz.BackColor = HausMStart.LblColorEnter.BackColor
 	End Sub
@@ -148,7 +148,7 @@ BearbNZal3Test:
 	''' Non-numeric or out-of-range input is left alone without a message. A number with no stored
 	''' record switches the form to entry mode with an empty buffer.
 	''' </summary>
-	Private Sub TxtVKto1VKtoNr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TxtVKto1VKtoNr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtVKto1Nr.Leave
 		TxtVKto1Nr.BackColor = HausMStart.LblColorLeave.BackColor
 		If Not IsNumeric(TxtVKto1Nr.Text) Then
 			Exit Sub
@@ -164,12 +164,12 @@ BearbNZal3Test:
 			CboVKto1Ver.SelectedIndex = 0
 		End If
 	End Sub
-	Private Sub MnuStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MnuStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuStObj.Click
 		FileClose()
 		Close()
 		H5PObj1.Show()
 	End Sub
-	Private Sub MnuStVKto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MnuStVKto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuStVKto.Click
 		' Choosing this form's own section from the menu only shows a notice. The form stays open.
 		MsgBox("Falscher Aufruf !" & vbNewLine & "Sie befinden sich bereits im Programm " & HProgBez, MsgBoxStyle.Information, HProgBez)
 	End Sub
@@ -177,7 +177,7 @@ BearbNZal3Test:
 	''' This and the other guarded sections are refused while HausMStart lists no house. Only house
 	''' entry is then allowed.
 	''' </summary>
-	Public Sub MnuStEht_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuStEht_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStEht.Click
 		'HausM Start - Stammdaten pflegen
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
 			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
@@ -187,12 +187,12 @@ BearbNZal3Test:
 		Close()
 		H5PEht1.Show()
 	End Sub
-	Public Sub MnuStAnw_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuStAnw_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnw.Click
 		FileClose()
 		Close()
 		H5PAnw.Show()
 	End Sub
-	Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnz.Click
 		'Anzeigen / Stammdaten
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
 			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
@@ -202,7 +202,7 @@ BearbNZal3Test:
 		Close()
 		H5PAnzSt.Show()
 	End Sub
-	Public Sub MnuStTermigO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuStTermigO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStTermigO.Click
 		' Stammdaten Termine erfassen
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
 			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
@@ -212,7 +212,7 @@ BearbNZal3Test:
 		Close()
 		H5PTermigO.Show()
 	End Sub
-	Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStWordgO.Click
 		'Begrüßung und Anrede erfassen
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
 			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
@@ -222,49 +222,49 @@ BearbNZal3Test:
 		Close()
 		H5PWordgO.Show()
 	End Sub
-	Public Sub MnuBuchZahl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuBuchZahl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchZahl.Click
 		FileClose()
 		Close()
 		H5PZahl.Show()
 	End Sub
-	Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchLoe.Click
 		FileClose()
 		Close()
 		H5PBuLoe.Show()
 	End Sub
-	Public Sub MnuAus_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAus_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAus.Click
 	End Sub
-	Public Sub MnuAusEinz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAusEinz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinz.Click
 		FileClose()
 		Close()
 		H5PEinz.Show()
 	End Sub
-	Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusObjAu.Click
 		FileClose()
 		Close()
 		H5PObjAu.Show()
 	End Sub
-	Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinUeb.Click
 		FileClose()
 		Close()
 		H5PEinUeb.Show()
 	End Sub
-	Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusVorSt.Click
 		FileClose()
 		Close()
 		H5PVorSt.Show()
 	End Sub
-	Public Sub MnuAusMWSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAusMWSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusMWSt.Click
 		FileClose()
 		Close()
 		H5PMwSt.Show()
 	End Sub
-	Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrManA.Click
 		FileClose()
 		Close()
 		H5PManA.Show()
 	End Sub
-	Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
 			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
 			Exit Sub
@@ -273,17 +273,17 @@ BearbNZal3Test:
 		Close()
 		H5PAbr1.Show()
 	End Sub
-	Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
 		FileClose()
 		Close()
 		H5PSich1.Show()
 	End Sub
-	Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
 		FileClose()
 		Close()
 		H5PSich2.Show()
 	End Sub
-	Private Sub LblVKto1VerHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub LblVKto1VerHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblVKto1VerHilfe.Click
 		Hilfe = "Durch die Verarbeitungsart wird die weitere Verarbeitung der Zahlungen bestimmt,"
 		Hilfe = Hilfe & vbNewLine & "z.B. Einzahlungen, Verteilung der Ausgaben."
 		Hilfe = Hilfe & vbNewLine & "Änderungen sind für Verteilerschlüssel möglich, klicken Sie auf die Verarbeitungsart."
@@ -291,7 +291,7 @@ BearbNZal3Test:
 		' control it explains, converted to screen coordinates.
 		Help.ShowPopup(Me, Hilfe, CboVKto1Ver.PointToScreen(New System.Drawing.Point(100, 20)))
 	End Sub
-	Private Sub LblVKto1MwStHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub LblVKto1MwStHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblVKto1MwStHilfe.Click
 		Hilfe = "Vorsteuer: "
 		Hilfe = Hilfe & vbNewLine & "Gibt es in dem Haus einen gewerblichen Mieter,"
 		Hilfe = Hilfe & vbNewLine & "wird der MwSt-Prozentsatz hier bestimmt, z.B. 19%."
@@ -308,11 +308,11 @@ BearbNZal3Test:
 	''' <summary>
 	''' Same trimming as the short name field, applied to the notes.
 	''' </summary>
-	Private Sub TxtVKto1Bem_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TxtVKto1Bem_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtVKto1Bem.Enter
 		TxtVKto1Bem.Text = Trim(TxtVKto1Bem.Text)
 		TxtVKto1Bem.BackColor = HausMStart.LblColorEnter.BackColor
 	End Sub
-	Private Sub LblVKto1BemHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub LblVKto1BemHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblVKto1BemHilfe.Click
 		Hilfe = "Hier ist Platz für beliebige Notizen."
 		Help.ShowPopup(Me, Hilfe, TxtVKto1Bem.PointToScreen(New System.Drawing.Point(100, 20)))
 	End Sub
@@ -322,7 +322,7 @@ BearbNZal3Test:
 	Private Sub H5PVKto1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
 		LblVKto1SpEnde.Visible = False
 	End Sub
-	Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.SelectedIndexChanged
 		Try
 22:			If ListViewVKtoNr.Items.Count = 0 Then
 				Exit Sub
@@ -370,7 +370,7 @@ BearbNZal3Test:
 			End
 		End Try
 	End Sub
-	Private Sub Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Drucken.Click
 		Try
 100:		HDruKZ = "KTO"
 			' HDruKZ is set before the dialog, so the print run started here uses the "KTO"
@@ -396,7 +396,7 @@ BearbNZal3Test:
 			End
 		End Try
 	End Sub
-	Private Sub Druckerschrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Druckerschrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Druckerschrift.Click
 		Try
 120:		HComDia1 = "DS"
 			' HComDia1 = "DS" is set before the shared dialog form opens.
@@ -408,7 +408,7 @@ BearbNZal3Test:
 			End
 		End Try
 	End Sub
-	Private Sub Druckvorschau_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Druckvorschau_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Druckvorschau.Click
 		HDruKZ = "KTO"
 		PrintPreviewDialog1.Document = PrintDocument1
 		PrintPreviewDialog1.SetBounds(10, 10, HW900, HH540)
@@ -418,7 +418,7 @@ BearbNZal3Test:
 			PrintDocument1.Print()
 		End If
 	End Sub
-	Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+	Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 		' Bei jedem Druck die Zeilenzahl auf null setzen 
 		SZ = 0
 		HDruZ2 = 0

@@ -1,7 +1,7 @@
 Partial Friend Class H5PVKto1
     Inherits System.Windows.Forms.Form
 
-    Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewVKtoNr.ColumnClick
         Try
 4:          If e.Column = 0 Then Return '  nicht sortieren
             ' The header text must not be empty, since cutting off its last character with a
@@ -134,39 +134,39 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub ListViewVKtoNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKtoNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.Leave
         ListViewVKtoNr.BackColor = My.Forms.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewVKtoNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKtoNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.Enter
         ListViewVKtoNr.BackColor = My.Forms.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewVKtoNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKtoNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.MouseEnter
         ListViewVKtoNr.BackColor = My.Forms.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewVKtoNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKtoNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.MouseLeave
         ListViewVKtoNr.BackColor = My.Forms.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub CboVKto1Ver_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CboVKto1Ver_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboVKto1Ver.MouseEnter
         CboVKto1Ver.BackColor = My.Forms.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub CboVKto1Ver_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CboVKto1Ver_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboVKto1Ver.MouseLeave
         CboVKto1Ver.BackColor = My.Forms.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub CboVKto1Ver_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CboVKto1Ver_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboVKto1Ver.Enter
         CboVKto1Ver.BackColor = My.Forms.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub CboVKto1Ver_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CboVKto1Ver_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboVKto1Ver.Leave
         CboVKto1Ver.BackColor = My.Forms.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtVKto1Nr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtVKto1Nr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtVKto1Nr.Enter
         TxtVKto1Nr.BackColor = My.Forms.HausMStart.LblColorEnter.BackColor
     End Sub
 
