@@ -256,6 +256,81 @@ Partial Friend Class H5PManA
     End Sub
 
 
+    '-------------------------------------------------------------------------------
+    'Drucken
+    '-------------------------------------------------------------------------------
+    Private Sub SeiteEinrichten_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
+        ' Versand-Randleisten eingeben, Angaben in der Systemdatei 6 speichern
+70:     On Error GoTo Fehler
+        SubSys6Open()
+        SubSys6GetH()
+        PageSetupDialog1.Document = PrintDocument1
+        PageSetupDialog1.AllowOrientation = False
+        PageSetupDialog1.AllowMargins = True
+        PageSetupDialog1.AllowPaper = True
+        PageSetupDialog1.AllowPrinter = False
+        PageSetupDialog1.EnableMetric = True        ' in cm
+
+        ' Dateninhalt in Inch umrechnen (1 Inch / 25.4 mm * 100)
+        PageSetupDialog1.Document.DefaultPageSettings.Margins.Left = HSysDruRandLinks * 3.937007874015748
+        PageSetupDialog1.Document.DefaultPageSettings.Margins.Right = HSysDruRandRechts * 3.937007874015748
+        PageSetupDialog1.Document.DefaultPageSettings.Margins.Bottom = HSysDruRandUnten * 3.937007874015748
+        PageSetupDialog1.Document.DefaultPageSettings.Margins.Top = HSysDruRandOben * 3.937007874015748
+
+80:     If PageSetupDialog1.ShowDialog = DialogResult.OK Then
+            ' in mm umrechnen
+            PageSetupDialog1.PageSettings.Margins.Left = PageSetupDialog1.PageSettings.Margins.Left * 0.254
+            HSysDruRandLinks = PageSetupDialog1.PageSettings.Margins.Left
+            PageSetupDialog1.PageSettings.Margins.Right = PageSetupDialog1.PageSettings.Margins.Right * 0.254
+            HSysDruRandRechts = PageSetupDialog1.PageSettings.Margins.Right
+            PageSetupDialog1.PageSettings.Margins.Bottom = PageSetupDialog1.PageSettings.Margins.Bottom * 0.254
+            HSysDruRandUnten = PageSetupDialog1.PageSettings.Margins.Bottom
+            PageSetupDialog1.PageSettings.Margins.Top = PageSetupDialog1.PageSettings.Margins.Top * 0.254
+            HSysDruRandOben = PageSetupDialog1.PageSettings.Margins.Top
+            SubSys6PutH()
+        End If
+
+        FileClose(DNr6Sys)
+        Exit Sub
+
+Fehler:
+        HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SeiteEinrichten !" & vbNewLine & "Fehlerzeile = " & Err.Erl
+        SubFehlerMeldung()
+        FileClose()
+        End
+    End Sub
+
+    Private Sub Druckerschrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Druckerschrift.Click
+        HComDia1 = "DS"
+        H5PComDia1.Show()
+    End Sub
+
+    Private Sub Druckvorschau_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Druckvorschau.Click
+20:     On Error GoTo Fehler
+        PrintPreviewDialog1.Document = PrintDocument1
+        PrintPreviewDialog1.SetBounds(10, 10, HW900, HH540)
+        If PrintPreviewDialog1.ShowDialog() = DialogResult.OK Then
+            HDruZ2 = 0
+            PrintDocument1.Print()
+        End If
+        Exit Sub
+
+Fehler:
+        HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".Druckvorschau !" & vbNewLine & "Fehlerzeile = " & Err.Erl
+        SubFehlerMeldung()
+        FileClose()
+        End
+    End Sub
+
+    ''' <summary>
+    ''' Every print job (preview or print) starts at page 1 and the first row.
+    ''' </summary>
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        SZ = 0                  ' Seitenzähler
+        HDruZ2 = 0              ' Index Ausgabebereich ListView
+    End Sub
+
+
     Private Sub LblManABisHilfe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LblManABisHilfe.Click
         H5PKonst.Hilfe = "Der bis-Monat kann von Ihnen verändert werden."
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Sie können jeden beliebigen Zeitraum abrechnen."
