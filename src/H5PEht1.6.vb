@@ -5,6 +5,55 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class H5PEht1
     Inherits System.Windows.Forms.Form
 
+    '=== Stammdaten: the other programs close this form first, as the other menus of this form do
+    Public Sub MnuStObj_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MnuStObj.Click
+        FileClose()
+        Close()
+        H5PObj1.Show()
+    End Sub
+
+    ''' <summary>
+    ''' This menu item points to the screen that is already open, so it only shows a notice.
+    ''' </summary>
+    Private Sub MnuStEht_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuStEht.Click
+        MsgBox("Falscher Aufruf !" & vbNewLine & "Sie befinden sich bereits im Programm " & HProgBez, MsgBoxStyle.Information, HProgBez)
+    End Sub
+
+    Public Sub MnuStVKto_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MnuStVKto.Click
+        FileClose()
+        Close()
+        H5PVKto1.Show()
+    End Sub
+
+    Public Sub MnuStAnw_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MnuStAnw.Click
+        FileClose()
+        Close()
+        H5PAnw.Show()
+    End Sub
+
+    Public Sub MnuStAnz_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MnuStAnz.Click
+        If ListViewObjNr.Items.Count = 0 Then
+            MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, HProgBez)
+            Exit Sub
+        End If
+        FileClose()
+        Close()
+        H5PAnzSt.Show()
+    End Sub
+
+    Public Sub MnuStTermigO_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MnuStTermigO.Click
+        FileClose()
+        Close()
+        H5PTermigO.Show()
+    End Sub
+
+    Public Sub MnuStWordgO_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MnuStWordgO.Click
+        FileClose()
+        Close()
+        H5PWordgO.Show()
+    End Sub
+
+
     '=== Exit-Button2 =========================
     Private Sub MnuBuch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuch.Click
         On Error GoTo ErrorHandler
