@@ -459,17 +459,16 @@ Err_Renamed:
         Call SubListViewEchtObjNrFuellen()
         Call SubListViewSichObjNrFuellen()
 
-        Dim HTagesDatumJJJJMMTT As String
-        HTagesDatumJJJJMMTT = Nothing
 400:
-        ' HTagesDatumTTMMJJJJ is assumed to be "TT.MM.JJJJ". Column 6 gets it unchanged. Column 10
-        ' gets "JJJJMMTT": Right 4 is the year, Mid(4, 2) the month, Left 2 the day. In that form
-        ' dates compare correctly as text.
+        ' Column 6 gets today's date. The sort keys of the backup date are column 9 (days since
+        ' HDate1900) and column 12 (days to HDate2100), as the main window builds them.
         For H5PKonst.Z1 = 0 To HausMStart.ListViewObjNr.Items.Count - 1
             HausMStart.LVItemObjNr = HausMStart.ListViewObjNr.Items.Item(H5PKonst.Z1)
             HausMStart.LVItemObjNr.SubItems.Item(6).Text = H5PKonst.HTagesDatumTTMMJJJJ
-            HTagesDatumJJJJMMTT = VB.Right(H5PKonst.HTagesDatumTTMMJJJJ, 4) & Mid(H5PKonst.HTagesDatumTTMMJJJJ, 4, 2) & VB.Left(H5PKonst.HTagesDatumTTMMJJJJ, 2)
-            HausMStart.LVItemObjNr.SubItems.Item(10).Text = HTagesDatumJJJJMMTT
+            H5PKonst.HNumI = DateDiff(DateInterval.Day, H5PKonst.HDate1900, CDate(H5PKonst.HTagesDatumTTMMJJJJ))
+            HausMStart.LVItemObjNr.SubItems.Item(9).Text = H5PALLG2.FunNumDru60(H5PKonst.HNumI)
+            H5PKonst.HNumI = DateDiff(DateInterval.Day, CDate(H5PKonst.HTagesDatumTTMMJJJJ), H5PKonst.HDate2100)
+            HausMStart.LVItemObjNr.SubItems.Item(12).Text = H5PALLG2.FunNumDru60(H5PKonst.HNumI)
         Next 
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -493,6 +492,8 @@ Err_Renamed:
     Private Sub ListViewSichLw_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewSichLw.SelectedIndexChanged
         Dim MarkFestplatte As Boolean
         Dim Zst As String
+        Dim HSich1DatenOrdner As String
+        Dim HSich1OberOrdner As String
         On Error GoTo Err_Renamed
         'Marken löschen
 400:
@@ -521,32 +522,38 @@ Err_Renamed:
         For Each LVItemSichLw In ListViewSichLw.SelectedItems
             HSich1Lw = LVItemSichLw.SubItems(1).Text
             HDriveInfo = New System.IO.DriveInfo(HSich1Lw)
+            ' The drive name ends with the separator on Windows ("E:\"), a mount point under Mono
+            ' may lack it ("/media/anna/STICK"), so it is added for joining.
+            If VB.Right(HSich1Lw, 1) <> System.IO.Path.DirectorySeparatorChar Then HSich1Lw = HSich1Lw & System.IO.Path.DirectorySeparatorChar
+            ' The data folder without its own root: "C:\ProgramData\HausMDaten\" gives
+            ' "ProgramData\HausMDaten\", "/usr/share/HausMDaten/" gives "usr/share/HausMDaten/". Its
+            ' first folder ("ProgramData" on Windows) must exist in the drive root.
+            HSich1DatenOrdner = Mid(H5PKonst.HausMDatenLw, Len(System.IO.Path.GetPathRoot(H5PKonst.HausMDatenLw)) + 1)
+            HSich1OberOrdner = Split(Replace(HSich1DatenOrdner, "/", "\"), "\")(0)
             For Each HDirectoryInfo In HDriveInfo.RootDirectory.GetDirectories
                 ' The comparison is case-sensitive, so a root folder named with a different case
                 ' counts as missing.
-                If HDirectoryInfo.Name = "ProgramData" Then
+                If HDirectoryInfo.Name = HSich1OberOrdner Then
                     MarkFestplatte = True
                 End If
             Next HDirectoryInfo
             If Not MarkFestplatte Then
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & "ProgramData")
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & HSich1OberOrdner)
             End If
-            ' Mid from position 4 drops the first three characters of HausMDatenLw, assumed to be
-            ' a drive root like "C:\". The data path is then repeated on the backup drive:
-            ' "C:\A\B\" with drive "E:\" gives "E:\A\B\". HausMDatenLw must end with "\" for
-            ' "HausMSicherung\" to be appended.
-            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3))
+            ' The data path is repeated on the backup drive: "C:\A\B\" with drive "E:\" gives
+            ' "E:\A\B\". HausMDatenLw must end with "\" for "HausMSicherung\" to be appended.
+            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & HSich1DatenOrdner)
             If Not HDirectoryInfo.Exists Then
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3))
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & HSich1DatenOrdner)
             End If
 
             'H4...\..\..\HausMDaten\     --- Eingabe-Ordner der aktuellen HausM-Daten
             'H4...\..\..\HausMSicherung\ --- Sicherungs-Ordner    der vorherigen HausM-Daten
             'H4...\..\..\HausMSicherung\Jahr\AbzuLös\ --- gesicherter Ordner vorheriger HausM-Daten in HausMSich  + Zeit + \
 
-            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3) & "HausMSicherung\")
+            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & HSich1DatenOrdner & "HausMSicherung\")
             If Not HDirectoryInfo.Exists Then
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3) & "HausMSicherung\")
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & HSich1DatenOrdner & "HausMSicherung\")
             End If
             Zst = Nothing
             ' Option Strict Off turns Now into a string in the current culture. The Mid positions
@@ -563,13 +570,13 @@ Err_Renamed:
             ' the later Start overwrites its files.
             H5PKonst.HSicherungsOrdnerNameTeil2 = H5PKonst.HText2 & "\"
 
-            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3) & "HausMSicherung\" & H5PKonst.HSicherungsOrdnerNameTeil2)
+            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & HSich1DatenOrdner & "HausMSicherung\" & H5PKonst.HSicherungsOrdnerNameTeil2)
             If Not HDirectoryInfo.Exists Then
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3) & "HausMSicherung\" & H5PKonst.HSicherungsOrdnerNameTeil2)
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & HSich1DatenOrdner & "HausMSicherung\" & H5PKonst.HSicherungsOrdnerNameTeil2)
             End If
             ' This label is the target folder for Start, SubSich1Obj1 and
             ' SubListViewSichObjNrFuellen. It always ends with "\".
-            LblSich1SichObj2.Text = HSich1Lw & Mid(H5PKonst.HausMDatenLw, 4, H5PKonst.HausMDatenLw.Length - 3) & "HausMSicherung\" & H5PKonst.HSicherungsOrdnerNameTeil2
+            LblSich1SichObj2.Text = HSich1Lw & HSich1DatenOrdner & "HausMSicherung\" & H5PKonst.HSicherungsOrdnerNameTeil2
         Next LVItemSichLw
 
         Exit Sub

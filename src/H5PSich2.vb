@@ -566,9 +566,9 @@ Friend Class H5PSich2
                     ' no counterpart in the backup stay as they are.
                     For Each HFileInfo In HDirectoryInfo.GetFiles()
                         ' The target is the text of LblSich2EchtLw2, which is set at load from
-                        ' HausMDatenLw. Anything written into that label becomes part of the
-                        ' destination path.
-                        System.IO.File.Copy(HFileInfo.FullName, LblSich2EchtLw2.Text & HFileInfo.Name, True)
+                        ' HausMDatenLw, without its leading blank. Anything else written into that
+                        ' label becomes part of the destination path.
+                        System.IO.File.Copy(HFileInfo.FullName, VB.Trim(LblSich2EchtLw2.Text) & HFileInfo.Name, True)
                     Next
                     ' The right-hand list is read again from the live folder so it shows the
                     ' restored data.
@@ -705,6 +705,8 @@ Friend Class H5PSich2
         Dim HSich2LwText As Boolean
         Dim HSich2DirName As String
         Dim HSichOrName As String
+        Dim HSich2DatenOrdner As String
+        Dim HSich2OberOrdner As String
         '
         Try
 400:
@@ -743,12 +745,19 @@ Friend Class H5PSich2
             Next LVItemSichLw
             '
             HDriveInfo = New System.IO.DriveInfo(HSich2Lw)
+            ' The drive name ends with the separator on Windows ("E:\"), a mount point under Mono
+            ' may lack it ("/media/anna/STICK"), so it is added for joining.
+            If VB.Right(HSich2Lw, 1) <> System.IO.Path.DirectorySeparatorChar Then HSich2Lw = HSich2Lw & System.IO.Path.DirectorySeparatorChar
+            ' The data folder without its own root: "C:\ProgramData\HausMDaten\" gives
+            ' "ProgramData\HausMDaten\", "/usr/share/HausMDaten/" gives "usr/share/HausMDaten/".
+            HSich2DatenOrdner = Mid(HausMDatenLw, Len(System.IO.Path.GetPathRoot(HausMDatenLw)) + 1)
+            HSich2OberOrdner = Split(Replace(HSich2DatenOrdner, "/", "\"), "\")(0)
             '
 470:
             For Each HDirectoryInfo In HDriveInfo.RootDirectory.GetDirectories
-                ' The drive root must contain a folder named "ProgramData". Without it the drive
-                ' is reported as holding no backup.
-                If HDirectoryInfo.Name = "ProgramData" Then
+                ' The drive root must contain the first folder of the data folder ("ProgramData" on
+                ' Windows). Without it the drive is reported as holding no backup.
+                If HDirectoryInfo.Name = HSich2OberOrdner Then
                     HSich2LwText = True
                     Exit For
                 End If
@@ -767,11 +776,9 @@ Friend Class H5PSich2
             '
 480:
             HSich2DirName = Nothing
-            ' Mid from position 4 drops the first three characters of HausMDatenLw, and the
-            ' selected drive name takes their place. With HausMDatenLw "C:\A\B\" and drive "E:\"
-            ' this gives "E:\A\B\". It relies on HausMDatenLw starting with a three-character root
-            ' such as "C:\" and on DriveInfo.Name ending in a backslash.
-            HSich2DirName = HSich2Lw & Mid(HausMDatenLw, 4, HausMDatenLw.Length - 3)
+            ' The selected drive takes the place of the data folder's root. With HausMDatenLw
+            ' "C:\A\B\" and drive "E:\" this gives "E:\A\B\".
+            HSich2DirName = HSich2Lw & HSich2DatenOrdner
             HDirectoryInfo = New System.IO.DirectoryInfo(HSich2DirName)
             If Not HDirectoryInfo.Exists Then
                 LblListViewSichDirLeer.Visible = True

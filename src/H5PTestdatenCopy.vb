@@ -5,8 +5,10 @@ Friend Class H5PTestdatenCopy
 
     ''' <summary>
     ''' File names are appended directly to this path, so the trailing backslash is required.
+    ''' Load sets it to the folder HausMDatenTest beside HausMDatenLw, on Windows
+    ''' "C:\ProgramData\HausMDatenTest\".
     ''' </summary>
-    Dim HausMDatenTestLw As String = "C:\ProgramData\HausMDatenTest\" 'Laufwerk und Ordner der Daten
+    Dim HausMDatenTestLw As String 'Laufwerk und Ordner der Daten
 
     Dim HFileInfo As FileInfo   'Daten Datei
     Dim HDirectoryInfo As DirectoryInfo
@@ -193,6 +195,11 @@ Friend Class H5PTestdatenCopy
 
             SubBsFelderAkt()
 
+            'Ordner der Testdaten neben dem Datenordner: C:\ProgramData\HausMDaten\ -> C:\ProgramData\HausMDatenTest\
+            Dim HText As String = Strings.Left(HausMDatenLw, Len(HausMDatenLw) - 1)
+            Dim HPos As Integer = Math.Max(InStrRev(HText, "\"), InStrRev(HText, "/"))
+            HausMDatenTestLw = Strings.Left(HText, HPos) & "HausMDatenTest" & Strings.Right(HausMDatenLw, 1)
+
             '----------------------------------
             HProgBez = "HausM.3.0 " & HausMStart.MnuStTestDatenCopy.Text
             SubMeTextProgBezAnw()
@@ -348,49 +355,47 @@ Friend Class H5PTestdatenCopy
                 H6ObjNr = CShort(Z1)
                 HDatei1 = Z1
                 HDatei36 = FunDatei6Name(HDatei1)
-                ' The existence check looks in the test folder. Right after the copy, every house
-                ' found there also has a file of the same name in the live folder.
-                HausMStart.HFileInfoDaten = New FileInfo(HausMDatenTestLw & HDatei36 & "OBT")
+                ' The existence check looks in the live folder, which after the copy holds every
+                ' house of the test folder and the live houses that were there before.
+                HausMStart.HFileInfoDaten = New FileInfo(HausMDatenLw & HDatei36 & "OBT")
                 If HausMStart.HFileInfoDaten.Exists = False Then
                 Else
                     SubObjOpen()
                     SubObjGetH()
 220:                FileClose(DNr6Obj)
 225:                HFunAnz1 = Z1
-                    HausMStart.LVItemObjNr = HausMStart.ListViewObjNr.Items.Add(FunAnz3N(HFunAnz1))
-                    HausMStart.LVItemObjNr.SubItems.Add(Z1.ToString)
+                    ' The 14 columns of HausMStart.SubListViewObjNrFuellen: marker, number, street,
+                    ' reversed number, HObjlZahl, sort form of the street, HObjlSich, HObjlNKAbr,
+                    ' then days from HDate1900 and days to HDate2100 for these three dates. The
+                    ' position of every sub-item is its column, so the order of these adds must not
+                    ' change.
+                    HausMStart.LVItemObjNr = HausMStart.ListViewObjNr.Items.Add(vbNullString)
+                    HausMStart.LVItemObjNr.SubItems.Add(FunAnz3N(HFunAnz1))
 230:                HausMStart.LVItemObjNr.SubItems.Add(Trim(HObjStr))
-                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft
+                    HFunAnz1 = 1000 - Z1
+                    HausMStart.LVItemObjNr.SubItems.Add(FunAnz3N(HFunAnz1))
                     HausMStart.LVItemObjNr.SubItems.Add(HObjlZahl)
-                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft Zahlung 
+                    HSortAlphaFeldAbVorgabe = Trim(HObjStr)
+                    SubSortAlphaFeldAb()
+                    HausMStart.LVItemObjNr.SubItems.Add(HSortAlphaFeldAbAusgabe)
                     HausMStart.LVItemObjNr.SubItems.Add(HObjlSich)
                     HausMStart.LVItemObjNr.SubItems.Add(HObjlNKAbr)
-                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft Nkabr
-                    ' Each branch adds exactly one sub-item. The position of every sub-item is its
-                    ' column in the main window list, so the order of these adds must not change.
-                    If IsDate(HObjlZahl) = True Then
-                        ' Turns a dd.mm.yyyy date into a yyyymmdd key so the column sorts as text
-                        ' in date order, e.g. "15.03.2021" gives "2021" & "03" & "15" =
-                        ' "20210315". The slicing only works for exactly this ten-character
-                        ' layout.
-                        HText1 = Strings.Right(HObjlZahl, 4) & Mid(HObjlZahl, 4, 2) & Strings.Left(HObjlZahl, 2)
-                        HausMStart.LVItemObjNr.SubItems.Add(HText1)
-                    Else
-                        HausMStart.LVItemObjNr.SubItems.Add("20983112")
-                    End If
-                    HausMStart.LVItemObjNr.SubItems.Add(vbNullString) 'datum geprüft Sicherung
-                    If IsDate(HObjlSich) = True Then
-                        HText1 = Strings.Right(HObjlSich, 4) & Mid(HObjlSich, 4, 2) & Strings.Left(HObjlSich, 2)
-                        HausMStart.LVItemObjNr.SubItems.Add(HText1)
-                    Else
-                        HausMStart.LVItemObjNr.SubItems.Add("20981231")
-                    End If
-                    If IsDate(HObjlNKAbr) = True Then
-                        HText1 = Strings.Right(HObjlNKAbr, 4) & Mid(HObjlNKAbr, 4, 2) & Strings.Left(HObjlNKAbr, 2)
-                        HausMStart.LVItemObjNr.SubItems.Add(HText1)
-                    Else
-                        HausMStart.LVItemObjNr.SubItems.Add("20981231")
-                    End If
+                    For Each HDatum As String In {HObjlZahl, HObjlSich, HObjlNKAbr}
+                        If IsDate(HDatum) = True Then
+                            HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HDatum))
+                            HausMStart.LVItemObjNr.SubItems.Add(FunNumDru60(HNumI))
+                        Else
+                            HausMStart.LVItemObjNr.SubItems.Add(HZwSortEndeString)
+                        End If
+                    Next
+                    For Each HDatum As String In {HObjlZahl, HObjlSich, HObjlNKAbr}
+                        If IsDate(HDatum) = True Then
+                            HNumI = DateDiff(DateInterval.Day, CDate(HDatum), HDate2100)
+                            HausMStart.LVItemObjNr.SubItems.Add(FunNumDru60(HNumI))
+                        Else
+                            HausMStart.LVItemObjNr.SubItems.Add(HZwSortEndeString)
+                        End If
+                    Next
                 End If
                 Z1 = Z1 + 1
             Loop Until Z1 > 999
