@@ -716,6 +716,13 @@ Friend Class H5PSich2
             '
             '   Häuser leeren
             ListViewSichDir.Items.Clear()
+            ' The folder list gets its columns before the checks below, so that the start button's
+            ' message can name its column even when the drive holds no backup.
+            ListViewSichDir.Columns.Clear()
+            ListViewSichDir.Columns.Add(Nothing, H5PKonst.HW18)
+            ' The width is measured on ListViewSichLw, whose width ListViewSichDir shares,
+            ' minus the marker column and one more HW18.
+            ListViewSichDir.Columns.Add("Sicherungsordner für die Rücksicherung markieren !", ListViewSichLw.Width - H5PKonst.HW18 - H5PKonst.HW18, HorizontalAlignment.Left)
             ' A different drive makes the folder and house lists stale, so both are emptied before
             ' the scan.
             ListViewSichObjNr.Items.Clear()
@@ -811,11 +818,6 @@ Friend Class H5PSich2
             '
 530:
             With ListViewSichDir
-                .Columns.Clear()
-                .Columns.Add(Nothing, H5PKonst.HW18)
-                ' The width is measured on ListViewSichLw, whose width ListViewSichDir shares,
-                ' minus the marker column and one more HW18.
-                .Columns.Add("Sicherungsordner für die Rücksicherung markieren !", ListViewSichLw.Width - H5PKonst.HW18 - H5PKonst.HW18, HorizontalAlignment.Left)
                 .Items.Clear()
                 '
 590:
