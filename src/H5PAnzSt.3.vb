@@ -97,7 +97,7 @@ Partial Class H5PAnzSt
                     ' These inverted numbers give the descending key. With HEhtNr1 5 and 12 the
                     ' keys are 995 and 988, so the higher unit number sorts first.
                     HFunAnz1 = 1000 - HEhtNr1
-                    HFunAnz2 = 100 - HEhtNr2
+                    HFunAnz2 = 99 - HEhtNr2
                     HZwStaEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
 170:                LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
                     LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAuf)
@@ -242,5 +242,238 @@ Partial Class H5PAnzSt
 
     End Sub
 #End Region
+
+#Region "SubListeAlleObj"
+
+    ''' <summary>
+    ''' Kurzliste aller Häuser: one row per house of the house list. Column 0 is hidden, columns 1
+    ''' to 4 show Nr., Straße, PLZ Ort and Eigentümer and sort on themselves (keys 1 to 4), the
+    ''' hidden columns 5 to 8 hold the descending keys, as ListViewAnzeige_ColumnClick expects.
+    ''' </summary>
+    Private Sub SubListeAlleObj()
+        '•••••••••••••••••••••••••••••••••••••••••••••
+        'Kurzliste aller Häuser
+        Dim HZwObjNr As Short
+        Try
+10:         If ListViewObjNr.Items.Count = 0 Then Exit Sub
+            ' The loop reads every house into H6ObjNr; the marked house is set back at the end,
+            ' because "Stammdaten Haus anzeigen" and the print heading read H6ObjNr.
+            HZwObjNr = H6ObjNr
+
+            HTextUeb1 = RadioAnzStAlleObj.Text
+            LblAnzStUeb2.Text = HTextUeb1             'HTextUeb1 in Ausdrucklabel01 3 schreiben
+            HDruBlattAnfObj = True
+20:         ListViewAnzeige.Columns.Clear()
+            ListViewAnzeige.Columns.Add(Nothing, 0)  'Erste Spalte ausgeblendet
+            ListViewAnzeige.Columns.Add("Nr.", HW57, HorizontalAlignment.Right)
+            ListViewAnzeige.Columns.Add("Straße", HW315, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add("PLZ Ort", HW315, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add("Eigentümer", HW315, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add(Nothing, 0) 'Nr. Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) 'Straße Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) 'PLZ Ort Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) 'Eigentümer Ab
+            ListViewAnzeige.Items.Clear()
+            ListViewAnzeige.ListViewItemSorter = Nothing
+
+            Cursor = Cursors.WaitCursor 'Anzeige Hour-Glass
+40:         For Each LVItemObjNr In ListViewObjNr.Items
+                H6ObjNr = LVItemObjNr.SubItems(1).Text
+                If H6ObjNr < 1 Or H6ObjNr > 999 Then
+                    MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
+                    Exit Sub
+                End If
+45:             SubObjOpen()
+                SubObjGetH()
+                FileClose(DNr6Obj)
+
+170:            HFunAnz1 = H6ObjNr
+                LVItemAnzeige = ListViewAnzeige.Items.Add(FunAnz3N(HFunAnz1))
+                LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1))
+                LVItemAnzeige.SubItems.Add(Trim(HObjStr))
+                LVItemAnzeige.SubItems.Add(Trim(HObjPLZ) & Space(1) & Trim(HObjOrt))
+                LVItemAnzeige.SubItems.Add(Trim(HObjEigen1))
+
+                ' Absteigend sortieren: Haus-Nr. umgedreht, Texte über SubSortAlphaFeldAb
+                HFunAnz1 = 1000 - H6ObjNr
+                LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1))
+                HSortAlphaFeldAbVorgabe = Trim(HObjStr)
+                SubSortAlphaFeldAb()
+                LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
+                HSortAlphaFeldAbVorgabe = Trim(HObjPLZ) & Space(1) & Trim(HObjOrt)
+                SubSortAlphaFeldAb()
+                LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
+                HSortAlphaFeldAbVorgabe = Trim(HObjEigen1)
+                SubSortAlphaFeldAb()
+                LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
+            Next
+200:        H6ObjNr = HZwObjNr
+            HSortSpalte = 1
+            ' Assigning the sorter sorts the list once, column 1 is marked as sorted ascending.
+            ListViewAnzeige.ListViewItemSorter = New CompareByColumnA
+            ListViewAnzeige.Columns(1).Text = ListViewAnzeige.Columns(1).Text & "▲"
+
+            Cursor = Cursors.Default 'Anzeige Normalscreen
+
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Name & " SubListeAlleObj !" & vbCrLf & "FehlerZeile = " & Err().Erl & " Haus Nr. = " & H6ObjNr
+            SubFehlerMeldung()
+            FileClose()
+            End
+        End Try
+
+    End Sub
+#End Region
+
+#Region "SubListeLeerstand"
+
+    ''' <summary>
+    ''' Leerstände aller Wohnungen: the vacancy records (EHT61 with HEhtLeerJN) of every house in
+    ''' the house list. Visible columns: 1 Haus, 2 Woh., 3 Lage, 4 Leerstand ab, 5 Leerstand bis.
+    ''' The sort keys sit where ListViewAnzeige_ColumnClick looks for them: column 1 8/9, column 2
+    ''' 0/11, column 3 13/14, column 4 6/10 and column 5 7/12 (ascending/descending).
+    ''' </summary>
+    Private Sub SubListeLeerstand()
+        '•••••••••••••••••••••••••••••••••••••••••••••
+        'Leerstände aller Wohnungen
+        Dim HZwObjNr As Short
+        Dim HZwObjNrSortAuf As String
+        Dim HZwObjNrSortAb As String
+        Dim HZwLeerAbSortAuf As String
+        Dim HZwLeerAbSortAb As String
+        Dim HZwLeerBisSortAuf As String
+        Dim HZwLeerBisSortAb As String
+        Try
+10:         If ListViewObjNr.Items.Count = 0 Then Exit Sub
+            ' As in SubListeAlleObj, the marked house is set back into H6ObjNr at the end.
+            HZwObjNr = H6ObjNr
+
+            HTextUeb1 = RadioAnzStLeerstand.Text
+            LblAnzStUeb2.Text = HTextUeb1             'HTextUeb1 in Ausdrucklabel01 3 schreiben
+            HDruBlattAnfObj = True
+20:         ListViewAnzeige.Columns.Clear()
+            ListViewAnzeige.Columns.Add(Nothing, 0)  ' 0 Woh. Auf, ausgeblendet
+            ListViewAnzeige.Columns.Add("Haus", HW315, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add("Woh.", HW75, HorizontalAlignment.Right)
+            ListViewAnzeige.Columns.Add("Lage", HW126, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add("Leerstand ab", HW126, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add("Leerstand bis", HW126, HorizontalAlignment.Left)
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 6 Leerstand ab Auf
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 7 Leerstand bis Auf
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 8 Haus Auf
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 9 Haus Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 10 Leerstand ab Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 11 Woh. Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 12 Leerstand bis Ab
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 13 Lage Auf
+            ListViewAnzeige.Columns.Add(Nothing, 0) ' 14 Lage Ab
+            ListViewAnzeige.Items.Clear()
+            ListViewAnzeige.ListViewItemSorter = Nothing
+
+            Cursor = Cursors.WaitCursor 'Anzeige Hour-Glass
+40:         For Each LVItemObjNr In ListViewObjNr.Items
+                H6ObjNr = LVItemObjNr.SubItems(1).Text
+                If H6ObjNr < 1 Or H6ObjNr > 999 Then
+                    MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
+                    Exit Sub
+                End If
+45:             SubObjOpen()
+                SubObjGetH()
+                FileClose(DNr6Obj)
+                HFunAnz1 = H6ObjNr
+                HZwObjNrSortAuf = FunAnz3N(HFunAnz1)
+                HFunAnz1 = 1000 - H6ObjNr
+                HZwObjNrSortAb = FunAnz3N(HFunAnz1)
+
+100:            SubEhtOpen()
+                HEhtSatzAnz = Int(FileLen(HausMDatenLw & HDatei36 & "EHT") / 10000)
+                FileClose(DNr6Eht)
+
+125:            For IndEhtAnf = 1 To HEhtSatzAnz
+                    HEhtSatzNr = IndEhtAnf
+                    SubEhtOpen()
+                    SubEhtGetH()
+                    FileClose(DNr6Eht)
+                    ' Only vacancy records of the house's kind (EM) are listed.
+                    If HEhtSKZ <> "EHT61" Then Continue For
+                    If HObjEM <> HEhtEM Then Continue For
+                    If HEhtLeerJN = False Then Continue For
+
+                    HFunAnz1 = HEhtNr1
+                    HFunAnz2 = HEhtNr2
+                    HZwStaEhtNr12SortAuf = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
+                    HFunAnz1 = 1000 - HEhtNr1
+                    HFunAnz2 = 99 - HEhtNr2
+                    HZwStaEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
+
+                    ' Leerstand ab / bis als Tageszahl ab 01.01.1900 (auf) und bis 31.12.2100 (ab)
+                    If IsDate(HEhtVBeg) Then
+                        HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HEhtVBeg))
+                        HZwLeerAbSortAuf = FunNumDru60(HNumI)
+                        HNumI = DateDiff(DateInterval.Day, CDate(HEhtVBeg), HDate2100)
+                        HZwLeerAbSortAb = FunNumDru60(HNumI)
+                    Else
+                        HZwLeerAbSortAuf = HZwSortEndeString
+                        HZwLeerAbSortAb = HZwSortEndeString
+                    End If
+                    If IsDate(HEhtVEnd) Then
+                        HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HEhtVEnd))
+                        HZwLeerBisSortAuf = FunNumDru60(HNumI)
+                        HNumI = DateDiff(DateInterval.Day, CDate(HEhtVEnd), HDate2100)
+                        HZwLeerBisSortAb = FunNumDru60(HNumI)
+                    Else
+                        HZwLeerBisSortAuf = HZwSortEndeString
+                        HZwLeerBisSortAb = HZwSortEndeString
+                    End If
+
+170:                LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)   ' 0
+                    LVItemAnzeige.SubItems.Add(HZwObjNrSortAuf & Space(1) & Trim(HObjStr))  ' 1
+                    LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAuf)          ' 2
+                    LVItemAnzeige.SubItems.Add(Trim(HEhtLage))                ' 3
+                    LVItemAnzeige.SubItems.Add(Trim(HEhtVBeg))                ' 4
+                    LVItemAnzeige.SubItems.Add(Trim(HEhtVEnd))                ' 5
+                    LVItemAnzeige.SubItems.Add(HZwLeerAbSortAuf)              ' 6
+                    LVItemAnzeige.SubItems.Add(HZwLeerBisSortAuf)             ' 7
+                    ' The house keys carry the unit key, so the units of one house stay in order.
+                    LVItemAnzeige.SubItems.Add(HZwObjNrSortAuf & HZwStaEhtNr12SortAuf)    ' 8
+                    LVItemAnzeige.SubItems.Add(HZwObjNrSortAb & HZwStaEhtNr12SortAuf)     ' 9
+                    LVItemAnzeige.SubItems.Add(HZwLeerAbSortAb)               ' 10
+                    LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)           ' 11
+                    LVItemAnzeige.SubItems.Add(HZwLeerBisSortAb)              ' 12
+                    LVItemAnzeige.SubItems.Add(Trim(HEhtLage))                ' 13
+                    HSortAlphaFeldAbVorgabe = Trim(HEhtLage)
+                    SubSortAlphaFeldAb()
+                    LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)       ' 14
+                Next IndEhtAnf
+            Next LVItemObjNr
+200:        H6ObjNr = HZwObjNr
+            ' Sorted by house (key 8), column 1 carries the arrow.
+            HSortSpalte = 8
+            ListViewAnzeige.ListViewItemSorter = New CompareByColumnA
+            ListViewAnzeige.Columns(1).Text = ListViewAnzeige.Columns(1).Text & "▲"
+
+            Cursor = Cursors.Default 'Anzeige Normalscreen
+
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Name & " SubListeLeerstand !" & vbCrLf & "FehlerZeile = " & Err().Erl & " Haus Nr. = " & H6ObjNr & " EhtNr1/2 = " & HEhtNr1 & "/" & HEhtNr2
+            SubFehlerMeldung()
+            FileClose()
+            End
+        End Try
+
+    End Sub
+#End Region
+
+    Private Sub RadioAnzStAlleObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAnzStAlleObj.Click
+        If RadioAnzStAlleObj.Checked = True Then
+            SubListeAlleObj()
+        End If
+    End Sub
+
+    Private Sub RadioAnzStLeerstand_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioAnzStLeerstand.Click
+        If RadioAnzStLeerstand.Checked = True Then
+            SubListeLeerstand()
+        End If
+    End Sub
 
 End Class

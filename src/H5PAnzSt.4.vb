@@ -200,11 +200,11 @@ Partial Class H5PAnzSt
                     HFunAnz1 = 1000 - HEhtNr1
                     ' This is the descending flat key. The numbers are inverted before formatting,
                     ' so ascending order of the result is descending order of the flat. Flat 5/2
-                    ' becomes 995/98 and flat 7/1 becomes 993/99, so 7 sorts before 5. Results
+                    ' becomes 995/97 and flat 7/1 becomes 993/98, so 7 sorts before 5. Results
                     ' stay non-negative only while HEhtNr1 is at most 1000 and HEhtNr2 at most
-                    ' 100. The parameters set for the previous call are overwritten here, so this
+                    ' 99. The parameters set for the previous call are overwritten here, so this
                     ' call must come after that one.
-                    HFunAnz2 = 100 - HEhtNr2
+                    HFunAnz2 = 99 - HEhtNr2
 
                     ' Funktionsaufruf in 
                     HZwStaEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
@@ -822,7 +822,7 @@ Partial Class H5PAnzSt
 
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & " " &
                "SubListeMieterAktAlle" & " !" & vbNewLine &
-               "FehlerZeile = " & Err.Erl
+               "FehlerZeile = " & ZeilenNr
             SubFehlerMeldung()
 
             ' FileClose without arguments closes every file opened with FileOpen, so none stays

@@ -252,4 +252,296 @@ Partial Friend Class H5PAnzSt
         End Function
     End Class
 
+    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.SelectedIndexChanged
+70:     Try
+150:        If ListViewObjNr.Items.Count = 0 Then
+                Exit Sub
+            End If
+            ' SelectedIndexChanged also fires when the old row is deselected; with no selection
+            ' there is nothing to do.
+            If ListViewObjNr.SelectedItems.Count = 0 Then Exit Sub
+
+            ' Column 0 shows "►" at the marked house only.
+            For Each LVItemObjNr In ListViewObjNr.Items
+                If LVItemObjNr.Selected = False Then
+                    LVItemObjNr.SubItems(0).Text = Nothing
+                Else
+                    LVItemObjNr.SubItems(0).Text = "►"
+                End If
+            Next LVItemObjNr
+220:        For Each LVItemObjNr In ListViewObjNr.SelectedItems
+                If IsNumeric(LVItemObjNr.SubItems(1).Text) = False Then
+                    MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
+                    Exit Sub
+                End If
+                H6ObjNr = LVItemObjNr.SubItems(1).Text
+                If H6ObjNr < 1 Or H6ObjNr > 999 Then
+                    MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
+                    Exit Sub
+                End If
+                MnuAnzStObj.Text = "Stammdaten für das Haus Nr. " & H6ObjNr.ToString & " anzeigen"
+            Next LVItemObjNr
+
+230:        ' The lists of one house are built again for the newly marked house; the lists over
+            ' all houses do not depend on the mark.
+            If RadioAnzStMieterBetr.Checked = True Then
+                SubListeMieterBetr()
+            End If
+            If RadioAnzStMieterAkt.Checked = True Or RadioAnzStMieterAlle.Checked = True Then
+                SubListeMieterAktAlle()
+            End If
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".ListViewObjNr.SelectedIndexChanged !" & vbCrLf & "Fehlerzeile = " & Err.Erl
+            SubFehlerMeldung()
+            FileClose()
+            End
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Column 1 switches between column 1 (ascending) and hidden column 3 (descending house
+    ''' number), column 2 between column 2 and hidden column 5 (descending street), as in the main
+    ''' window's house list.
+    ''' </summary>
+    Private Sub ListViewObjNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewObjNr.ColumnClick
+        Try
+            If e.Column = 0 Then Exit Sub
+            If ListViewObjNr.Items.Count > HListViewObjNrMaxAnz Then
+                ListViewObjNr.Height = HListViewObjNrHoeheVoll
+                ListViewObjNr.BringToFront()
+            End If
+6:          HColTextGes = ListViewObjNr.Columns(e.Column).Text
+7:          HColTextOhneSortPfeil = Strings.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = Strings.Right(HColTextGes, 1)
+10:         Select Case e.Column
+                Case 1
+                    Select Case HColZeichenRechts
+                        Case "▲"
+                            HSortSpalte = 3
+                            ListViewObjNr.ListViewItemSorter = New CompareByColumnA()
+                            HColTextGes = HColTextOhneSortPfeil & "▼"
+                        Case "▼"
+                            HSortSpalte = 1
+                            ListViewObjNr.ListViewItemSorter = New CompareByColumnA()
+                            HColTextGes = HColTextOhneSortPfeil & "▲"
+                        Case Else
+                            HSortSpalte = 1
+                            ListViewObjNr.ListViewItemSorter = New CompareByColumnA()
+                            HColTextGes = HColTextGes & "▲"
+                    End Select
+12:             Case 2
+                    Select Case HColZeichenRechts
+                        Case "▲"
+                            HSortSpalte = 5
+                            ListViewObjNr.ListViewItemSorter = New CompareByColumnA()
+                            HColTextGes = HColTextOhneSortPfeil & "▼"
+                        Case "▼"
+                            HSortSpalte = 2
+                            ListViewObjNr.ListViewItemSorter = New CompareByColumnA()
+                            HColTextGes = HColTextOhneSortPfeil & "▲"
+                        Case Else
+                            HSortSpalte = 2
+                            ListViewObjNr.ListViewItemSorter = New CompareByColumnA()
+                            HColTextGes = HColTextGes & "▲"
+                    End Select
+                Case Else
+                    Exit Sub
+            End Select
+20:         For Z1 = 0 To ListViewObjNr.Columns.Count - 1
+                HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
+                HSortSpalte2 = Strings.Right(HSortSpalte1, 1)
+                If HSortSpalte2 = "▲" Or HSortSpalte2 = "▼" Then
+                    HSortSpalte1 = Strings.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    ListViewObjNr.Columns(Z1).Text = HSortSpalte1
+                End If
+            Next Z1
+110:        ListViewObjNr.Columns(e.Column).Text = HColTextGes
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".ListViewObjNrColumnClick !" & vbCrLf & "Fehlerzeile = " & Err.Erl
+            SubFehlerMeldung()
+            FileClose()
+            End
+        End Try
+    End Sub
+
+    Private Sub LblListViewObjNrHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblListViewObjNrHilfe.Click
+        Hilfe = "Hier markieren Sie das Haus für die Mieterlisten." _
+          & vbNewLine & "Die Kurzliste und die Leerstände zeigen alle Häuser." _
+          & vbNewLine & "Die Anzeige können Sie neu sortieren durch Klick auf die gewünschte Spalte."
+        Help.ShowPopup(Me, Hilfe, ListViewObjNr.PointToScreen(New Point(400, 20)))
+    End Sub
+
+    Public Sub MnuAnzStEnde_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAnzStEnde.Click
+        FileClose()
+        Me.Close()
+    End Sub
+
+    '********************************************************************
+    ' Menüzeile wie in der HausM-Startseite: dieses Formular schliessen, dann das Programm zeigen
+
+    Public Sub MnuStObj_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStObj.Click
+        FileClose()
+        Me.Close()
+        H5PObj1.Show()
+    End Sub
+
+    Public Sub MnuStVKto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStVKto.Click
+        FileClose()
+        Me.Close()
+        H5PVKto1.Show()
+    End Sub
+
+    Public Sub MnuStEht_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStEht.Click
+        If HausMStart.ListViewObjNr.Items.Count = 0 Then
+            MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+            Exit Sub
+        End If
+        FileClose()
+        Me.Close()
+        H5PEht1.Show()
+    End Sub
+
+    Private Sub MnuStAnw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuStAnw.Click
+        FileClose()
+        Me.Close()
+        H5PAnw.Show()
+    End Sub
+
+    Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnz.Click
+        ' This form is already open, so only a message is shown.
+        MsgBox("Falscher Aufruf !" & vbCrLf & "Sie befinden sich bereits im Programm " & HProgBez, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, HProgBez)
+    End Sub
+
+    Public Sub MnuStTermigO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStTermigO.Click
+        If HausMStart.ListViewObjNr.Items.Count = 0 Then
+            MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+            Exit Sub
+        End If
+        FileClose()
+        Me.Close()
+        H5PTermigO.Show()
+    End Sub
+
+    Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStWordgO.Click
+        If HausMStart.ListViewObjNr.Items.Count = 0 Then
+            MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+            Exit Sub
+        End If
+        FileClose()
+        Me.Close()
+        H5PWordgO.Show()
+    End Sub
+
+    Private Sub MnuBuch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuch.Click
+111:
+        Try
+            ' The parent item only checks for a saved house; its sub-items open the programs.
+            If HausMStart.ListViewObjNr.Items.Count = 0 Then
+                MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+                Exit Sub
+            End If
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".MnuBuch !" & vbCrLf & "Fehlerzeile = " & Err.Erl
+            SubFehlerMeldung()
+            FileClose()
+            End
+        End Try
+    End Sub
+
+    Public Sub MnuBuchZahl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchZahl.Click
+        FileClose()
+        Me.Close()
+        H5PZahl.Show()
+    End Sub
+
+    Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchLoe.Click
+        FileClose()
+        Me.Close()
+        H5PBuLoe.Show()
+    End Sub
+
+    Public Sub MnuAus_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAus.Click
+111:
+        Try
+            If HausMStart.ListViewObjNr.Items.Count = 0 Then
+                MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+                Exit Sub
+            End If
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".MnuAus" & vbCrLf & "Fehlerzeile = " & Err.Erl
+            SubFehlerMeldung()
+            FileClose()
+            End
+        End Try
+    End Sub
+
+    Public Sub MnuAusEinz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinz.Click
+        FileClose()
+        Me.Close()
+        H5PEinz.Show()
+    End Sub
+
+    Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusObjAu.Click
+        FileClose()
+        Me.Close()
+        H5PObjAu.Show()
+    End Sub
+
+    Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinUeb.Click
+        FileClose()
+        Me.Close()
+        H5PEinUeb.Show()
+    End Sub
+
+    Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusVorSt.Click
+        FileClose()
+        Me.Close()
+        H5PVorSt.Show()
+    End Sub
+
+    Public Sub MnuAusMwSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusMwSt.Click
+        FileClose()
+        Me.Close()
+        H5PMwSt.Show()
+    End Sub
+
+    Private Sub MnuAbr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr.Click
+        If HausMStart.ListViewObjNr.Items.Count = 0 Then
+            MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+            Exit Sub
+        End If
+    End Sub
+
+    Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrManA.Click
+        FileClose()
+        Me.Close()
+        H5PManA.Show()
+    End Sub
+
+    Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
+        If HausMStart.ListViewObjNr.Items.Count = 0 Then
+            MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+            Exit Sub
+        End If
+        FileClose()
+        Me.Close()
+        H5PAbr1.Show()
+    End Sub
+
+    Private Sub MnuSich_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuSich.Click
+
+    End Sub
+
+    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
+        FileClose()
+        Me.Close()
+        H5PSich1.Show()
+    End Sub
+
+    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
+        FileClose()
+        Me.Close()
+        H5PSich2.Show()
+    End Sub
+
 End Class

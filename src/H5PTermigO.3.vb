@@ -144,7 +144,7 @@ Partial Class H5PTermigO
                 HZwStaEhtNr12SortAuf = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
                 'Einheiten und NachpflegeNr von100 bis 999
                 HFunAnz1 = 1000 - HEhtNr1
-                HFunAnz2 = 100 - HEhtNr2
+                HFunAnz2 = 99 - HEhtNr2
                 HZwStaEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
                 'Einheiten und NachpflegeNr von 999 bis 100 absteigend !
 

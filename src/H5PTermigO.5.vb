@@ -204,4 +204,19 @@ Partial Class H5PTermigO
             Return String.Compare(DirectCast(x, ListViewItem).SubItems(H5PKonst.HSortSpalte).Text, DirectCast(y, ListViewItem).SubItems(H5PKonst.HSortSpalte).Text)
         End Function 'IComparer.Compare
     End Class
+
+    Public Sub MnuStObj_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStObj.Click
+        ' Closes all files, then this form (FormClosing writes the house list back), before the
+        ' next form is shown.
+        FileClose()
+        Me.Close()
+        H5PObj1.Show()
+    End Sub
+
+    Public Sub MnuStVKto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStVKto.Click
+        FileClose()
+        Me.Close()
+        H5PVKto1.Show()
+    End Sub
+
 End Class

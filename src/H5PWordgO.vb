@@ -183,7 +183,6 @@ Friend Class H5PWordgO
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			For Each LVItemAnzeige In ListViewAnzeige.SelectedItems
 				HText1 = LVItemAnzeige.SubItems(3).Text 'Feld-EhtSatznr
-				MsgBox("hier ÜbergabeMarkierteEht, EhtSatzNr = " & HText1)
 				If IsNumeric(HText1) = False Then
 					MsgBox("falsche Eht-SatzNr., interner Fehler !", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, HProgBez)
 					Exit Sub
@@ -281,12 +280,12 @@ Friend Class H5PWordgO
 					HFunAnz1 = HEhtNr1
 					HFunAnz2 = HEhtNr2
 					HZwStaEhtNr12SortAuf = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
-					' These are keys for descending order: 1000 - HEhtNr1 and 100 - HEhtNr2. Unit
-					' 3/5 gives 997/95 and unit 4/1 gives 996/99, so an ascending text sort on
+					' These are keys for descending order: 1000 - HEhtNr1 and 99 - HEhtNr2. Unit
+					' 3/5 gives 997/94 and unit 4/1 gives 996/98, so an ascending text sort on
 					' column 4 lists 4/1 before 3/5. The text order only reverses if FunAnzEhtNr12
 					' returns text of one width for all values.
 					HFunAnz1 = 1000 - HEhtNr1
-					HFunAnz2 = 100 - HEhtNr2
+					HFunAnz2 = 99 - HEhtNr2
 					HZwStaEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
 170:				LVItemAnzeige = Me.ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
 173:				LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAuf)
