@@ -490,11 +490,11 @@ Partial Class H5PBuLoe
                     LVItemAnzeige.SubItems.Add(HZwZalEhtNr12SortAb)
 
                     ' AlphaCode des Eigentümers aus ListViewEhtNr suchen
+                    HZwAlphaCode = vbNullString
                     For Z5 = 0 To ListViewEhtNr.Items.Count - 1
 370:
                         ' The key built from both owner numbers must equal the text in column 1 of
-                        ' the owner list. If nothing matches, HZwAlphaCode keeps the value from an
-                        ' earlier record.
+                        ' the owner list. If nothing matches, the alpha code stays empty.
                         LVItemEhtNr = ListViewEhtNr.Items(Z5)
 380:
                         If HZwZalEhtNr12SortAuf = LVItemEhtNr.SubItems(1).Text Then

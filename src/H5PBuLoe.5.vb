@@ -178,10 +178,12 @@ Partial Class H5PBuLoe
                 End If
 
 90:
-                ' Bookings are only loaded in house mode. In the other mode the booking list stays
-                ' empty after the clear above.
+                ' Bookings are loaded again in house mode and in the mode for all houses. In tenant
+                ' mode the booking list stays empty after the clear above until a tenant is marked.
                 If RadioBuLoeHaus.Checked = True Then
                     SubBuLoeListViewAufbauHaus()
+                ElseIf RadioBuLoeAlle.Checked = True Then
+                    SubBuLoeListViewAufbauAlle()
                 End If
             Next
 

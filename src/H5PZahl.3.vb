@@ -5,7 +5,7 @@ Partial Friend Class H5PZahl
 	
 	
 	
-	Private Sub ButtonZahlSp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub ButtonZahlSp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ButtonZahlSp.Click
 		
 		Try 
 			
@@ -497,6 +497,15 @@ Partial Friend Class H5PZahl
 					' as text gives date order.
 					H5PKonst.HText1 = VB.Right(H5PKonst.HObjlZahl, 4) & Mid(H5PKonst.HObjlZahl, 4, 2) & VB.Left(H5PKonst.HObjlZahl, 2)
 					HausMStart.LVItemObjNr.SubItems(8).Text = H5PKonst.HText1
+					Exit For
+				End If 
+			Next 
+			' FormClosing copies this form's house list back to the main window, so the same
+			' row here gets the new date too.
+			For	Each LVItemObjNr In ListViewObjNr.Items
+				If CShort(LVItemObjNr.SubItems(1).Text) = H5PKonst.H6ObjNr Then
+					LVItemObjNr.SubItems(4).Text = H5PKonst.HObjlZahl
+					LVItemObjNr.SubItems(8).Text = VB.Right(H5PKonst.HObjlZahl, 4) & Mid(H5PKonst.HObjlZahl, 4, 2) & VB.Left(H5PKonst.HObjlZahl, 2)
 					Exit For
 				End If 
 			Next 

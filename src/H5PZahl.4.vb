@@ -9,7 +9,7 @@ Partial Friend Class H5PZahl
 #Region "Windows Form Designer generated code "
 #End Region
 
-    Private Sub MnuAnsichtBsFontFelder_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsFontFelder.Click
 
         HComDia1 = "FE"
 
@@ -18,7 +18,7 @@ Partial Friend Class H5PZahl
         SubBsFelderAkt()
 
     End Sub
-    Private Sub MnuAnsichtBsFontMenus_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsFontMenus.Click
 
         HComDia1 = "ME"
 
@@ -27,7 +27,7 @@ Partial Friend Class H5PZahl
         SubBsFelderAkt()
 
     End Sub
-    Private Sub MnuAnsichtBsBackColor_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsBackColor.Click
 
         HComDia1 = "HF"
 
@@ -36,7 +36,7 @@ Partial Friend Class H5PZahl
         BackColor = HausMStart.BackColor
 
     End Sub
-    Private Sub H5PZahl_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub H5PZahl_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 111:
         Try
             ' FileClose without arguments closes every file opened with FileOpen, so the system
@@ -130,7 +130,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub H5PZahl_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub H5PZahl_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 111:
         Try
             With eventArgs

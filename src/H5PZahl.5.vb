@@ -115,15 +115,15 @@ NextIndZalG:
         End Try
     End Sub
 
-    Public Sub MnuZahlEnde_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuZahlEnde_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuZahlEnde.Click
         Cursor = System.Windows.Forms.Cursors.Default
         FileClose()
         Me.Close()
     End Sub
-    Public Sub MnuZahlLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuZahlLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuZahlLoe.Click
         SubZahlAltLoe()
     End Sub
-	Private Sub TxtZahlArbeit2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TxtZahlArbeit2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlArbeit2.Leave
         TxtZahlArbeit2.BackColor = HausMStart.LblColorLeave.BackColor
         ' Anything non-numeric becomes 0, and the field is rewritten in the fixed print format.
         If IsNumeric(TxtZahlArbeit2.Text) Then
@@ -135,7 +135,7 @@ NextIndZalG:
 
     End Sub
 
-	Private Sub TxtZahlArbeit3_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TxtZahlArbeit3_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlArbeit3.Leave
         TxtZahlArbeit3.BackColor = HausMStart.LblColorLeave.BackColor
         If IsNumeric(TxtZahlArbeit3.Text) Then
             H5PKonst.HNumD = CDec(TxtZahlArbeit3.Text)
@@ -146,7 +146,7 @@ NextIndZalG:
 
     End Sub
 
-	Private Sub TxtZahlArbeit4_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TxtZahlArbeit4_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlArbeit4.Leave
         TxtZahlArbeit4.BackColor = HausMStart.LblColorLeave.BackColor
         If IsNumeric(TxtZahlArbeit4.Text) Then
             H5PKonst.HNumD = CDec(TxtZahlArbeit4.Text)
@@ -157,7 +157,7 @@ NextIndZalG:
 
     End Sub
 
-    Private Sub TxtAusgabeBetr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtAusgabeBetr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlAusgabeBetr.Leave
         Try
 120:        TxtZahlAusgabeBetr.BackColor = HausMStart.LblColorLeave.BackColor
 
@@ -204,7 +204,7 @@ NextIndZalG:
             End
         End Try
     End Sub
-    Private Sub TxtZahlMwStBetr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtZahlMwStBetr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlMwStBetr.Leave
         TxtZahlMwStBetr.BackColor = HausMStart.LblColorLeave.BackColor
         If IsNumeric(TxtZahlMwStBetr.Text) Then
             H5PKonst.HNumD = CDec(TxtZahlMwStBetr.Text)
@@ -215,7 +215,7 @@ NextIndZalG:
 
     End Sub
 
-    Private Sub TxtZahlLNK_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtZahlLNK_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlLNK.Leave
         Try
 60:         TxtZahlLNK.BackColor = HausMStart.LblColorLeave.BackColor
             If IsNumeric(TxtZahlLNK.Text) Then
@@ -235,22 +235,22 @@ NextIndZalG:
         End Try
     End Sub
 
-	Private Sub TxtZahlText1_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TxtZahlText1_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlText1.Enter
 		' Removes padding on entry so typing starts at the actual text.
 		TxtZahlText1.Text = Trim(TxtZahlText1.Text)
         TxtZahlText1.BackColor = HausMStart.LblColorEnter.BackColor
 	End Sub
 
-    Private Sub TxtZahlText2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtZahlText2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlText2.Enter
         TxtZahlText2.Text = Trim(TxtZahlText2.Text)
         TxtZahlText2.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlText3_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtZahlText3_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlText3.Enter
         TxtZahlText3.Text = Trim(TxtZahlText3.Text)
         TxtZahlText3.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlVStBetr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtZahlVStBetr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlVStBetr.Leave
         TxtZahlVStBetr.BackColor = HausMStart.LblColorLeave.BackColor
         If IsNumeric(TxtZahlVStBetr.Text) Then
             H5PKonst.HNumD = CDec(TxtZahlVStBetr.Text)
@@ -260,7 +260,7 @@ NextIndZalG:
         TxtZahlVStBetr.Text = FunNumDru72(H5PKonst.HNumD)
 
     End Sub
-    Private Sub TxtZahlVStProz_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TxtZahlVStProz_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtZahlVStProz.Leave
         Try
 30:         TxtZahlVStProz.BackColor = HausMStart.LblColorLeave.BackColor
             If IsNumeric(TxtZahlVStProz.Text) Then
@@ -309,17 +309,17 @@ NextIndZalG:
     ''' <summary>
     ''' Every navigation handler closes all open files and this form before showing the target form.
     ''' </summary>
-    Public Sub MnuStObj_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStObj_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStObj.Click
         FileClose()
         Me.Close()
         H5PObj1.Show()
     End Sub
-    Public Sub MnuStVKto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStVKto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStVKto.Click
         FileClose()
         Me.Close()
         H5PVKto1.Show()
     End Sub
-    Public Sub MnuStEht_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStEht_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStEht.Click
         ' Units need at least one saved house. This checks the start form's house list.
         If HausMStart.ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -329,22 +329,22 @@ NextIndZalG:
         Me.Close()
         H5PEht1.Show()
     End Sub
-    Public Sub MnuStAnw_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStAnw_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnw.Click
         FileClose()
         Me.Close()
         H5PAnw.Show()
     End Sub
-    Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnz.Click
         FileClose()
         Me.Close()
         H5PAnzSt.Show()
     End Sub
-    Public Sub MnuStTermigO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStTermigO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStTermigO.Click
         FileClose()
         Me.Close()
         H5PTermigO.Show()
     End Sub
-    Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStWordgO.Click
         FileClose()
         Me.Close()
         H5PWordgO.Show()
@@ -352,11 +352,11 @@ NextIndZalG:
     ''' <summary>
     ''' The menu entry for this screen only shows a notice.
     ''' </summary>
-    Public Sub MnuBuchZahl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuBuchZahl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchZahl.Click
         MsgBox("Falscher Aufruf !" & vbCrLf & "Sie befinden sich bereits im Programm " & HProgBez, MsgBoxStyle.Information, H5PKonst.HProgBez)
         Exit Sub
     End Sub
-    Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchLoe.Click
         FileClose()
         Me.Close()
         H5PBuLoe.Show()
@@ -365,7 +365,7 @@ NextIndZalG:
     ''' <summary>
     ''' Only checks that a house exists. No form is opened here.
     ''' </summary>
-    Public Sub MnuAus_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAus_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAus.Click
         Try
 111:        If ListViewObjNr.Items.Count = 0 Then
                 MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -379,27 +379,27 @@ NextIndZalG:
             End
         End Try
     End Sub
-    Public Sub MnuAusEinz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAusEinz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinz.Click
         FileClose()
         Me.Close()
         H5PEinz.Show()
     End Sub
-    Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusObjAu.Click
         FileClose()
         Me.Close()
         H5PObjAu.Show()
     End Sub
-    Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinUeb.Click
         FileClose()
         Me.Close()
         H5PEinUeb.Show()
     End Sub
-    Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusVorSt.Click
         FileClose()
         Me.Close()
         H5PVorSt.Show()
     End Sub
-    Public Sub MnuAusMWSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAusMWSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusMWSt.Click
         FileClose()
         Me.Close()
         H5PMwSt.Show()
@@ -407,7 +407,7 @@ NextIndZalG:
     ''' <summary>
     ''' Only checks that a house exists. No form is opened here.
     ''' </summary>
-    Private Sub MnuAbr_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAbr_Click(sender As Object, e As EventArgs) Handles MnuAbr.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             Exit Sub
@@ -415,12 +415,12 @@ NextIndZalG:
         Exit Sub
     End Sub
 
-    Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrManA.Click
         FileClose()
         Me.Close()
         H5PManA.Show()
     End Sub
-    Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
         If ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbCrLf & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             Exit Sub
@@ -429,18 +429,18 @@ NextIndZalG:
         Me.Close()
         H5PAbr1.Show()
     End Sub
-    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
         FileClose()
         Me.Close()
         H5PSich1.Show()
     End Sub
-    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
         FileClose()
         Me.Close()
         H5PSich2.Show()
     End Sub
 
-    Private Sub LblZahlDatumHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlDatumHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlDatumHilfe.Click
         H5PKonst.Hilfe = "Das Buchungsdatum ist das Zahlungsdatum."
         H5PKonst.Hilfe = Hilfe & vbCrLf & "Über das Buchungsdatum werden einige Auswertungen gesteuert."
         H5PKonst.Hilfe = Hilfe & vbCrLf & "Wir empfehlen die Eingabe über den Terminkalender."

@@ -1,7 +1,7 @@
 Partial Friend Class H5PZahl
     Inherits Form
 
-    Private Sub LblAusgabeBetrHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblAusgabeBetrHilfe_Click(sender As Object, e As EventArgs) Handles LblAusgabeBetrHilfe.Click
 
         Hilfe = "Der Zahlungsbetrag für eine Ausgabe"
         Hilfe = Hilfe & vbCrLf & "in der Regel mit Minus-Vorzeichen."
@@ -12,7 +12,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub LblZahlVStProzHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblZahlVStProzHilfe_Click(sender As Object, e As EventArgs) Handles LblZahlVStProzHilfe.Click
 
         Hilfe = "Das Feld 'Vorsteuer %' wird nur angezeigt, wenn auch Vorsteuer nach der Verarbeitungsart des Kontos möglich ist."
         ' The menu caption is read at run time, so the help names the menu as it is currently
@@ -24,7 +24,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub LblZahlVStBetrHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblZahlVStBetrHilfe_Click(sender As Object, e As EventArgs) Handles LblZahlVStBetrHilfe.Click
 
         Hilfe = "Das Feld 'Vorsteuer EUR' wird nur angezeigt, wenn auch Vorsteuer nach der Verarbeitungsart des Kontos möglich ist."
         Hilfe = Hilfe & vbCrLf & "Der errechnete Vorsteuerbetrag kann von Ihnen geändert werden."
@@ -33,7 +33,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub LblZahlArbeit24Hilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblZahlArbeit24Hilfe_Click(sender As Object, e As EventArgs) Handles LblZahlArbeit24Hilfe.Click
 
         Hilfe = "Bei Ausgaben für das Haus stehen hier 3 Felder zur Verfügung für die Lohnanteile aus haushaltsnahen Beschäftigungsverhältnissen oder Dienstleistungen nach § 35 a EStG:"
         Hilfe = Hilfe & vbCrLf & "   Lohnanteile für sozialversicherungspflichtige Anstellung."
@@ -45,14 +45,14 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub H5PZahl_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub H5PZahl_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
 
         ' Any mouse movement over the form hides LblZahlSpEnde.
         LblZahlSpEnde.Visible = False
 
     End Sub
 
-    Private Sub ListViewZahlAlt_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ListViewZahlAlt_KeyDown(sender As Object, e As KeyEventArgs) Handles ListViewZahlAlt.KeyDown
 
         ' Pressing Delete calls SubZahlAltLoe for the marked payments.
         If e.KeyCode = Keys.Delete Then
@@ -61,7 +61,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub LblListViewZahlAltHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblListViewZahlAltHilfe_Click(sender As Object, e As EventArgs) Handles LblListViewZahlAltHilfe.Click
 
         Hilfe = "Hier werden die letzten gebuchten Zahlungen angezeigt."
         Hilfe = Hilfe & vbCrLf & "Sie können einzelne Zahlungen markieren und löschen mit dem Aufruf >" & MnuZahlLoe.Text & "<"
@@ -173,7 +173,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ListViewBuTexte_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewBuTexte_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewBuTexte.ColumnClick
 
         '    *** Buchungstext anzeigen und sortieren je angeklickter Spalte ***
 
@@ -198,7 +198,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ListViewBuTexte_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewBuTexte_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewBuTexte.SelectedIndexChanged
 
         '    *** Auswahl für einen Buch.-Text auswerten und evtl. eintragen ***
 
@@ -238,29 +238,29 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ButtonZahlSp_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonZahlSp_MouseEnter(sender As Object, e As EventArgs) Handles ButtonZahlSp.MouseEnter
         ' Hover colors are read from labels on HausMStart, so changing them there changes them
         ' here.
         ButtonZahlSp.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonZahlSp_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonZahlSp_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZahlSp.MouseLeave
         ButtonZahlSp.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
     '    *** Eingabefeld für das Abrechnungsdatum aktualisieren ***
-    Private Sub DTPZahlDatum_CloseUp(sender As Object, e As EventArgs)
+    Private Sub DTPZahlDatum_CloseUp(sender As Object, e As EventArgs) Handles DTPZahlDatum.CloseUp
         ' In a date text of the form day.month.year with two-digit day and month, characters 4 to
         ' 10 are month.year. The date text follows the current culture.
         DTPZahlAbMo.Value = Mid(DTPZahlDatum.Value, 4, 7)
     End Sub
 
     '    *** Eingabefeld für das Abrechnungsdatum aktualisieren ***
-    Private Sub DTPZahlDatum_Leave(sender As Object, e As EventArgs)
+    Private Sub DTPZahlDatum_Leave(sender As Object, e As EventArgs) Handles DTPZahlDatum.Leave
         DTPZahlAbMo.Value = Mid(DTPZahlDatum.Value, 4, 7)
     End Sub
 
-    Private Sub ListViewEhtNr_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewEhtNr_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewEhtNr.ColumnClick
 
         '    *** Columns sorting ***
         '    *** Col 1 = 'Ehtnr1' numeric
@@ -406,7 +406,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ListViewEhtNr_SelectedIndexChanged1(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_SelectedIndexChanged1(sender As Object, e As EventArgs) Handles ListViewEhtNr.SelectedIndexChanged
 
         '    *** Einen Vermieter aus der EHT-nr-Liste wählen ***
 
@@ -446,97 +446,97 @@ Partial Friend Class H5PZahl
         End Try
     End Sub
 
-    Private Sub LblListViewZahlAltHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblListViewZahlAltHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblListViewZahlAltHilfe.MouseEnter
         LblListViewZahlAltHilfe.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlArbeit24Hilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblZahlArbeit24Hilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblZahlArbeit24Hilfe.MouseEnter
         LblZahlArbeit24Hilfe.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlDatumHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblZahlDatumHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblZahlDatumHilfe.MouseEnter
         LblZahlDatumHilfe.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlVStBetrHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblZahlVStBetrHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblZahlVStBetrHilfe.MouseEnter
         LblZahlVStBetrHilfe.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlVStProzHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblZahlVStProzHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblZahlVStProzHilfe.MouseEnter
         LblZahlVStProzHilfe.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblListViewZahlAltHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblListViewZahlAltHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblListViewZahlAltHilfe.MouseLeave
         LblListViewZahlAltHilfe.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlArbeit24Hilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblZahlArbeit24Hilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblZahlArbeit24Hilfe.MouseLeave
         LblZahlArbeit24Hilfe.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlDatumHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblZahlDatumHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblZahlDatumHilfe.MouseLeave
         LblZahlDatumHilfe.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlVStBetrHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblZahlVStBetrHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblZahlVStBetrHilfe.MouseLeave
         LblZahlVStBetrHilfe.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlVStProzHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblZahlVStProzHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblZahlVStProzHilfe.MouseLeave
         LblZahlVStProzHilfe.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblAusgabeBetrHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblAusgabeBetrHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblAusgabeBetrHilfe.MouseEnter
         LblAusgabeBetrHilfe.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblAusgabeBetrHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblAusgabeBetrHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblAusgabeBetrHilfe.MouseLeave
         LblAusgabeBetrHilfe.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlText1_Leave(sender As Object, e As EventArgs)
+    Private Sub TxtZahlText1_Leave(sender As Object, e As EventArgs) Handles TxtZahlText1.Leave
         ' The text fields get the hover color on mouse enter but lose it only when focus leaves,
         ' so the highlight stays after the mouse moves away.
         TxtZahlText1.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlText2_Leave(sender As Object, e As EventArgs)
+    Private Sub TxtZahlText2_Leave(sender As Object, e As EventArgs) Handles TxtZahlText2.Leave
         TxtZahlText2.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlText3_Leave(sender As Object, e As EventArgs)
+    Private Sub TxtZahlText3_Leave(sender As Object, e As EventArgs) Handles TxtZahlText3.Leave
         TxtZahlText3.BackColor = H30Test.HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlArbeit2_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlArbeit2_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlArbeit2.MouseEnter
         TxtZahlArbeit2.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlArbeit3_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlArbeit3_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlArbeit3.MouseEnter
         TxtZahlArbeit3.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlArbeit4_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlArbeit4_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlArbeit4.MouseEnter
         TxtZahlArbeit4.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtAusgabeBetr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtAusgabeBetr_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlAusgabeBetr.MouseEnter
         TxtZahlAusgabeBetr.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlMwStBetr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlMwStBetr_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlMwStBetr.MouseEnter
         TxtZahlMwStBetr.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlLNK_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlLNK_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlLNK.MouseEnter
         TxtZahlLNK.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlText1_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlText1_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlText1.MouseEnter
         TxtZahlText1.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlText2_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlText2_MouseEnter(sender As Object, e As EventArgs) Handles TxtZahlText2.MouseEnter
         TxtZahlText2.BackColor = H30Test.HausMStart.LblColorEnter.BackColor
     End Sub
 

@@ -11,50 +11,50 @@ Partial Friend Class H5PZahl
     ''' <summary>
     ''' Hover colours come from the start form's labels, so all fields share one colour pair.
     ''' </summary>
-    Private Sub TxtZahlText3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlText3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlText3.MouseEnter
         TxtZahlText3.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlVStBetr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlVStBetr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlVStBetr.MouseEnter
         TxtZahlVStBetr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlVStProz_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlVStProz_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlVStProz.MouseEnter
         TxtZahlVStProz.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlArbeit2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlArbeit2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlArbeit2.MouseLeave
         TxtZahlArbeit2.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlArbeit3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlArbeit3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlArbeit3.MouseLeave
         TxtZahlArbeit3.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlArbeit4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlArbeit4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlArbeit4.MouseLeave
         TxtZahlArbeit4.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlAusgabeBetr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlAusgabeBetr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlAusgabeBetr.MouseLeave
         TxtZahlAusgabeBetr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlMwStBetr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlMwStBetr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlMwStBetr.MouseLeave
         TxtZahlMwStBetr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlLNK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLNK_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLNK.MouseLeave
         TxtZahlLNK.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlText1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlText1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlText1.MouseLeave
         TxtZahlText1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlText2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlText2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlText2.MouseLeave
         TxtZahlText2.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlText3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlText3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlText3.MouseLeave
         TxtZahlText3.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlVStBetr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlVStBetr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlVStBetr.MouseLeave
         TxtZahlVStBetr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlVStProz_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlVStProz_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlVStProz.MouseLeave
         TxtZahlVStProz.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub LblZahlAbMoHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlAbMoHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlAbMoHilfe.Click
 34:
         On Error GoTo LblZahlAbMoHilfe_Click_Error
 
@@ -95,19 +95,19 @@ LblZahlAbMoHilfe_Click_Error: 'Fehler wird abgefangen
         FileClose()
         End
     End Sub
-    Private Sub MnuJourHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuJourHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuJourHaus.Click
         ' FileClose with no arguments closes every file the program has open, and this form is
         ' closed before the journal is shown.
         FileClose()
         Me.Close()
         H5PJourHaus.Show()
     End Sub
-    Private Sub MnuJourAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuJourAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuJourAlle.Click
         FileClose()
         Me.Close()
         H5PJourAlle.Show()
     End Sub
-    Private Sub TxtZahlLKMiete_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLKMiete_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLKMiete.Leave
 55:
         On Error GoTo TxtZahlLKMiete_Leave_Error
 
@@ -135,7 +135,7 @@ TxtZahlLKMiete_Leave_Error: 'Fehler wird abgefangen
         FileClose()
         End
     End Sub
-    Private Sub TxtZahlLGSMiete_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLGSMiete_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLGSMiete.Leave
 45:
         On Error GoTo TxtZahlLGSMiete_Leave_Error
 
@@ -160,20 +160,20 @@ TxtZahlLGSMiete_Leave_Error: 'Fehler wird abgefangen
         FileClose()
         End
     End Sub
-    Private Sub TxtZahlLGSMiete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLGSMiete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLGSMiete.MouseEnter
         TxtZahlLGSMiete.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlLKMiete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLKMiete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLKMiete.MouseEnter
         TxtZahlLKMiete.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlLKMiete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLKMiete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLKMiete.MouseLeave
         TxtZahlLKMiete.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub TxtZahlLGSMiete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlLGSMiete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlLGSMiete.MouseLeave
         TxtZahlLGSMiete.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
 10:
         On Error GoTo MnuAnzStObj_Click_Error
 
@@ -206,7 +206,7 @@ MnuAnzStObj_Click_Error: 'Fehler wird abgefangen
         FileClose()
         End
     End Sub
-    Private Sub MnuAnzObjAu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzObjAu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzObjAu.Click
 111:
         On Error GoTo MnuAnzObjAu_Click_Error
 
@@ -243,7 +243,7 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
         FileClose()
         End
     End Sub
-    Private Sub MnuAnzStEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzEhtStamm.Click
 
         ' An empty unit list ends here without a message. This handler has no error handler of its
         ' own.
@@ -255,7 +255,7 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
         H5PEhtAnz.Show()
 
     End Sub
-    Private Sub ListViewBuTexte_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.Leave
         ' Leaving the booking texts always collapses them, whatever their height was.
         ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
         ListViewBuTexte.BackColor = HausMStart.LblColorLeave.BackColor
@@ -264,7 +264,7 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
     ''' Any height other than the full height counts as collapsed, so the first click always
     ''' expands.
     ''' </summary>
-    Private Sub ListViewBuTexte_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.Click
         If ListViewBuTexte.Height = HListViewBuTexteHoeheVoll Then
             ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
         Else
@@ -273,13 +273,13 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
             ListViewBuTexte.BringToFront()
         End If
     End Sub
-    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.MouseEnter
         With ListViewBuTexte
             .BackColor = HausMStart.LblColorEnter.BackColor
         End With
     End Sub
 
-    Private Sub LblZahlLKMieteHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlLKMieteHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlLKMieteHilfe.Click
 
         ' The pop-up names the master-data screen by its menu text, so it follows any change to
         ' that caption.
@@ -293,7 +293,7 @@ MnuAnzObjAu_Click_Error: 'Fehler wird abgefangen
     ''' Sorts the account list by the clicked column and marks the direction with ▲ or ▼ at the end
     ''' of the header text.
     ''' </summary>
-    Private Sub ListViewVKto1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewVKto1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewVKto1.ColumnClick
         ' The list is expanded and brought to the front before the error handler is set and before
         ' the column check.
         ListViewVKto1.Height = HListViewVKto1HoeheVoll
@@ -438,7 +438,7 @@ ListViewVKto1_ColumnClick_Error: 'Fehler wird abgefangen
         FileClose()
         End
     End Sub
-    Private Sub ListViewVKto1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKto1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKto1.Click
         If ListViewVKto1.Height = HListViewVKto1HoeheVoll Then
             ListViewVKto1.Height = HListViewVKto1HoeheKlein
         Else
@@ -448,22 +448,22 @@ ListViewVKto1_ColumnClick_Error: 'Fehler wird abgefangen
         ' SubZahlVKto runs here and again on SelectedIndexChanged, so one click can call it twice.
         SubZahlVKto()
     End Sub
-    Private Sub ListViewVKto1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKto1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKto1.Leave
         ListViewVKto1.Height = HListViewVKto1HoeheKlein
         ListViewVKto1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewVKto1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKto1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKto1.MouseEnter
         With ListViewVKto1
             .BackColor = HausMStart.LblColorEnter.BackColor
         End With
     End Sub
-    Private Sub ListViewVKto1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKto1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKto1.MouseLeave
         ListViewVKto1.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewVKto1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKto1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKto1.SelectedIndexChanged
         SubZahlVKto()
     End Sub
-    Private Sub ButtonZahlVKtoNr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonZahlVKtoNr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZahlVKtoNr.Click
         If ListViewVKto1.Height = HListViewVKto1HoeheVoll Then
             ListViewVKto1.Height = HListViewVKto1HoeheKlein
         Else
@@ -471,7 +471,7 @@ ListViewVKto1_ColumnClick_Error: 'Fehler wird abgefangen
             ListViewVKto1.BringToFront()
         End If
     End Sub
-    Private Sub ButtonZahlObjNr_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonZahlObjNr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonZahlObjNr.Click
         If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
             ListViewObjNr.Height = HListViewObjNrHoeheKlein
         Else
@@ -479,24 +479,24 @@ ListViewVKto1_ColumnClick_Error: 'Fehler wird abgefangen
             ListViewObjNr.BringToFront()
         End If
     End Sub
-    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseEnter
         With ListViewEhtNr
             .BackColor = HausMStart.LblColorEnter.BackColor
         End With
     End Sub
-    Private Sub ListViewVKto1_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKto1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewVKto1.Enter
         ListViewVKto1.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewZahlAlt_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewZahlAlt_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewZahlAlt.Enter
         ListViewZahlAlt.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewZahlAlt_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewZahlAlt_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewZahlAlt.MouseEnter
         ListViewZahlAlt.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewBuTexte_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.Enter
         ListViewBuTexte.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Leave
         ListViewEhtNr.BackColor = HausMStart.LblColorLeave.BackColor
         ' Collapsing moves the list back to its small position. The selected unit is then scrolled
         ' into view so it stays visible in the small list.
@@ -509,16 +509,16 @@ ListViewVKto1_ColumnClick_Error: 'Fehler wird abgefangen
             End If
         End If
     End Sub
-    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseLeave
         ListViewEhtNr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewZahlAlt_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewZahlAlt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewZahlAlt.Leave
         ListViewZahlAlt.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewZahlAlt_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewZahlAlt_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewZahlAlt.MouseLeave
         ListViewZahlAlt.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.MouseLeave
         ListViewBuTexte.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 End Class

@@ -91,7 +91,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ListViewObjNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewObjNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewObjNr.ColumnClick
 
         '* Sortieren nach Ausgabetext Spalte 2
         '* Dazu muss in den Spaltenüberschritft "Text" von Spalte 2 als Datentyp Boolean vorhanden sein
