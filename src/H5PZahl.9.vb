@@ -307,28 +307,26 @@ Partial Friend Class H5PZahl
             MnuAnzObjAu.Text = Nothing
 
 900:
-            ' HausM-Konten laden
+            ' HausM-Konten laden. The accounts come first: selecting the house below selects its
+            ' first tenant, which evaluates the chosen account.
             HTVKtoGeladen = False
             Call SubVKtoTLaden()
-
-            If HTVKtoGeladen = False Then
-                MsgBox("Die Stammdaten für die HausM-Konten fehlen !" & vbNewLine & _
-                       "Keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
-                Exit Sub
-            End If
-
-            ' Konten first: selecting the house below selects its first tenant, which evaluates the
-            ' chosen account.
             Call SubListViewVKto1Fuellen()
 
 910:
-            ' Liste der Häuser aus dem Startbildschirm übernehmen
+            ' Liste der Häuser aus dem Startbildschirm übernehmen; FormClosing gives it back.
             Call SubListViewObjNrFuellen()
 
             If ListViewObjNr.Items.Count = 0 Then
                 MsgBox("Noch kein Haus gespeichert !" & vbNewLine & _
                        "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & _
                        " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Exclamation, HProgBez)
+                Exit Sub
+            End If
+
+            If HTVKtoGeladen = False Then
+                MsgBox("Die Stammdaten für die HausM-Konten fehlen !" & vbNewLine & _
+                       "Keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If
 
