@@ -239,6 +239,20 @@ Partial Friend Class H5PMwSt
             End
         End Try
     End Sub
+    Private Sub ListViewAnzeige_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListViewAnzeige.KeyDown
+        ' Delete is the only key handled.
+        Select Case e.KeyCode
+            Case Keys.Delete
+                SubMwStLoe()
+        End Select
+    End Sub
+    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
+        HUebergabeObjNr = H6ObjNr
+        HAufrufObj1Anz = "MwSt"
+        ' Show does not wait, so this form takes no input while the master data is shown.
+        Me.Enabled = False
+        H5PObj1Anz.Show()
+    End Sub
     ''' <summary>
     ''' Closes all files opened through FileOpen before the form closes. Every menu handler below
     ''' keeps this order: files first, then this form, then the next screen.

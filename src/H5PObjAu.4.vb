@@ -13,7 +13,7 @@ Partial Public Class H5PObjAu
     ''' Called once per printed or previewed page; HDruZ2 holds the index of the first list row for
     ''' this page and is set back to 0 after the last row.
     ''' </summary>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
 30:
         Try
@@ -214,7 +214,7 @@ Partial Public Class H5PObjAu
         End Try
     End Sub
 
-    Private Sub Drucken1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Drucken1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Drucken1.Click
 122:
         Try
 
@@ -243,7 +243,7 @@ Partial Public Class H5PObjAu
         End Try
     End Sub
 
-    Private Sub Druckvorschau1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Druckvorschau1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Druckvorschau1.Click
         RadioObjAuEinKonto.Checked = True
         SubListViewAufbauStart()                                    ' Listview aufbauen
         PrintPreviewDialog1.Document = PrintDocument1
@@ -257,7 +257,7 @@ Partial Public Class H5PObjAu
         End If
     End Sub
 
-    Private Sub DruckvorschauAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DruckvorschauAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DruckvorschauAlle.Click
         ' Selects the all-accounts view before the list is rebuilt for the preview.
         RadioObjAuAlleKonten.Checked = True
         SubListViewAufbauStart()                                    ' Listview aufbauen
@@ -270,7 +270,7 @@ Partial Public Class H5PObjAu
         End If
     End Sub
 
-    Private Sub DruckenAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DruckenAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DruckenAlle.Click
 222:
         Try
             RadioObjAuAlleKonten.Checked = True
@@ -298,7 +298,7 @@ Partial Public Class H5PObjAu
 
 #Region "Listview sortieren"
 
-    Private Sub ListViewObjNr_ColumnClick(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewObjNr_ColumnClick(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewObjNr.ColumnClick
 
         Try
             ' Column 0 is an empty column and is never sorted.

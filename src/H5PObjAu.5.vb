@@ -2,7 +2,7 @@ Partial Public Class H5PObjAu
     Inherits System.Windows.Forms.Form
 
     Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object,
-                                     ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+                                     ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewVKtoNr.ColumnClick
 
         ' Column 0 holds the ► selection mark and is never sorted.
         Try
@@ -131,7 +131,7 @@ Partial Public Class H5PObjAu
         End Try
     End Sub
 
-    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.SelectedIndexChanged
 12:
         Try
 100:        If ListViewObjNr.Items.Count = 0 Then Exit Sub
@@ -246,7 +246,7 @@ Partial Public Class H5PObjAu
         End Try
     End Sub
 
-    Private Sub ListViewVKtoNr_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewVKtoNr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewVKtoNr.SelectedIndexChanged
 112:
         Try
             If ListViewVKtoNr.Items.Count = 0 Then Exit Sub
@@ -277,7 +277,7 @@ Partial Public Class H5PObjAu
         End Try
     End Sub
 
-    Private Sub ListViewAnzeige_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ListViewAnzeige_KeyDown(sender As Object, e As KeyEventArgs) Handles ListViewAnzeige.KeyDown
 123:
         Try
             Select Case CShort(e.KeyCode)
@@ -294,23 +294,23 @@ Partial Public Class H5PObjAu
         End Try
     End Sub
 
-    Private Sub RadioObjAuAlleKonten_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuAlleKonten_MouseEnter(sender As Object, e As EventArgs) Handles RadioObjAuAlleKonten.MouseEnter
         Me.RadioObjAuAlleKonten.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub RadioObjAuEinKonto_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuEinKonto_MouseEnter(sender As Object, e As EventArgs) Handles RadioObjAuEinKonto.MouseEnter
         Me.RadioObjAuEinKonto.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub RadioObjAuAlleKonten_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuAlleKonten_MouseLeave(sender As Object, e As EventArgs) Handles RadioObjAuAlleKonten.MouseLeave
         Me.RadioObjAuAlleKonten.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub RadioObjAuEinKonto_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuEinKonto_MouseLeave(sender As Object, e As EventArgs) Handles RadioObjAuEinKonto.MouseLeave
         Me.RadioObjAuEinKonto.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ButtonObjAuAbMoAnzNeu_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonObjAuAbMoAnzNeu_Click(sender As Object, e As EventArgs) Handles ButtonObjAuAbMoAnzNeu.Click
         ' If the radio button was not checked, checking it lets its CheckedChanged handler build
         ' the list. Otherwise the list is built directly.
         If RadioObjAuAbMo.Checked = False Then
@@ -320,7 +320,7 @@ Partial Public Class H5PObjAu
         End If
     End Sub
 
-    Private Sub ButtonObjAuDatumAnzNeu_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonObjAuDatumAnzNeu_Click(sender As Object, e As EventArgs) Handles ButtonObjAuDatumAnzNeu.Click
         If RadioObjAuDatum.Checked = False Then
             RadioObjAuDatum.Checked = True
         Else
@@ -328,69 +328,71 @@ Partial Public Class H5PObjAu
         End If
     End Sub
 
-    Private Sub ButtonObjAuAbMoAnzNeu_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonObjAuAbMoAnzNeu_MouseEnter(sender As Object, e As EventArgs) Handles ButtonObjAuAbMoAnzNeu.MouseEnter
         Me.ButtonObjAuAbMoAnzNeu.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonObjAuDatumAnzNeu_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonObjAuDatumAnzNeu_MouseEnter(sender As Object, e As EventArgs) Handles ButtonObjAuDatumAnzNeu.MouseEnter
         Me.ButtonObjAuDatumAnzNeu.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonObjAuAbMoAnzNeu_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonObjAuAbMoAnzNeu_MouseLeave(sender As Object, e As EventArgs) Handles ButtonObjAuAbMoAnzNeu.MouseLeave
         Me.ButtonObjAuAbMoAnzNeu.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ButtonObjAuDatumAnzNeu_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonObjAuDatumAnzNeu_MouseLeave(sender As Object, e As EventArgs) Handles ButtonObjAuDatumAnzNeu.MouseLeave
         Me.ButtonObjAuDatumAnzNeu.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub DTPObjAuAbMoBis_TextChanged(sender As Object, e As EventArgs)
+    Private Sub DTPObjAuAbMoBis_TextChanged(sender As Object, e As EventArgs) Handles DTPObjAuAbMoBis.TextChanged
         ' Any date change empties the display, so it never shows bookings for a range no longer
         ' entered.
         ListViewAnzeige.Items.Clear()
     End Sub
 
-    Private Sub DTPObjAuAbMoVon_TextChanged(sender As Object, e As EventArgs)
+    Private Sub DTPObjAuAbMoVon_TextChanged(sender As Object, e As EventArgs) Handles DTPObjAuAbMoVon.TextChanged
         ListViewAnzeige.Items.Clear()
     End Sub
 
-    Private Sub DTPObjAuDatumBis_TextChanged(sender As Object, e As EventArgs)
+    Private Sub DTPObjAuDatumBis_TextChanged(sender As Object, e As EventArgs) Handles DTPObjAuDatumBis.TextChanged
         ListViewAnzeige.Items.Clear()
     End Sub
-    Private Sub DTPObjAuDatumVon_TextChanged(sender As Object, e As EventArgs)
+    Private Sub DTPObjAuDatumVon_TextChanged(sender As Object, e As EventArgs) Handles DTPObjAuDatumVon.TextChanged
         ListViewAnzeige.Items.Clear()
     End Sub
 
-    Private Sub LblObjAuAbMoBisHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblObjAuAbMoBisHilfe_Click(sender As Object, e As EventArgs) Handles LblObjAuAbMoBisHilfe.Click
         Hilfe = "Die Voreinstellungen für den von-bis-Zeitraum können Sie ändern."
         Help.ShowPopup(Me, Hilfe, LblObjAuDatumBisHilfe.PointToScreen(New Point(100, 20)))
     End Sub
 
-    Private Sub LblObjAuDatumBisHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblObjAuDatumBisHilfe_Click(sender As Object, e As EventArgs) Handles LblObjAuDatumBisHilfe.Click
         Hilfe = "Die Voreinstellungen für den von-bis-Zeitraum können Sie ändern."
         Help.ShowPopup(Me, Hilfe, LblObjAuDatumBisHilfe.PointToScreen(New Point(100, 20)))
     End Sub
 
-    Private Sub LblObjAuAbMoBisHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblObjAuAbMoBisHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblObjAuAbMoBisHilfe.MouseEnter
         LblObjAuAbMoBisHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblObjAuDatumBisHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblObjAuDatumBisHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblObjAuDatumBisHilfe.MouseEnter
         LblObjAuDatumBisHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblObjAuDatumBisHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblObjAuDatumBisHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblObjAuDatumBisHilfe.MouseLeave
         LblObjAuDatumBisHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblObjAuAbMoBisHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblObjAuAbMoBisHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblObjAuAbMoBisHilfe.MouseLeave
         LblObjAuAbMoBisHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub RadioObjAuAbMoVon_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuAbMoVon_CheckedChanged(sender As Object, e As EventArgs) Handles RadioObjAuAbMo.CheckedChanged
         If RadioObjAuAbMo.Checked Then SubListViewAufbauStart()
     End Sub
 
+    ' Not joined to RadioObjAuAbMo.Click: a click checks the button first, and its CheckedChanged
+    ' handler above already builds the list, so the list would be built twice.
     Private Sub RadioObjAuAbMoVon_Click(sender As Object, e As EventArgs)
         If RadioObjAuAbMo.Checked = False Then
             RadioObjAuAbMo.Checked = True
@@ -399,20 +401,22 @@ Partial Public Class H5PObjAu
         End If
     End Sub
 
-    Private Sub RadioObjAuAbMoVon_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuAbMoVon_MouseEnter(sender As Object, e As EventArgs) Handles RadioObjAuAbMo.MouseEnter
         RadioObjAuAbMo.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub RadioObjAuAbMoVon_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuAbMoVon_MouseLeave(sender As Object, e As EventArgs) Handles RadioObjAuAbMo.MouseLeave
         RadioObjAuAbMo.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
 
-    Private Sub RadioObjAuDatumVon_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuDatumVon_CheckedChanged(sender As Object, e As EventArgs) Handles RadioObjAuDatum.CheckedChanged
         If RadioObjAuDatum.Checked Then SubListViewAufbauStart()
     End Sub
 
 
+    ' Not joined to RadioObjAuDatum.Click: a click checks the button first, and its CheckedChanged
+    ' handler above already builds the list, so the list would be built twice.
     Private Sub RadioObjAuDatumVon_Click(sender As Object, e As EventArgs)
         If RadioObjAuDatum.Checked = False Then
             RadioObjAuDatum.Checked = True
@@ -421,15 +425,15 @@ Partial Public Class H5PObjAu
         End If
     End Sub
 
-    Private Sub RadioObjAuDatumVon_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuDatumVon_MouseEnter(sender As Object, e As EventArgs) Handles RadioObjAuDatum.MouseEnter
         RadioObjAuDatum.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
 
-    Private Sub RadioObjAuDatumVon_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub RadioObjAuDatumVon_MouseLeave(sender As Object, e As EventArgs) Handles RadioObjAuDatum.MouseLeave
         RadioObjAuDatum.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
-    Private Sub MnuJourHaus_Click(sender As Object, e As EventArgs)
+    Private Sub MnuJourHaus_Click(sender As Object, e As EventArgs) Handles MnuJourHaus.Click
 30:
         Try
             ' All open files are closed before leaving the form, so no file number stays open.
@@ -446,32 +450,32 @@ Partial Public Class H5PObjAu
 
     End Sub
 
-    Private Sub MnuJourAlle_Click(sender As Object, e As EventArgs)
+    Private Sub MnuJourAlle_Click(sender As Object, e As EventArgs) Handles MnuJourAlle.Click
         FileClose()
         Me.Close()
         H5PJourAlle.Show()
     End Sub
 
 
-    Private Sub MnuAnsichtBsFontFelder_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsFontFelder.Click
         HComDia1 = "FE"
         H5PComDia1.Show()
         SubBsFelderAkt()
     End Sub
 
-    Private Sub MnuAnsichtBsFontMenus_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsFontMenus.Click
         HComDia1 = "ME"
         H5PComDia1.Show()
         SubBsFelderAkt()
     End Sub
 
-    Private Sub MnuAnsichtBsBackColor_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(sender As Object, e As EventArgs) Handles MnuAnsichtBsBackColor.Click
         HComDia1 = "HF"
         H5PComDia1.Show()
         Me.BackColor = HausMStart.BackColor
     End Sub
 
-    Private Sub MnuAnzStObj_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAnzStObj_Click(sender As Object, e As EventArgs) Handles MnuAnzStObj.Click
         ' Show is not modal, so this form is disabled while the master data of the building passed
         ' in HUebergabeObjNr is shown.
         HUebergabeObjNr = H6ObjNr

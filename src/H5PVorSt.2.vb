@@ -23,7 +23,7 @@ Partial Friend Class H5PVorSt
     ''' The last character of the header text holds the sort state. ▲ on click switches to the
     ''' reverse subitem and shows ▼. ▼ or no arrow sorts by the normal subitem and shows ▲.
     ''' </summary>
-    Private Sub ListViewAnzeige_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewAnzeige_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewAnzeige.ColumnClick
         Try
 6:          HColTextGes = ListViewAnzeige.Columns(e.Column).Text
 7:          HColTextOhneSortPfeil = Microsoft.VisualBasic.Left(HColTextGes, Len(HColTextGes) - 1)
@@ -170,14 +170,14 @@ Partial Friend Class H5PVorSt
             End
         End Try
     End Sub
-    Private Sub ListViewAnzeige_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ListViewAnzeige_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListViewAnzeige.KeyDown
         ' Delete is the only key handled. All others keep their default behaviour.
         Select Case e.KeyCode
             Case Keys.Delete
                 SubVorStLoe()
         End Select
     End Sub
-    Private Sub LblVorStVonBisHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblVorStVonBisHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblVorStVonHilfe.Click
         Hilfe = "Die Voreinstellungen für den von-bis-Zeitraum können Sie ändern."
         Hilfe = Hilfe & vbNewLine & "Die Sortierung ist nach allen Spalten möglich."
         ' The popup is placed 100 by 20 pixels from the label's top-left corner, in screen
@@ -192,53 +192,53 @@ Partial Friend Class H5PVorSt
     Private Sub DTPVorStDatumVon_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPVorStVon.TextChanged
         ListViewAnzeige.Items.Clear()
     End Sub
-    Private Sub ButtonVorStAnzNeu_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonVorStAnzNeu_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonVorStAnzNeu.MouseEnter
         ButtonVorStAnzNeu.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ButtonVorStAnzNeu_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonVorStAnzNeu_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonVorStAnzNeu.MouseLeave
         ButtonVorStAnzNeu.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub LblListViewAnzeigeHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewAnzeigeHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblListViewAnzeigeHilfe.MouseEnter
         LblListViewAnzeigeHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub LblVorStVonHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblVorStVonHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblVorStVonHilfe.MouseEnter
         LblVorStVonHilfe.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub LblListViewAnzeigeHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewAnzeigeHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblListViewAnzeigeHilfe.MouseLeave
         LblListViewAnzeigeHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub LblVorStVonHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblVorStVonHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblVorStVonHilfe.MouseLeave
         LblVorStVonHilfe.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub MnuJourAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuJourAlle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuJourAlle.Click
         ' Open files are closed before this form closes and the journal form opens.
         FileClose()
         Me.Close()
         H5PJourAlle.Show()
     End Sub
-    Private Sub MnuJourHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuJourHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuJourHaus.Click
         FileClose()
         Me.Close()
         H5PJourHaus.Show()
     End Sub
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
         ' HComDia1 must be set before Show so that H5PComDia1 knows which setting it edits. Show
         ' is modeless and returns at once.
         HComDia1 = "FE"
         H5PComDia1.Show()
         SubBsFelderAkt()
     End Sub
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
         HComDia1 = "ME"
         H5PComDia1.Show()
         SubBsFelderAkt()
     End Sub
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
         HComDia1 = "HF"
         H5PComDia1.Show()
         Me.BackColor = HausMStart.BackColor
     End Sub
-    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
         HUebergabeObjNr = H6ObjNr
         HAufrufObj1Anz = "VorSt"
         ' Show returns at once, so disabling this form keeps the user from working here while
@@ -246,7 +246,7 @@ Partial Friend Class H5PVorSt
         Me.Enabled = False
         H5PObj1Anz.Show()
     End Sub
-    Private Sub ListViewObjNr_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Click
 22:     Try
             ' A click toggles the list. In full height it collapses and scrolls the selection into
             ' view.
@@ -273,19 +273,19 @@ Partial Friend Class H5PVorSt
             End
         End Try
     End Sub
-    Private Sub ListViewObjNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Enter
         ListViewObjNr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewObjNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.MouseEnter
         ListViewObjNr.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewAnzeige_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewAnzeige_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewAnzeige.Enter
         ListViewAnzeige.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewAnzeige_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewAnzeige_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewAnzeige.MouseEnter
         ListViewAnzeige.BackColor = HausMStart.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewObjNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Leave
         ListViewObjNr.BackColor = HausMStart.LblColorLeave.BackColor
         ' Leaving always collapses the list, whatever state the click left it in.
         ListViewObjNr.Height = HListViewObjNrHoeheKlein
@@ -299,13 +299,13 @@ Partial Friend Class H5PVorSt
             ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
         End If
     End Sub
-    Private Sub ListViewObjNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.MouseLeave
         ListViewObjNr.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewAnzeige_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewAnzeige_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewAnzeige.MouseLeave
         ListViewAnzeige.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewAnzeige_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewAnzeige_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewAnzeige.Leave
         ListViewAnzeige.BackColor = HausMStart.LblColorLeave.BackColor
     End Sub
 
