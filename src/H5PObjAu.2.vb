@@ -9,6 +9,7 @@ Partial Public Class H5PObjAu
     Private Sub SubListViewAufbauEinKonto()
 
         Dim ZalIndex As Int32
+        Dim HVKtoNrZeilen As IEnumerable
 
         Try
 
@@ -25,7 +26,14 @@ Partial Public Class H5PObjAu
 15:         If ListViewVKtoNr.SelectedItems.Count = 0 Then
                 ListViewVKtoNr.Items(0).Selected = True
             End If
-            For Each LVItemVKtoNr In ListViewVKtoNr.SelectedItems
+            ' With "alle angezeigten Konten" every listed account gets its block, one after the
+            ' other; SubListViewAufbauStart has emptied the list before.
+            If RadioObjAuAlleKonten.Checked = True Then
+                HVKtoNrZeilen = ListViewVKtoNr.Items
+            Else
+                HVKtoNrZeilen = ListViewVKtoNr.SelectedItems
+            End If
+            For Each LVItemVKtoNr In HVKtoNrZeilen
 120:            HVKtoNr = LVItemVKtoNr.SubItems(1).Text
 130:            If HVKtoNr < 1 Or HVKtoNr > 99 Then
                     ' Account numbers index the 1 to 99 account tables, so anything outside that
@@ -33,7 +41,7 @@ Partial Public Class H5PObjAu
                     MsgBox("HausM-Konto-Nr. von 1 - 99 !", MsgBoxStyle.Critical, HProgBez)
                     Exit Sub
                 End If
-                ListViewAnzeige.Items.Clear()
+                If RadioObjAuAlleKonten.Checked = False Then ListViewAnzeige.Items.Clear()
                 ' The sorter is removed before rows are added, so the header, booking and totals
                 ' rows stay in the order they are added until sorting is switched on again at the
                 ' end.
@@ -55,6 +63,12 @@ Partial Public Class H5PObjAu
                 For Z3 = 4 To ListViewAnzeige.Columns.Count - 1
                     LVItemAnzeige.SubItems.Add("")
                 Next
+                ' Columns 12 and 13 sort the blocks of all accounts by account number, up and
+                ' down, each block with its header row first and its totals row last.
+                HFunAnz1 = HVKtoNr
+                LVItemAnzeige.SubItems(12).Text = FunAnz3N(HFunAnz1)
+                HFunAnz1 = 100 - HVKtoNr
+                LVItemAnzeige.SubItems(13).Text = FunAnz3N(HFunAnz1)
 150:            HSuVKtoBetr = 0
                 HSuVKtoVSt = 0
                 HSuArbeit2 = 0
@@ -126,6 +140,10 @@ Partial Public Class H5PObjAu
                 For Z3 = 12 To ListViewAnzeige.Columns.Count - 1
                     LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                 Next
+                HFunAnz1 = HVKtoNr
+                LVItemAnzeige.SubItems(12).Text = FunAnz3N(HFunAnz1) & HZwSortEndeString
+                HFunAnz1 = 100 - HVKtoNr
+                LVItemAnzeige.SubItems(13).Text = FunAnz3N(HFunAnz1) & HZwSortEndeString
             Next
 400:        HSortSpalte = 14
             ListViewAnzeige.ListViewItemSorter = New CompareByColumnA()

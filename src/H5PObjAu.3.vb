@@ -129,6 +129,7 @@ Partial Public Class H5PObjAu
             ' rechts
             HListViewVKtoNrHoeheVoll = HListViewObjNrHoeheVoll
             HListViewVKtoNrHoeheKlein = HListViewObjNrHoeheKlein
+            HListViewVKtoNrMaxAnz = HListViewObjNrMaxAnz
 
             ListViewVKtoNr.Left = ListViewObjNr.Left + ListViewObjNr.Width + H5PKonst.HW6
             ListViewVKtoNr.Top = ListViewObjNr.Top

@@ -39,9 +39,9 @@ Public Class H5PObjAuAnz
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' ***** Zeiträume Mo-Von-Bis aufbereiten (EingabeAbMo) *****
 220:
-            ' The range starts with the month after the last settlement; a settlement in month 6
-            ' makes month 7 the first month shown.
-            HEingabeAbMoVonDate = DateAdd(DateInterval.Month, 1, CDate(HObjlNKAbr))
+            ' The range starts with the first day of the month after the last settlement; a
+            ' settlement on 30.06. makes 01.07. the start, so July's bookings are shown.
+            HEingabeAbMoVonDate = DateAdd(DateInterval.Month, 1, DateSerial(Year(CDate(HObjlNKAbr)), Month(CDate(HObjlNKAbr)), 1))
             HEingabeAbMoVonString = HEingabeAbMoVonDate.ToString ' Format wird im Formatzahl-Monat angepasst
             ' This relies on the date text starting with a two-digit day and a dot, so characters
             ' 4 to 10 hold month and year.
