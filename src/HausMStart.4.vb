@@ -78,7 +78,7 @@ Partial Friend Class HausMStart
             End If
             If Not System.IO.File.Exists(HausMDatenLw & "H6DKTOM") OrElse FileLen(HausMDatenLw & "H6DKTOM") < 99 * 500 Then
                 SubVKtoMOpen()
-                For HVKtoSatzNr = 1 To 99
+                For HVKtoSatzNr = CInt(LOF(DNrMVKto) \ 500) + 1 To 99
                     SubVKtoMForm()
                     SubVKtoMPutH()
                 Next
