@@ -30,7 +30,7 @@ Public Class SicherungTests
                     NeuesHaus(7, "Lindenstr. 1")
                     NeuesHaus(12, "Gartenweg 5")
                 End Sub)
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich1))
+        Tu(Sub() F.HausMStart.MnuSichSich1.PerformClick())
         Assert.Equal({"7|Lindenstr. 1|          ", "12|Gartenweg 5|          ", "|alle Zahlungen   |          ", "|alle HausM-Konten|          "}, Zeilen(Function() F.H5PSich1.ListViewEchtObjNr))
         ' the first drive is chosen at once and gets the dated backup folder below the data path
         Assert.Equal("►/", Hole(Function() F.H5PSich1.ListViewSichLw.Items(0).Text & F.H5PSich1.ListViewSichLw.Items(0).SubItems(1).Text))
@@ -54,14 +54,14 @@ Public Class SicherungTests
     <Fact>
     Public Sub SchliessenOhneSicherungFragtNachEinerSicherung()
         Starten(Sub() NeuesHaus(3, "Am Markt 2"))
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich1))
+        Tu(Sub() F.HausMStart.MnuSichSich1.PerformClick())
         Dim ziel = Hole(Function() F.H5PSich1.LblSich1SichObj2.Text)
         Dim meldungen = Tu(Sub() F.H5PSich1.MnuSich1Ende.PerformClick(), DialogResult.No)
         Assert.Equal({"Die Sicherung wurde noch nicht gestartet !" & vbCrLf & "Wollen Sie noch eine Sicherung vornehmen ?"}, meldungen)
         Assert.False(Hole(Function() F.H5PSich1.Visible))
         Assert.Empty(Dateien(ziel))
 
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich1))
+        Tu(Sub() F.HausMStart.MnuSichSich1.PerformClick())
         ziel = Hole(Function() F.H5PSich1.LblSich1SichObj2.Text)
         meldungen = Tu(Sub() F.H5PSich1.MnuSich1Ende.PerformClick(), DialogResult.Yes, DialogResult.Yes)
         Assert.Equal(3, meldungen.Count)
@@ -79,7 +79,7 @@ Public Class SicherungTests
                     HausIn(sich, 7, "Lindenstr. 1")
                     HausIn(sich, 12, "Gartenweg 5a")
                 End Sub)
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich2))
+        Tu(Sub() F.HausMStart.MnuSichSich2.PerformClick())
         Assert.Equal({sich.TrimEnd("/"c)}, Zeilen(Function() F.H5PSich2.ListViewSichDir))
         Assert.Empty(Zeilen(Function() F.H5PSich2.ListViewSichObjNr))
         Tu(Sub() F.H5PSich2.ListViewSichDir.Items(0).Selected = True)
@@ -96,7 +96,7 @@ Public Class SicherungTests
     <Fact>
     Public Sub RuecksicherungOhneSicherungsordnerMeldetDas()
         Starten(Sub() NeuesHaus(12, "Gartenweg 5"))
-        Dim meldungen = Tu(Sub() Oeffne(F.HausMStart.MnuSichSich2))
+        Dim meldungen = Tu(Sub() F.HausMStart.MnuSichSich2.PerformClick())
         Assert.Equal({"Ordner " & Ordner & "HausMSicherung\ nicht im gewählten Laufwerk / gefunden." & vbCrLf & "Keine Rücksicherung möglich !"}, meldungen)
         Assert.True(Hole(Function() F.H5PSich2.LblListViewSichDirLeer.Visible))
         meldungen = Tu(Sub() F.H5PSich2.ButtonSich2Start.PerformClick())
@@ -113,7 +113,7 @@ Public Class SicherungTests
                     HausIn(alt, 12, "Gartenweg 5")
                     HausIn(neu, 12, "Gartenweg 5")
                 End Sub)
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich2))
+        Tu(Sub() F.HausMStart.MnuSichSich2.PerformClick())
         Tu(Sub() F.H5PSich2.ListViewSichDir.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = alt.TrimEnd("/"c)).Selected = True)
         ' menu item, answered No: the folder stays
         Dim meldungen = Tu(Sub() F.H5PSich2.MnuSich2SichOrdnerLoe.PerformClick(), DialogResult.No)
@@ -140,7 +140,7 @@ Public Class SicherungTests
                     H5PKonst.HausMDatenLw = Ordner & "HausMDaten/"
                     HausIn(H5PKonst.HausMDatenLw, 5, "Echtweg 2")
                 End Sub)
-        Tu(Sub() Oeffne(F.HausMStart.MnuStTestDatenCopy))
+        Tu(Sub() F.HausMStart.MnuStTestDatenCopy.PerformClick())
         Assert.Equal(" " & test, Hole(Function() F.H5PTestdatenCopy.LblTestdatenCopyTestLw2.Text))
         Assert.Equal({"3|Testweg 1"}, Zeilen(Function() F.H5PTestdatenCopy.ListViewTestdatenObjNr))
         Assert.Equal({"5|Echtweg 2", "|alle Zahlungen   ", "|alle HausM-Konten"}, Zeilen(Function() F.H5PTestdatenCopy.ListViewEchtObjNr))
@@ -158,7 +158,7 @@ Public Class SicherungTests
     <Fact>
     Public Sub OhneTestdatenWirdNichtsUebernommen()
         Starten(Sub() NeuesHaus(5, "Echtweg 2"))
-        Tu(Sub() Oeffne(F.HausMStart.MnuStTestDatenCopy))
+        Tu(Sub() F.HausMStart.MnuStTestDatenCopy.PerformClick())
         Assert.Empty(Zeilen(Function() F.H5PTestdatenCopy.ListViewTestdatenObjNr))
         Dim meldungen = Tu(Sub() F.H5PTestdatenCopy.ButtonTestdatenCopyStart.PerformClick())
         Assert.Equal({"Kein Haus in den Testdaten vorhanden !"}, meldungen)
@@ -180,14 +180,14 @@ Public Class SicherungTests
     Public Sub AnsichtSetztFarbeUndSchriftenFuerAlleBildschirme()
         Starten(Sub() NeuesHaus(12, "Gartenweg 5"))
         Dim farbe = System.Drawing.Color.FromArgb(200, 210, 220)
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich1))
+        Tu(Sub() F.HausMStart.MnuSichSich1.PerformClick())
         TuMit(Sub() F.H5PSich1.MnuAnsichtBsBackColor.PerformClick(), Waehle(farbe))
         Assert.Equal(farbe.ToArgb(), Hole(Function() F.H5PSich1.BackColor.ToArgb()))
         TuMit(Sub() F.H5PSich1.MnuAnsichtBsFontFelder.PerformClick(), Waehle(New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 10)))
         Assert.Equal(10.0F, Hole(Function() F.H5PSich1.ListViewSichObjNr.Font.Size))
-        Tu(Sub() F.H5PSich1.Dispose())
+        Tu(Sub() F.H5PSich1.MnuSich1Ende.PerformClick(), DialogResult.No)
 
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich2), DialogResult.OK)
+        Tu(Sub() F.HausMStart.MnuSichSich2.PerformClick(), DialogResult.OK)
         Assert.Equal(farbe.ToArgb(), Hole(Function() F.H5PSich2.BackColor.ToArgb()))
         TuMit(Sub() F.H5PSich2.MnuAnsichtBsFontMenus.PerformClick(), Waehle(New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 8, System.Drawing.FontStyle.Bold)))
         Assert.True(Hole(Function() F.H5PSich2.MenuStrip2.Font.Bold AndAlso F.H5PSich2.MenuStrip2.Font.Size = 8.0F))
@@ -208,29 +208,22 @@ Public Class SicherungTests
                         Tu(Sub() klick(c()))
                         Return H5PKonst.Hilfe.Split(ChrW(13))(0)
                     End Function
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich1))
+        Tu(Sub() F.HausMStart.MnuSichSich1.PerformClick())
         Assert.Equal("Hier stehen Ihre aktuellen Daten mit dem Datum der letzten Sicherung.", hilfe(Function() F.H5PSich1.LblListViewEchtObjNrHilfe))
         Assert.Equal("Bei jeder Sicherung wird ein neuer Ordner gebildet.", hilfe(Function() F.H5PSich1.LblSich1SichLw1Hilfe))
         Assert.Equal("Bei jeder Sicherung wird ein neuer Ordner gebildet.", hilfe(Function() F.H5PSich1.LblSich1SichObj1Hilfe))
-        Tu(Sub() Oeffne(F.HausMStart.MnuSichSich2), DialogResult.OK)
+        Tu(Sub() F.HausMStart.MnuSichSich2.PerformClick(), DialogResult.OK)
         Assert.Equal("Laufwerk für die Daten,", hilfe(Function() F.H5PSich2.LblSich2SichLwHilfe))
         Assert.Equal("Hier wählen Sie den Ordner mit den Daten zur Rücksicherung.", hilfe(Function() F.H5PSich2.LblListViewSichDirHilfe))
         Assert.Equal("Hier stehen Ihre aktuellen Daten,", hilfe(Function() F.H5PSich2.LblSich2EchtLw3Hilfe))
         ' Esc closes the restore form
         Tu(Sub() GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F.H5PSich2, {New KeyPressEventArgs(ChrW(27))}))
         Assert.False(Hole(Function() F.H5PSich2.Visible))
-        Tu(Sub() Oeffne(F.HausMStart.MnuStTestDatenCopy))
+        Tu(Sub() F.HausMStart.MnuStTestDatenCopy.PerformClick())
         Assert.Equal("Kopieren von links nach rechts", hilfe(Function() F.H5PTestdatenCopy.LblTestdatenCopyPfeilHilfe))
         Assert.Equal("Hier stehen Ihre Daten der echten Version.", hilfe(Function() F.H5PTestdatenCopy.LblTestdatenCopyEchtLw3Hilfe))
         Assert.Equal("Ordner der Testdaten:", hilfe(Function() F.H5PTestdatenCopy.LblTestdatenCopyTestLwHilfe))
         Tu(Sub() F.H5PTestdatenCopy.MnuTestdatenCopyEnde.PerformClick())
         Assert.False(Hole(Function() F.H5PTestdatenCopy.Visible))
-    End Sub
-
-    ' scratch: until the main window's menu pieces build
-    Private Shared Sub Oeffne(m As ToolStripMenuItem)
-        If m Is F.HausMStart.MnuSichSich1 Then F.H5PSich1.Show()
-        If m Is F.HausMStart.MnuSichSich2 Then F.H5PSich2.Show()
-        If m Is F.HausMStart.MnuStTestDatenCopy Then F.H5PTestdatenCopy.Show()
     End Sub
 End Class
