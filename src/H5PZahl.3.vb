@@ -493,10 +493,12 @@ Partial Friend Class H5PZahl
 				' ------------------------------------------------------------------------------------------------
 				If CShort(HausMStart.LVItemObjNr.SubItems(1).Text) = H5PKonst.H6ObjNr Then
 					HausMStart.LVItemObjNr.SubItems(4).Text = H5PKonst.HObjlZahl
-					' Rearranges "dd.MM.yyyy" into "yyyyMMdd" for column 8, so sorting that column
-					' as text gives date order.
-					H5PKonst.HText1 = VB.Right(H5PKonst.HObjlZahl, 4) & Mid(H5PKonst.HObjlZahl, 4, 2) & VB.Left(H5PKonst.HObjlZahl, 2)
-					HausMStart.LVItemObjNr.SubItems(8).Text = H5PKonst.HText1
+					' Columns 8 and 11 are the sort keys of the date (days since HDate1900 and days to
+					' HDate2100), as the main window builds them.
+					H5PKonst.HNumI = DateDiff(DateInterval.Day, H5PKonst.HDate1900, CDate(H5PKonst.HObjlZahl))
+					HausMStart.LVItemObjNr.SubItems(8).Text = FunNumDru60(H5PKonst.HNumI)
+					H5PKonst.HNumI = DateDiff(DateInterval.Day, CDate(H5PKonst.HObjlZahl), H5PKonst.HDate2100)
+					HausMStart.LVItemObjNr.SubItems(11).Text = FunNumDru60(H5PKonst.HNumI)
 					Exit For
 				End If 
 			Next 
@@ -505,7 +507,8 @@ Partial Friend Class H5PZahl
 			For	Each LVItemObjNr In ListViewObjNr.Items
 				If CShort(LVItemObjNr.SubItems(1).Text) = H5PKonst.H6ObjNr Then
 					LVItemObjNr.SubItems(4).Text = H5PKonst.HObjlZahl
-					LVItemObjNr.SubItems(8).Text = VB.Right(H5PKonst.HObjlZahl, 4) & Mid(H5PKonst.HObjlZahl, 4, 2) & VB.Left(H5PKonst.HObjlZahl, 2)
+					LVItemObjNr.SubItems(8).Text = HausMStart.LVItemObjNr.SubItems(8).Text
+					LVItemObjNr.SubItems(11).Text = HausMStart.LVItemObjNr.SubItems(11).Text
 					Exit For
 				End If 
 			Next 

@@ -175,6 +175,9 @@ Public Class ZahlungenTests
         ' Ende: the main window keeps the new date, H6DSYSM keeps the last payment for the next start
         Tu(Sub() F.H5PZahl.MnuZahlEnde.PerformClick())
         Assert.Equal(Heute, Hole(Function() F.HausMStart.ListViewObjNr.Items(0).SubItems(4).Text))
+        ' the sort keys of the date in the layout of the start (days since 1900 / to 2100)
+        Assert.Equal(FunNumDru60(CInt(DateDiff(DateInterval.Day, H5PKonst.HDate1900, Today))), Hole(Function() F.HausMStart.ListViewObjNr.Items(0).SubItems(8).Text))
+        Assert.Equal(FunNumDru60(CInt(DateDiff(DateInterval.Day, Today, H5PKonst.HDate2100))), Hole(Function() F.HausMStart.ListViewObjNr.Items(0).SubItems(11).Text))
         Assert.Equal(2, Hole(Function()
                                  SubSys6Open() : SubSys6GetH() : DateienSchliessen()
                                  Return H5PKonst.HSysZahlSatzNr
