@@ -341,6 +341,16 @@ Public Class AbrechnungTests
         Assert.False(Hole(Function() F.H5PAbr4.Enabled))
         Tu(Sub() F.H5PEhtAnz.Close())
         Assert.True(Hole(Function() F.H5PAbr4.Enabled))
+        ' Stammdaten Haus: modal, the form is enabled again when it closes
+        Dim haus As List(Of String) = Nothing
+        TuMit(Sub() F.H5PAbr4.MnuAnzStObj.PerformClick(), Function(dlg)
+                                                              If dlg.Name <> "H5PObj1Anz" Then Return False
+                                                              haus = F.H5PObj1Anz.LstObj1Anzeige.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToList()
+                                                              dlg.DialogResult = DialogResult.Cancel
+                                                              Return True
+                                                          End Function)
+        Assert.Contains(haus, Function(z) z.Contains("Gartenweg 5"))
+        Assert.True(Hole(Function() F.H5PAbr4.Enabled))
         ' Ansicht and Druckerschrift open their dialogs (H5PComDia1); the colour stays the main window's
         Dim dialoge As New List(Of String)
         Dim schliessen = Function(f As Form)
