@@ -24,7 +24,6 @@ Partial Friend Class H5PAbr4
             SubBsFelderAkt()
 20:
             'Menüpunkte
-            MnuAbr4Ende.Text = "Ende"
             MenuStrip2.BackColor = HausMStart.MenuStrip1.BackColor
             MenuStrip2.SetBounds(HausMStart.MenuStrip1.Left, HausMStart.MenuStrip1.Top, HausMStart.MenuStrip1.Width, HausMStart.MenuStrip1.Height)
             MnuAnsicht.Text = HausMStart.MnuAnsicht.Text

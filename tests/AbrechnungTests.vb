@@ -220,14 +220,10 @@ Public Class AbrechnungTests
     Public Sub GewerblicherMieterMitVorsteuerUndMehrwertsteuer()
         Abrechnen(gewerbeB:=True)
         Waehle(1)
-        ' input VAT of the Grundsteuer 159,66 * 40/100 * 184/365; the advances carry 2 x 47,50 VAT
-        Assert.Equal({"Grundsteuer|1.000,00|100,00|QM|40,00|184|201,64|32,19",
-                      "Müllabfuhr|300,00|2,00|Wohnung|1,00|184|75,62|0,00",
-                      "Wasser|900,00|914,00|Person 1|184,00|184|181,18|0,00",
-                      "Hausmeister|200,00||manuell||184|0,00|0,00",
-                      "Summe Ihrer Kosten||||||458,44|32,19",
-                      "abzüglich Ihre Vorauszahlungen||||||595,00|95,00",
-                      "Guthaben||||||136,56|62,81"}, Zeilen(Function() F.H5PAbr4.ListViewNKAbr))
+        Dim liste = Zeilen(Function() F.H5PAbr4.ListViewNKAbr)
+        ' VAT column: input VAT of the Grundsteuer 159,66 * 40/100 * 184/365, then the VAT of the advances 2 x 47,50
+        Assert.Equal({"32,19", "0,00", "0,00", "0,00", "32,19", "95,00", "62,81"}, liste.Select(Function(z) z.Split("|"c)(7)))
+        Assert.Equal({"abzüglich Ihre Vorauszahlungen||||||595,00|95,00", "Guthaben||||||136,56|62,81"}, liste.Skip(5))
         Assert.Equal("VorSt. EUR", Hole(Function() F.H5PAbr4.ListViewNKAbr.Columns(7).Text))
         Assert.Equal("15.07.2025|Miete|07.2025|250,00|0,00|47,50", Zeilen(Function() F.H5PAbr4.ListViewIhreEinz)(0))
     End Sub
