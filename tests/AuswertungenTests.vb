@@ -127,6 +127,19 @@ Public Class AuswertungenTests
         Return seiten
     End Function
 
+    Private Shared Function Offen(name As String) As Boolean
+        Return Hole(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = name AndAlso f.Visible))
+    End Function
+
+    ''' <summary>A click on a control through its own Click event (labels have no PerformClick).</summary>
+    Private Shared Sub Klick(c As Func(Of Control))
+        Tu(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c(), {EventArgs.Empty}))
+    End Sub
+
+    Private Shared Function Menue(form As Form, name As String) As ToolStripMenuItem
+        Return CType(form.GetType().GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase).GetValue(form), ToolStripMenuItem)
+    End Function
+
     <Fact>
     Public Sub MwStEinzelnachweisZeigtDieMieterzahlungenMitMwSt()
         Oeffnen(Function() F.HausMStart.MnuAusMwSt)
@@ -135,7 +148,7 @@ Public Class AuswertungenTests
         Assert.Equal({"03.01.2026|Miete Jan|500,00|95,00|32", "|Summe EUR|500,00|95,00|"},
                      Zeilen(Function() F.H5PMwSt.ListViewAnzeige, 1, 4, 6, 8, 16))
         ' sorting by MwSt. descending keeps the totals row last
-        For klick = 1 To 2
+        For n = 1 To 2
             Tu(Sub() GetType(ListView).GetMethod("OnColumnClick", BindingFlags.Instance Or BindingFlags.NonPublic).
                      Invoke(F.H5PMwSt.ListViewAnzeige, {New ColumnClickEventArgs(8)}))
         Next
@@ -165,6 +178,13 @@ Public Class AuswertungenTests
         Assert.Equal("Anzahl Zahlungen 6", Hole(Function() F.H5PJourAlle.LblAnzahl.Text))
         Assert.Equal("Zahlungen nach dem bis-Datum 1", Hole(Function() F.H5PJourAlle.LblNachBisDatum.Text))
         Assert.Equal("Summe EUR|95,00|65,00", Zeilen(Function() F.H5PJourAlle.ListViewAnzeige, 4, 8, 10).Last())
+        ' sorted by Betrag, up and down; the totals row stays last
+        For Each richtung In {"Strom alt|Strom H7|Police|Miete Feb|Miete Jan|Summe EUR", "Miete Jan|Strom alt|Summe EUR"}
+            Tu(Sub() GetType(ListView).GetMethod("OnColumnClick", BindingFlags.Instance Or BindingFlags.NonPublic).
+                     Invoke(F.H5PJourAlle.ListViewAnzeige, {New ColumnClickEventArgs(6)}))
+            Dim texte = Zeilen(Function() F.H5PJourAlle.ListViewAnzeige, 4)
+            Assert.Equal(richtung, String.Join("|", If(richtung.StartsWith("Strom"), {texte(0)}.Concat(texte.Skip(3)), {texte(0), texte(6), texte(7)})))
+        Next
         Tu(Sub() F.H5PJourAlle.DTPVon.Value = New Date(2026, 1, 1))
         Tu(Sub() F.H5PJourAlle.ButtonAnzNeu.PerformClick())
         Assert.Equal("Zahlungen vor dem von-Datum 1", Hole(Function() F.H5PJourAlle.LblVorVonDatum.Text))
@@ -220,6 +240,13 @@ Public Class AuswertungenTests
         Tu(Sub() F.H5PObjAu.ButtonObjAuAbMoAnzNeu.PerformClick())
         Assert.Equal({"1||", "1||0,00", "2||", "2|10.02.2026|300,00", "2||300,00"},
                      Zeilen(Function() F.H5PObjAu.ListViewAnzeige, 0, 1, 4))
+        Assert.Equal({"keine Zahlung zum Löschen markiert !" & vbCrLf & "Die Zahlung wird in der Datums-Zeile zum Löschen markiert !"},
+                     Tu(Sub() F.H5PObjAu.MnuObjAuLoe.PerformClick()))
+        Tu(Sub() F.H5PObjAu.ListViewAnzeige.Items(3).Selected = True)
+        Tu(Sub() F.H5PObjAu.MnuObjAuLoe.PerformClick(), DialogResult.Yes)
+        Assert.Equal({"1||", "1||0,00", "2||", "2||0,00"}, Zeilen(Function() F.H5PObjAu.ListViewAnzeige, 0, 1, 4))
+        Tu(Sub() F.H5PObjAu.DTPObjAuAbMoVon.Value = New Date(2026, 3, 1))
+        Assert.Equal({"Abrechnungsmonate von-bis prüfen !"}, Tu(Sub() F.H5PObjAu.ButtonObjAuAbMoAnzNeu.PerformClick()))
     End Sub
 
     <Fact>
@@ -233,6 +260,93 @@ Public Class AuswertungenTests
         Assert.False(Hole(Function() Application.OpenForms.OfType(Of H5PMwSt).Any()))
         Assert.Equal(2, Hole(Function() F.HausMStart.ListViewObjNr.Items.Count))
         Assert.Equal("12", Hole(Function() F.HausMStart.ListViewObjNr.SelectedItems(0).SubItems(1).Text.Trim()))
+    End Sub
+
+    <Fact>
+    Public Sub ZahlungenEinesAusgabenkontosAbDemMonatNachDerAbrechnung()
+        Starten(AddressOf Daten)
+        Tu(Sub() F.HausMStart.ListViewObjNr.Items(1).Selected = True)
+        Tu(Sub() F.HausMStart.MnuBuchZahl.PerformClick())
+        Tu(Sub() F.H5PZahl.ListViewVKto1.Items.Cast(Of ListViewItem).First(Function(z) z.SubItems(1).Text.Trim() = "1").Selected = True)
+        Tu(Sub() F.H5PZahl.MnuAnzObjAu.PerformClick())
+        ' the settlement ends with 31.12.2025, so the bookings of January 2026 are the first shown
+        Assert.Equal({"15.01.2026|119,00|19,00", "|119,00|19,00"}, Zeilen(Function() F.H5PObjAuAnz.ListViewAnzeige, 3, 6, 7))
+        Tu(Sub() F.H5PObjAuAnz.MnuObjAuAnzEnde.PerformClick())
+        Assert.True(Hole(Function() F.H5PZahl.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub StammdatenAnsichtHilfeUndMenueJederAuswertung()
+        Starten(AddressOf Daten)
+        Dim dialoge = 0
+        For Each auswertung In {"MnuJourAlle H5PJourAlle", "MnuJourHaus H5PJourHaus", "MnuAusObjAu H5PObjAu",
+                                "MnuAusEinUeb H5PEinUeb", "MnuAusVorSt H5PVorSt", "MnuAusMwSt H5PMwSt"}
+            Dim eigenes = auswertung.Split(" "c)(0), form = auswertung.Split(" "c)(1)
+            Dim fenster As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = form)
+            Tu(Sub() Menue(F.HausMStart, eigenes).PerformClick())
+            Assert.Equal({"Falscher Aufruf !" & vbCrLf & "Sie befinden sich bereits im Programm " & H5PKonst.HProgBez},
+                         Tu(Sub() Menue(fenster(), eigenes).PerformClick()))
+            If form <> "H5PJourAlle" Then
+                Tu(Sub() Menue(fenster(), "MnuAnzStObj").PerformClick())
+                Assert.False(Hole(Function() fenster().Enabled), form)
+                Assert.True(Offen("H5PObj1Anz"), form)
+                Tu(Sub() F.H5PObj1Anz.Close())
+                Assert.True(Hole(Function() fenster().Enabled), form)
+            End If
+            TuMit(Sub() Menue(fenster(), "MnuAnsichtBsFontFelder").PerformClick(),
+                  Function(d)
+                      dialoge += 1
+                      d.DialogResult = DialogResult.Cancel
+                      Return True
+                  End Function)
+            For Each fragezeichen In Hole(Function() fenster().Controls.OfType(Of Label).Where(Function(l) l.Text = "?").ToList())
+                Klick(Function() fragezeichen)
+            Next
+            For Each ziel In {"MnuStObj H5PObj1", "MnuStVKto H5PVKto1", "MnuStEht H5PEht1", "MnuStAnw H5PAnw", "MnuStAnz H5PAnzSt",
+                              "MnuStTermigO H5PTermigO", "MnuStWordgO H5PWordgO", "MnuBuchZahl H5PZahl", "MnuBuchLoe H5PBuLoe",
+                              "MnuJourAlle H5PJourAlle", "MnuJourHaus H5PJourHaus", "MnuAusEinz H5PEinz", "MnuAusObjAu H5PObjAu",
+                              "MnuAusEinUeb H5PEinUeb", "MnuAusVorSt H5PVorSt", "MnuAusMwSt H5PMwSt", "MnuAbrManA H5PManA",
+                              "MnuAbrAbr H5PAbr1", "MnuSichSich1 H5PSich1", "MnuSichSich2 H5PSich2"}
+                Dim menu = ziel.Split(" "c)(0), zielForm = ziel.Split(" "c)(1)
+                If menu = eigenes Then Continue For
+                ' The evaluation closes and the chosen program opens (and is closed again here).
+                Dim offen = Hole(Function()
+                                     Menue(F.HausMStart, eigenes).PerformClick()
+                                     Menue(fenster(), menu).PerformClick()
+                                     Dim sichtbar = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name).ToList()
+                                     Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = zielForm).Dispose()
+                                     Return sichtbar
+                                 End Function)
+                Assert.DoesNotContain(form, offen)
+                Assert.Contains(zielForm, offen)
+            Next
+        Next
+        Assert.Equal(6, dialoge)
+    End Sub
+
+    <Fact>
+    Public Sub DruckerschriftUndVorschauBeiderListen()
+        Oeffnen(Function() F.HausMStart.MnuAusEinUeb)
+        HausWaehlen(Function() F.H5PEinUeb.ListViewObjNr, "12")
+        Dim dialoge As New List(Of String)
+        Dim abbrechen As Func(Of Form, Boolean) = Function(d)
+                                                      dialoge.Add(d.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(d)?.GetType().Name)
+                                                      d.DialogResult = DialogResult.Cancel
+                                                      Return True
+                                                  End Function
+        ' (Seite einrichten needs an installed printer: its page settings end the program here.)
+        TuMit(Sub() F.H5PEinUeb.Druckerschrift.PerformClick(), abbrechen)
+        Assert.Equal({"FontDialog"}, dialoge)
+        Assert.Equal(1, Vorschau(Sub() F.H5PEinUeb.Druckvorschau.PerformClick()))
+        Assert.StartsWith("Einnahmenüberschussrechnung, Buchungsdatum 01.01.2026 - ", H5PKonst.HTextUeb1)
+        ' Ausgaben für ein Haus prints all accounts; every run starts with page 1
+        Tu(Sub() F.H5PEinUeb.MnuAusObjAu.PerformClick())
+        HausWaehlen(Function() F.H5PObjAu.ListViewObjNr, "12")
+        For n = 1 To 2
+            Assert.Equal(1, Vorschau(Sub() F.H5PObjAu.DruckvorschauAlle.PerformClick()))
+            Assert.Equal(1, H5PKonst.SZ)
+        Next
+        Assert.True(Hole(Function() F.H5PObjAu.RadioObjAuAlleKonten.Checked))
     End Sub
 
 End Class
