@@ -40,7 +40,7 @@ Public Class HaeuserTests
     End Sub
 
     Private Shared Sub HaeuserOeffnen()
-        Tu(Sub() F.H5PObj1.Show()) ' TEMP until integration: F.HausMStart.MnuStObj.PerformClick()
+        Tu(Sub() F.HausMStart.MnuStObj.PerformClick())
     End Sub
 
     ''' <summary>Reads house nr through the program's routines (on the UI thread).</summary>
@@ -287,5 +287,142 @@ Public Class HaeuserTests
         Dim zeilen = CType(GetType(H5PObj1).GetField("TObj1DruZeilen", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o), List(Of String()))
         Assert.Contains(zeilen, Function(z) z(0) = "Haus Straße " AndAlso z(1) = "Gartenweg 5")
         Assert.Contains(zeilen, Function(z) z(0) = "Zusatz 1" AndAlso z(1).Trim() = "0,000")
+    End Sub
+    ''' <summary>A click on a label or other control without PerformClick.</summary>
+    Friend Shared Sub Klick(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub SummenUndStammdatenAnzeigeGebenIhrenAufruferWiederFrei()
+        Starten(AddressOf ZweiHaeuser)
+        HaeuserOeffnen()
+        Dim o = Hole(Function() F.H5PObj1)
+        Tu(Sub()
+               o.ListViewObjNr.Items(1).Selected = True
+               o.MnuAnzEhtSuAbr.PerformClick()
+           End Sub)
+        Assert.False(Hole(Function() o.Enabled))
+        Assert.True(Hole(Function() F.H5PEhtSuAbr.Visible))
+        Tu(Sub() F.H5PEhtSuAbr.Close())
+        Assert.True(Hole(Function() o.Enabled))
+
+        Tu(Sub() o.MnuObj1Ende.PerformClick())
+        Tu(Sub()
+               F.HausMStart.ListViewObjNr.Items(1).Selected = True
+               F.HausMStart.MnuAnzStObj.PerformClick()
+           End Sub)
+        Assert.False(Hole(Function() F.HausMStart.Enabled))
+        Dim zeilen = Hole(Function() F.H5PObj1Anz.LstObj1Anzeige.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToList())
+        Assert.Equal("Haus Nr. 12", zeilen(0))
+        Assert.EndsWith(" Gartenweg 5", zeilen(1))
+        Assert.Contains("letzte Nebenk.-Abrechnung bis zum 31.12.2025", zeilen)
+        Tu(Sub() F.H5PObj1Anz.MnuObj1AnzEnde.PerformClick())
+        Assert.True(Hole(Function() F.HausMStart.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub HilfeAnsichtNavigationUndSpeicherfrageBeimSchliessen()
+        Starten(AddressOf ZweiHaeuser)
+        HaeuserOeffnen()
+        Dim o = Hole(Function() F.H5PObj1)
+        Dim dialoge = 0
+        Dim meldungen = TuMit(Sub()
+                                  o.ListViewObjNr.Items(1).Selected = True
+                                  Klick(o.LblObj1Tab0ObjNrHilfe)
+                                  Assert.Contains("Eine Änderung ist später nicht mehr möglich.", H5PKonst.Hilfe)
+                                  Klick(o.LblObj1Tab2ZusAllgHilfe)
+                                  Assert.StartsWith("Zusatzschlüssel:", H5PKonst.Hilfe)
+                                  Klick(o.LblObj1Tab0BkBICHilfe)
+                                  Assert.StartsWith("Der BIC", H5PKonst.Hilfe)
+                                  o.MnuAnsichtBsFontFelder.PerformClick()
+                                  o.Druckerschrift.PerformClick()
+                                  o.TxtObj1Tab0Str.Text = "Gartenweg 9"
+                                  Taste(o, "9"c)
+                                  o.MnuObj1Ende.PerformClick()
+                              End Sub, Function(f)
+                                           dialoge += 1
+                                           Return False
+                                       End Function, DialogResult.Yes)
+        Assert.Equal({"Soll der Bildschirm noch gespeichert werden ?"}, meldungen)
+        Assert.Equal(2, dialoge)
+        Assert.Equal({"  7", " 12"}, Nummern(Hole(Function() F.HausMStart.ListViewObjNr)))
+        Assert.Equal("Gartenweg 9", Hole(Function() F.HausMStart.ListViewObjNr.Items(1).SubItems(2).Text))
+        HausLesen(12)
+        Assert.Equal("Gartenweg 9", H5PKonst.HObjStr.Trim())
+
+        ' another program part: this form closes, the other opens
+        HaeuserOeffnen()
+        Tu(Sub() Hole(Function() F.H5PObj1).MnuStAnw.PerformClick())
+        Assert.True(Hole(Function() F.H5PAnw.Visible))
+    End Sub
+
+    ' ---------------------------------------------------------------- Hausverwaltung (H5PAnw)
+
+    <Fact>
+    Public Sub HausverwaltungErfassenAendernLoeschenUndHauptlisteFolgt()
+        Starten(Sub() NeueHausverwaltung(3, "Muster"))
+        Tu(Sub() F.HausMStart.MnuStAnw.PerformClick())
+        Dim a = Hole(Function() F.H5PAnw)
+        Assert.Equal("Muster", Hole(Function() a.TxtAnwName1.Text))
+        Assert.False(Hole(Function() a.TxtAnwNr.Enabled))
+        Dim meldungen = Tu(Sub()
+                               a.MnuAnwLoe.PerformClick()
+                               a.MnuAnwErf.PerformClick()
+                               a.TxtAnwNr.Text = "3"
+                               a.ButtonAnwSp.PerformClick()
+                               a.TxtAnwNr.Text = "5"
+                               a.TxtAnwName1.Text = "Verwaltung Süd"
+                               a.TxtAnwStr.Text = "Hauptstr. 1"
+                               a.RadioAnwBk.Checked = True
+                               a.ButtonAnwSp.PerformClick()
+                           End Sub)
+        Assert.Equal(2, meldungen.Count)
+        Assert.StartsWith("Löschung nicht möglich !", meldungen(0))
+        Assert.Contains("Hausverwaltung Nr. 3 bereits vorhanden !", meldungen(1))
+        Tu(Sub()
+               H5PKonst.H6AnwNr = 5
+               SubAnwOpen()
+               SubAnwGetH()
+               DateienSchliessen()
+           End Sub)
+        Assert.Equal("Verwaltung Süd", H5PKonst.HAnwName1.Trim())
+        Assert.Equal("Betriebs", H5PKonst.HAnwBkNk)
+        Assert.Equal({"  3", "  5"}, Nummern(a.ListViewAnwNr))
+        Tu(Sub() Spalte(a.ListViewAnwNr, 1))
+        Assert.Equal({"  5", "  3"}, Nummern(a.ListViewAnwNr))
+
+        ' change, Abbruch, delete
+        meldungen = Tu(Sub()
+                           a.ListViewAnwNr.Items(1).Selected = True
+                           a.TxtAnwName1.Text = "Muster & Co"
+                           a.ButtonAnwSp.PerformClick()
+                           a.TxtAnwName1.Text = "Irgendwer"
+                           a.ButtonAnwAbbruch.PerformClick()
+                           Assert.Equal("Muster & Co", a.TxtAnwName1.Text)
+                           a.ListViewAnwNr.SelectedItems.Clear()
+                           a.ListViewAnwNr.Items(1).Selected = True
+                           a.MnuAnwLoe.PerformClick()
+                       End Sub, DialogResult.Yes)
+        Assert.Equal({"Hausverwaltung-Nr. 5 löschen ?", "Hausverwaltung Nr. 5 ist gelöscht !"}, meldungen)
+        Assert.False(File.Exists(Ordner & "H6DANWM.005"))
+        Tu(Sub() a.MnuAnwEnde.PerformClick())
+        Assert.Equal({"  3"}, Nummern(Hole(Function() F.HausMStart.ListViewAnwNr)))
+        Assert.StartsWith("Muster & Co", Hole(Function() F.HausMStart.ListViewAnwNr.Items(0).SubItems(2).Text))
+    End Sub
+
+    <Fact>
+    Public Sub HausverwaltungHilfeAnsichtUndNavigation()
+        Starten(Sub() NeueHausverwaltung(3, "Muster"))
+        Tu(Sub() F.HausMStart.MnuStAnw.PerformClick())
+        Dim a = Hole(Function() F.H5PAnw)
+        Dim meldungen = Tu(Sub()
+                               Klick(a.LblAnwNrHilfe)
+                               Assert.StartsWith("Hier erfassen Sie Ihre eigenen Daten als Verwalter.", H5PKonst.Hilfe)
+                               a.MnuAnsichtBsFontMenus.PerformClick()
+                               a.MnuStVKto.PerformClick()
+                           End Sub)
+        Assert.False(Hole(Function() a.Visible))
+        Assert.True(Hole(Function() F.H5PVKto1.Visible))
     End Sub
 End Class
