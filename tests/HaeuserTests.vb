@@ -39,6 +39,22 @@ Public Class HaeuserTests
         SubVKtoTLaden()
     End Sub
 
+    ''' <summary>Writes payment record satz (ZAL61, 100 EUR, 01.03.2025) of house haus on account
+    ''' konto through SubZalForm/SubZalPutH.</summary>
+    Friend Shared Sub NeueZahlung(satz As Integer, haus As Short, konto As Short)
+        SubZalForm()
+        H5PKonst.HZalSKZ = "ZAL61"
+        H5PKonst.HZalObjNr = haus
+        H5PKonst.HZalVKtoNr = konto
+        H5PKonst.HZalAus = 100
+        H5PKonst.HZalDat = "01.03.2025"
+        H5PKonst.HZalAbMo = "03.2025"
+        H5PKonst.HZalSatzNr = satz
+        SubZalOpen()
+        SubZalPutH()
+        DateienSchliessen()
+    End Sub
+
     Private Shared Sub HaeuserOeffnen()
         Tu(Sub() F.HausMStart.MnuStObj.PerformClick())
     End Sub
@@ -197,21 +213,9 @@ Public Class HaeuserTests
                     SubEhtPutH()
                     DateienSchliessen()
                     NeuesKonto(3, "Wasser", 1)
-                    Dim z = 0
-                    For Each haus As Short In {12, 7, 12}
-                        z += 1
-                        SubZalForm()
-                        H5PKonst.HZalAus = 100
-                        H5PKonst.HZalSKZ = "ZAL61"
-                        H5PKonst.HZalObjNr = haus
-                        H5PKonst.HZalVKtoNr = 3
-                        H5PKonst.HZalDat = "01.03.2025"
-                        H5PKonst.HZalAbMo = "03.2025"
-                        H5PKonst.HZalSatzNr = z
-                        SubZalOpen()
-                        SubZalPutH()
-                        DateienSchliessen()
-                    Next
+                    NeueZahlung(1, 12, 3)
+                    NeueZahlung(2, 7, 3)
+                    NeueZahlung(3, 12, 3)
                 End Sub)
         Assert.True(File.Exists(Ordner & "H6D012.EHT"))
         HaeuserOeffnen()

@@ -113,21 +113,9 @@ Public Class KontenTests
     Public Sub KontoLoeschenLeertKontoUndSeineZahlungen()
         Starten(Sub()
                     ZweiKonten()
-                    Dim z = 0
-                    For Each konto As Short In {3, 12, 3}
-                        z += 1
-                        SubZalForm()
-                        H5PKonst.HZalSKZ = "ZAL61"
-                        H5PKonst.HZalObjNr = 7
-                        H5PKonst.HZalVKtoNr = konto
-                        H5PKonst.HZalAus = 50
-                        H5PKonst.HZalDat = "01.03.2025"
-                        H5PKonst.HZalAbMo = "03.2025"
-                        H5PKonst.HZalSatzNr = z
-                        SubZalOpen()
-                        SubZalPutH()
-                        DateienSchliessen()
-                    Next
+                    HaeuserTests.NeueZahlung(1, 7, 3)
+                    HaeuserTests.NeueZahlung(2, 7, 12)
+                    HaeuserTests.NeueZahlung(3, 7, 3)
                 End Sub)
         Dim k = KontenOeffnen()
         Dim meldungen = Tu(Sub() k.MnuVKto1Loe.PerformClick(), DialogResult.Yes)
