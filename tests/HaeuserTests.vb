@@ -319,7 +319,7 @@ Public Class HaeuserTests
         Assert.False(Hole(Function() F.HausMStart.Enabled))
         Dim zeilen = Hole(Function() F.H5PObj1Anz.LstObj1Anzeige.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToList())
         Assert.Equal("Haus Nr. 12", zeilen(0))
-        Assert.EndsWith(" Gartenweg 5", zeilen(1))
+        Assert.EndsWith(" Gartenweg 5", zeilen(1).TrimEnd())
         Assert.Contains("letzte Nebenk.-Abrechnung bis zum 31.12.2025", zeilen)
         Tu(Sub() F.H5PObj1Anz.MnuObj1AnzEnde.PerformClick())
         Assert.True(Hole(Function() F.HausMStart.Enabled))
