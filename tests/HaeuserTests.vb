@@ -357,8 +357,11 @@ Public Class HaeuserTests
 
         ' another program part: this form closes, the other opens
         HaeuserOeffnen()
-        Tu(Sub() Hole(Function() F.H5PObj1).MnuStAnw.PerformClick())
-        Assert.True(Hole(Function() F.H5PAnw.Visible))
+        Tu(Sub() F.H5PObj1.MnuStAnw.PerformClick())
+        Assert.True(Hole(Function() F.H5PAnw.Visible AndAlso Not F.H5PObj1.Visible))
+        HaeuserOeffnen()
+        Tu(Sub() F.H5PObj1.MnuJourHaus.PerformClick())
+        Assert.True(Hole(Function() F.H5PJourHaus.Visible AndAlso Not F.H5PObj1.Visible))
     End Sub
 
     ' ---------------------------------------------------------------- Hausverwaltung (H5PAnw)

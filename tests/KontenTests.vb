@@ -171,5 +171,8 @@ Public Class KontenTests
         k = KontenOeffnen()
         Tu(Sub() k.MnuStObj.PerformClick())
         Assert.True(Hole(Function() F.H5PObj1.Visible))
+        k = KontenOeffnen()
+        Tu(Sub() k.MnuJourAlle.PerformClick())
+        Assert.True(Hole(Function() F.H5PJourAlle.Visible AndAlso Not k.Visible))
     End Sub
 End Class
