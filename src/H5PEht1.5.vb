@@ -72,6 +72,9 @@ Partial Friend Class H5PEht1
                 Me.Cursor = Cursors.WaitCursor
 
                 Me.Cursor = Cursors.WaitCursor
+                ' SubZalGetH blanks every booking whose account is not in the account table, so
+                ' the table is loaded first, as the booking deletion does.
+                SubVKtoTLaden()
                 SubZalOpen()
                 ' Each booking record is 500 bytes, so the count is the file length divided by
                 ' 500; 25000 bytes gives records 1 to 50. Int drops a partial record at the end.
