@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Drawing.Printing
 
 ''' <summary>
 ''' Tenants: "Mieter für ein Haus bearbeiten" (H5PEht1) and the short display H5PEhtAnz, each job
@@ -395,40 +394,52 @@ Public Class MieterTests
         Assert.True(Hole(Function() F.HausMStart.ListViewObjNr.Items(0).Selected))
     End Sub
 
+    ''' <summary>Printer font and the print dialog; preview and page setup need an installed printer,
+    ''' which this machine has not (Mono: InvalidPrinterException).</summary>
     <Fact>
-    Public Sub MieterDruckenZeigtDieVorschauDesGewaehltenMieters()
+    Public Sub MieterDruckenOeffnetDruckerschriftUndDruckdialog()
         Starten(Sub()
                     Haus4()
                     Mieter(1, 0, "ALT", "Alt")
-                    Mieter(2, 0, "BERG", "Berg")
                 End Sub)
         MieterOeffnen()
         Dim eht = Hole(Function() F.H5PEht1)
-        Waehlen("BERG")
-        Tu(Sub() H5PKonst.HEhtAlphaCode = "")
-        Dim vorschau As PrintDocument = Nothing
-        Dim meldungen = TuMit(Sub() eht.Druckvorschau.PerformClick(),
-                              Function(dialog)
-                                  If TypeOf dialog Is PrintPreviewDialog Then vorschau = CType(dialog, PrintPreviewDialog).Document
-                                  Return False
-                              End Function)
+        Dim dialoge As Integer = 0
+        Dim meldungen = TuMit(Sub()
+                                  eht.DruckerSchrift.PerformClick()
+                                  eht.Drucken.PerformClick()
+                              End Sub, Function(dialog)
+                                           dialoge += 1
+                                           Return False
+                                       End Function)
         Assert.Empty(meldungen)
-        Assert.Same(Hole(Function() eht.PrintDocument1), vorschau)
-        ' the page was drawn: one page, for the selected tenant read again, down to the extra keys
-        Assert.Equal(1, H5PKonst.SZ)
-        Assert.Equal("BERG", H5PKonst.HEhtAlphaCode.Trim())
-        Assert.True(H5PKonst.YPos > H5PKonst.HSysDruRandOben + 45 * H5PKonst.HDruZeilenhoehe)
-        ' printer dialogs: nothing happens when they are cancelled
-        Dim dialoge As New List(Of String)
-        TuMit(Sub()
-                  eht.SeiteEinrichten.PerformClick()
-                  eht.DruckerSchrift.PerformClick()
-                  eht.Drucken.PerformClick()
-              End Sub, Function(dialog)
-                           dialoge.Add(dialog.GetType().Name)
-                           Return False
-                       End Function)
-        Assert.Contains("PageSetupDialog", String.Join(" ", dialoge))
+        Assert.Equal(2, dialoge)
+        Assert.True(Hole(Function() eht.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub StammdatenMieterAnzeigenAusZahlungenLoeschen()
+        Starten(Sub()
+                    Haus4()
+                    Konto5()
+                    Mieter(1, 0, "ALT", "Alt", Sub()
+                                                   H5PKonst.HEhtZ1Nr = "W-17" : H5PKonst.HEhtZ1Anf = 100 : H5PKonst.HEhtZ1End = 112.5D
+                                               End Sub)
+                End Sub)
+        Tu(Sub() F.HausMStart.MnuBuchLoe.PerformClick())
+        Dim buLoe = Hole(Function() F.H5PBuLoe)
+        Tu(Sub() buLoe.ListViewEhtNr.Items(0).Selected = True)
+        Assert.Empty(Tu(Sub() buLoe.MnuAnzEhtStamm.PerformClick()))
+        Dim anz = Hole(Function() F.H5PEhtAnz)
+        Assert.True(Hole(Function() anz.Visible))
+        Assert.False(Hole(Function() buLoe.Enabled))
+        Dim zeilen = Hole(Function() anz.LstEhtAnzeige.Items.Cast(Of Object).Select(Function(z) z.ToString()).ToList())
+        Assert.Equal("Mieter Nr.      1/0 ", zeilen(0))
+        Assert.StartsWith("Name 1. Zeile   Alt", zeilen(2))
+        Assert.Contains(zeilen, Function(z) z.StartsWith("Wasser") AndAlso z.Contains("W-17") AndAlso z.EndsWith("12,500 "))
+        Tu(Sub() anz.MnuEhtAnzEnde.PerformClick())
+        Assert.False(Hole(Function() anz.Visible))
+        Assert.True(Hole(Function() buLoe.Enabled))
     End Sub
 
     <Fact>
@@ -439,6 +450,9 @@ Public Class MieterTests
                 End Sub)
         MieterOeffnen()
         Dim eht = Hole(Function() F.H5PEht1)
+        ' Stammdaten: this program is open already
+        Assert.Equal({"Falscher Aufruf !" & vbNewLine & "Sie befinden sich bereits im Programm HausM.3.0 Mieter für ein Haus bearbeiten"},
+                     Tu(Sub() eht.MnuStEht.PerformClick()))
         ' Summen der Verteilerschlüssel: this form waits until the sums are closed
         Tu(Sub() eht.MnuAnzEhtSuAbr.PerformClick())
         Assert.True(Hole(Function() F.H5PEhtSuAbr.Visible))
@@ -455,9 +469,7 @@ Public Class MieterTests
         Assert.StartsWith("Die Mieter-Nr. ist 2-teilig:", H5PKonst.Hilfe)
         Tu(Sub() Ereignis(eht.LblEht1Tab3Ueb1Hilfe, "OnClick", EventArgs.Empty))
         Assert.StartsWith("Personenschlüssel:", H5PKonst.Hilfe)
-        ' Stammdaten menu: this program is open already; another one closes it
-        Assert.Equal({"Falscher Aufruf !" & vbNewLine & "Sie befinden sich bereits im Programm HausM.3.0 Mieter für ein Haus bearbeiten"},
-                     Tu(Sub() eht.MnuStEht.PerformClick()))
+        ' another program of the Stammdaten menu closes this one
         Tu(Sub() eht.MnuStObj.PerformClick())
         Assert.False(Hole(Function() eht.Visible))
         Assert.True(Hole(Function() F.H5PObj1.Visible))
