@@ -367,13 +367,7 @@ Partial Friend Class H5PAnzSt
 
 
 200:
-			' Without account master data, Load stops here and the house list stays empty.
 			SubVKtoTLaden()
-			If HTVKtoGeladen = False Then
-				MsgBox("Die Stammdaten für die HausM-Konten fehlen in diesem Haus !" & vbNewLine & "Keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
-				'NONFATALE FEHLERMELDUNG
-				Exit Sub
-			End If
 
 			'5. HausM-Nr aus Hausverzeichnis in Listview6 übertragen
 			If HausMStart.ListViewObjNr.Items.Count = 0 Then
@@ -385,6 +379,14 @@ Partial Friend Class H5PAnzSt
 			' SubListViewObjNrFuellen repeats the empty check with an information box; Load has
 			' already returned on that case.
 			SubListViewObjNrFuellen()
+
+			' Without account master data, Load stops here; the house list is filled first, so
+			' FormClosing gives the main window its list back.
+			If HTVKtoGeladen = False Then
+				MsgBox("Die Stammdaten für die HausM-Konten fehlen in diesem Haus !" & vbNewLine & "Keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
+				'NONFATALE FEHLERMELDUNG
+				Exit Sub
+			End If
 
 		Catch ex As Exception
 			HSubFehlerText1 = "Fehler in der Routine " & Name & ".+Load !" & vbNewLine & "Fehlerzeile = " & Err.Erl
