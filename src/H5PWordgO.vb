@@ -183,6 +183,7 @@ Friend Class H5PWordgO
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			For Each LVItemAnzeige In ListViewAnzeige.SelectedItems
 				HText1 = LVItemAnzeige.SubItems(3).Text 'Feld-EhtSatznr
+				MsgBox("hier ÜbergabeMarkierteEht, EhtSatzNr = " & HText1)
 				If IsNumeric(HText1) = False Then
 					MsgBox("falsche Eht-SatzNr., interner Fehler !", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, HProgBez)
 					Exit Sub
