@@ -125,13 +125,7 @@ Public Class HauptfensterTests
     <Fact>
     Public Sub AnsichtHintergrundfarbeWirdGespeichertUndAngewendet()
         Starten()
-        TuMit(Sub() F.HausMStart.MnuAnsichtBsBackColor.PerformClick(),
-              Function(dlg)
-                  Dim cd = CType(dlg.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), ColorDialog)
-                  cd.Color = System.Drawing.Color.FromArgb(200, 100, 50)
-                  dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                  Return True
-              End Function)
+        TuMit(Sub() F.HausMStart.MnuAnsichtBsBackColor.PerformClick(), Waehle(System.Drawing.Color.FromArgb(200, 100, 50)))
         Assert.Equal(System.Drawing.Color.FromArgb(200, 100, 50).ToArgb(), Hole(Function() F.HausMStart.BackColor.ToArgb()))
         Tu(Sub()
                SubSys6Open()

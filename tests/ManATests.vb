@@ -300,16 +300,6 @@ Public Class ManATests
     End Sub
 
     ''' <summary>Answers the dialog of H5PComDia1: sets the colour or font and closes it with OK.</summary>
-    Private Shared Function Waehle(wert As Object) As Func(Of Form, Boolean)
-        Return Function(f)
-                   Dim dialog = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f)
-                   If TypeOf dialog Is ColorDialog Then CType(dialog, ColorDialog).Color = CType(wert, System.Drawing.Color)
-                   If TypeOf dialog Is FontDialog Then CType(dialog, FontDialog).Font = CType(wert, System.Drawing.Font)
-                   f.DialogResult = DialogResult.OK
-                   Return True
-               End Function
-    End Function
-
     <Fact>
     Public Sub DruckerschriftUndAnsichtWerdenUebernommen()
         StartenMitKonto27()

@@ -56,4 +56,25 @@ Friend Module Programm
         SubObjPutH()
         DateienSchliessen()
     End Sub
+
+    ''' <summary>A handler for TuMit: puts the value into the colour, font or save dialog and
+    ''' confirms it (Mono shows these dialogs as forms whose field "owner" is the dialog).</summary>
+    Public Function Waehle(wert As Object) As Func(Of Form, Boolean)
+        Dim geklickt As Form = Nothing
+        Return Function(f)
+                   Dim an = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                   Dim dialog = f.GetType().GetField("owner", an)?.GetValue(f)
+                   If TypeOf dialog Is SaveFileDialog Then
+                       If f Is geklickt Then Return True
+                       geklickt = f
+                       CType(GetType(FileDialog).GetField("fileNameComboBox", an).GetValue(dialog), ComboBox).Text = CStr(wert)
+                       f.BeginInvoke(New Action(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", an).GetValue(dialog), Button).PerformClick))
+                       Return True
+                   End If
+                   If TypeOf dialog Is ColorDialog Then CType(dialog, ColorDialog).Color = CType(wert, System.Drawing.Color)
+                   If TypeOf dialog Is FontDialog Then CType(dialog, FontDialog).Font = CType(wert, System.Drawing.Font)
+                   f.DialogResult = DialogResult.OK
+                   Return True
+               End Function
+    End Function
 End Module

@@ -166,16 +166,6 @@ Public Class SicherungTests
     End Sub
 
     ''' <summary>Answers the colour or font dialog of H5PComDia1 with the given value and OK.</summary>
-    Private Shared Function Waehle(wert As Object) As Func(Of Form, Boolean)
-        Return Function(f)
-                   Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)
-                   If TypeOf dialog Is ColorDialog Then CType(dialog, ColorDialog).Color = CType(wert, System.Drawing.Color)
-                   If TypeOf dialog Is FontDialog Then CType(dialog, FontDialog).Font = CType(wert, System.Drawing.Font)
-                   f.DialogResult = DialogResult.OK
-                   Return True
-               End Function
-    End Function
-
     <Fact>
     Public Sub AnsichtSetztFarbeUndSchriftenFuerAlleBildschirme()
         Starten(Sub() NeuesHaus(12, "Gartenweg 5"))

@@ -90,25 +90,6 @@ Public Class UebersichtenTests
     ''' <summary>Answers the dialog of H5PComDia1 or the save dialog: sets the colour or font and
     ''' closes it with OK, or types the file name and clicks "Speichern" (Mono's file dialog
     ''' cancels when it is closed otherwise; its overwrite question is a message box).</summary>
-    Private Shared Function Waehle(wert As Object) As Func(Of Form, Boolean)
-        Dim geklickt As Form = Nothing
-        Return Function(f)
-                   Dim an = BindingFlags.Instance Or BindingFlags.NonPublic
-                   Dim dialog = f.GetType().GetField("owner", an)?.GetValue(f)
-                   If TypeOf dialog Is SaveFileDialog Then
-                       If f Is geklickt Then Return True
-                       geklickt = f
-                       CType(GetType(FileDialog).GetField("fileNameComboBox", an).GetValue(dialog), ComboBox).Text = CStr(wert)
-                       f.BeginInvoke(New Action(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", an).GetValue(dialog), Button).PerformClick))
-                       Return True
-                   End If
-                   If TypeOf dialog Is ColorDialog Then CType(dialog, ColorDialog).Color = CType(wert, System.Drawing.Color)
-                   If TypeOf dialog Is FontDialog Then CType(dialog, FontDialog).Font = CType(wert, System.Drawing.Font)
-                   f.DialogResult = DialogResult.OK
-                   Return True
-               End Function
-    End Function
-
     Private Shared Sub SystemdateiLesen()
         Tu(Sub()
                SubSys6Open()
