@@ -18,7 +18,7 @@ Public Class HauptfensterTests
         DateienSchliessen()
     End Sub
 
-    Private Shared Sub Daten()
+    Friend Shared Sub Daten()
         NeueHausverwaltung(1, "Neben-Verwaltung")
         NeueHausverwaltung(2, "Betriebs-Verwaltung", "Betriebs")
         NeuesHaus(4, "Bergstr. 9")
@@ -31,7 +31,7 @@ Public Class HauptfensterTests
         Return Hole(Function() Application.OpenForms.Cast(Of Form).Where(Function(fo) fo.Visible).Select(Function(fo) fo.Name).ToList())
     End Function
 
-    Private Shared Sub NurHauptfenster()
+    Friend Shared Sub NurHauptfenster()
         Tu(Sub()
                For Each fo As Form In Application.OpenForms.Cast(Of Form).ToList()
                    If fo IsNot F.HausMStart Then fo.Dispose()
@@ -60,7 +60,7 @@ Public Class HauptfensterTests
         Next
     End Sub
 
-    Private Shared Function Menue(name As String) As ToolStripMenuItem
+    Friend Shared Function Menue(name As String) As ToolStripMenuItem
         Return CType(GetType(HausMStart).GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(F.HausMStart), ToolStripMenuItem)
     End Function
 
