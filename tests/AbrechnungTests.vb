@@ -215,7 +215,6 @@ Public Class AbrechnungTests
         Assert.False(Hole(Function() F.H5PAbr4.ListViewZus.Visible))
         Assert.Equal(0, Hole(Function() F.H5PAbr4.ListViewZus.Items.Count))
     End Sub
-
     <Fact>
     Public Sub GewerblicherMieterMitVorsteuerUndMehrwertsteuer()
         Abrechnen(gewerbeB:=True)
@@ -227,44 +226,6 @@ Public Class AbrechnungTests
         Assert.Equal("VorSt. EUR", Hole(Function() F.H5PAbr4.ListViewNKAbr.Columns(7).Text))
         Assert.Equal("15.07.2025|Miete|07.2025|250,00|0,00|47,50", Zeilen(Function() F.H5PAbr4.ListViewIhreEinz)(0))
     End Sub
-
-    ''' <summary>Stand-in for the printer (there is none, and Mono's preview needs one): draws the
-    ''' pages through the document's own BeginPrint and PrintPage on bitmaps of 1 pixel per mm.</summary>
-    Private Shared Function Seiten(doc As Drawing.Printing.PrintDocument) As List(Of Drawing.Bitmap)
-        Dim liste As New List(Of Drawing.Bitmap)
-        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        GetType(Drawing.Printing.PrintDocument).GetMethod("OnBeginPrint", flags).Invoke(doc, {New Drawing.Printing.PrintEventArgs()})
-        Do
-            Dim bild As New Drawing.Bitmap(210, 297)
-            bild.SetResolution(25.4F, 25.4F)
-            liste.Add(bild)
-            Using g = Drawing.Graphics.FromImage(bild)
-                g.Clear(Drawing.Color.White)
-                Dim e As New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(15, 10, 185, 272), New Drawing.Rectangle(0, 0, 210, 297), New Drawing.Printing.PageSettings())
-                GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", flags).Invoke(doc, {e})
-                If Not e.HasMorePages Then Exit Do
-            End Using
-        Loop While liste.Count < 10
-        Return liste
-    End Function
-
-    ''' <summary>Clicks a preview menu item and closes the preview; its document is then printed
-    ''' through Seiten. Returns the pages and, in meldungen, the messages.</summary>
-    Private Shared Function Vorschau(menu As Func(Of ToolStripMenuItem), Optional meldungen As List(Of String) = Nothing) As List(Of Drawing.Bitmap)
-        Dim doc As Drawing.Printing.PrintDocument = Nothing
-        Dim liste As List(Of Drawing.Bitmap) = Nothing
-        Dim m = TuMit(Sub() menu().PerformClick(), Function(f)
-                                                          Dim d = TryCast(f, PrintPreviewDialog)
-                                                          If d Is Nothing Then Return False
-                                                          doc = d.Document
-                                                          d.PrintPreviewControl.Document = Nothing
-                                                          d.DialogResult = DialogResult.Cancel
-                                                          Return True
-                                                      End Function)
-        m.AddRange(Tu(Sub() liste = Seiten(doc)))
-        If meldungen IsNot Nothing Then meldungen.AddRange(m)
-        Return liste
-    End Function
 
     ''' <summary>Lowest row (mm) with ink; -1 for a blank page.</summary>
     Private Shared Function Unterkante(bild As Drawing.Bitmap) As Integer
@@ -288,10 +249,10 @@ Public Class AbrechnungTests
     Public Sub DruckvorschauDerAbrechnungMitGewaehltenTeilen()
         Abrechnen()
         Dim meldungen As New List(Of String)
-        Assert.Equal(-1, Unterkante(Vorschau(Function() F.H5PAbr4.DruckvorschauAbr, meldungen)(0)))
+        Assert.Equal(-1, Unterkante(Vorschau(Sub() F.H5PAbr4.DruckvorschauAbr.PerformClick(), meldungen)(0)))
         Assert.Contains("Keine Abrechnung angezeigt, bitte einen Mieter markieren !", meldungen)
         Waehle(0)
-        Dim brief = Vorschau(Function() F.H5PAbr4.DruckvorschauAbr)
+        Dim brief = Vorschau(Sub() F.H5PAbr4.DruckvorschauAbr.PerformClick())
         Assert.Equal(1, brief.Count)
         ' tenant address at 55 mm, house block on the right, nothing between sender and address
         Assert.True(Tinte(brief(0), 15, 55, 100, 58))
@@ -302,7 +263,7 @@ Public Class AbrechnungTests
                F.H5PAbr4.RadioAbr4RechNrJ.Checked = True
                F.H5PAbr4.TxtAbr4RechNr.Text = "100"
            End Sub)
-        Dim mitEinz = Vorschau(Function() F.H5PAbr4.DruckvorschauAbr)
+        Dim mitEinz = Vorschau(Sub() F.H5PAbr4.DruckvorschauAbr.PerformClick())
         Assert.Equal(1, mitEinz.Count)
         Assert.True(Unterkante(mitEinz(0)) > Unterkante(brief(0)) + 10)
         ' an invoice number that is no number stops the print
@@ -314,10 +275,10 @@ Public Class AbrechnungTests
     Public Sub DruckvorschauDerZusatzauswertung()
         Abrechnen()
         Dim meldungen As New List(Of String)
-        Vorschau(Function() F.H5PAbr4.DruckvorschauZus, meldungen)
+        Vorschau(Sub() F.H5PAbr4.DruckvorschauZus.PerformClick(), meldungen)
         Assert.Contains("Keine Zusatzauswertung angezeigt !", meldungen)
         Tu(Sub() F.H5PAbr4.MnuAbr4ZusPersTage.PerformClick())
-        Dim seiten = Vorschau(Function() F.H5PAbr4.DruckvorschauZus)
+        Dim seiten = Vorschau(Sub() F.H5PAbr4.DruckvorschauZus.PerformClick())
         Assert.Equal(1, seiten.Count)
         Assert.InRange(Unterkante(seiten(0)), 40, 100)
     End Sub

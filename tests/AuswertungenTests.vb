@@ -97,36 +97,6 @@ Public Class AuswertungenTests
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).
             Invoke(liste, {New KeyEventArgs(Keys.Delete)})
     End Sub
-
-    ''' <summary>Opens a print preview and draws its pages through the document's BeginPrint and
-    ''' PrintPage, as the preview does where a printer is installed; returns the number of pages.</summary>
-    Private Shared Function Vorschau(aktion As Action) As Integer
-        Dim seiten = 0
-        TuMit(aktion,
-              Function(dialog As Form)
-                  If Not TypeOf dialog Is PrintPreviewDialog Then Return False
-                  Dim dokument = DirectCast(dialog, PrintPreviewDialog).Document
-                  ' Without a printer Mono's preview shows "No printers are installed." from its
-                  ' paint and again on every repaint; without a document it draws nothing.
-                  DirectCast(dialog, PrintPreviewDialog).Document = Nothing
-                  Dim seitenEreignis = GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", BindingFlags.Instance Or BindingFlags.NonPublic)
-                  GetType(Drawing.Printing.PrintDocument).GetMethod("OnBeginPrint", BindingFlags.Instance Or BindingFlags.NonPublic).
-                      Invoke(dokument, {New Drawing.Printing.PrintEventArgs()})
-                  Using bild As New Drawing.Bitmap(827, 1169), g = Drawing.Graphics.FromImage(bild)
-                      Dim seite As Drawing.Printing.PrintPageEventArgs
-                      Do
-                          seite = New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(50, 50, 727, 1069),
-                                                                  New Drawing.Rectangle(0, 0, 827, 1169), Nothing)
-                          seitenEreignis.Invoke(dokument, {seite})
-                          seiten += 1
-                      Loop While seite.HasMorePages AndAlso seiten < 20
-                  End Using
-                  dialog.DialogResult = DialogResult.Cancel
-                  Return True
-              End Function)
-        Return seiten
-    End Function
-
     Private Shared Function Offen(name As String) As Boolean
         Return Hole(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = name AndAlso f.Visible))
     End Function
@@ -253,7 +223,7 @@ Public Class AuswertungenTests
     Public Sub DruckvorschauUndEndeGebenDieHausListeZurueck()
         Oeffnen(Function() F.HausMStart.MnuAusMwSt)
         HausWaehlen(Function() F.H5PMwSt.ListViewObjNr, "12")
-        Dim seiten = Vorschau(Sub() F.H5PMwSt.Druckvorschau.PerformClick())
+        Dim seiten = Vorschau(Sub() F.H5PMwSt.Druckvorschau.PerformClick()).Count
         Assert.Equal(1, seiten)
         Assert.Equal("Mehrwertsteuer Einzelnachweis, Buchungsdatum 01.01.2026 - " & Format(Today, "dd.MM.yyyy"), H5PKonst.HTextUeb1)
         Tu(Sub() F.H5PMwSt.MnuMwStEnde.PerformClick())
@@ -337,13 +307,13 @@ Public Class AuswertungenTests
         ' (Seite einrichten needs an installed printer: its page settings end the program here.)
         TuMit(Sub() F.H5PEinUeb.Druckerschrift.PerformClick(), abbrechen)
         Assert.Equal({"FontDialog"}, dialoge)
-        Assert.Equal(1, Vorschau(Sub() F.H5PEinUeb.Druckvorschau.PerformClick()))
+        Assert.Equal(1, Vorschau(Sub() F.H5PEinUeb.Druckvorschau.PerformClick()).Count)
         Assert.StartsWith("Einnahmenüberschussrechnung, Buchungsdatum 01.01.2026 - ", H5PKonst.HTextUeb1)
         ' Ausgaben für ein Haus prints all accounts; every run starts with page 1
         Tu(Sub() F.H5PEinUeb.MnuAusObjAu.PerformClick())
         HausWaehlen(Function() F.H5PObjAu.ListViewObjNr, "12")
         For n = 1 To 2
-            Assert.Equal(1, Vorschau(Sub() F.H5PObjAu.DruckvorschauAlle.PerformClick()))
+            Assert.Equal(1, Vorschau(Sub() F.H5PObjAu.DruckvorschauAlle.PerformClick()).Count)
             Assert.Equal(1, H5PKonst.SZ)
         Next
         Assert.True(Hole(Function() F.H5PObjAu.RadioObjAuAlleKonten.Checked))

@@ -190,51 +190,21 @@ Public Class ManATests
         Assert.Equal({"5", "9"}, Hole(Function() F.HausMStart.ListViewObjNr.Items.Cast(Of ListViewItem).Select(Function(i) Trim(i.SubItems(1).Text)).ToList()))
         Assert.True(Hole(Function() F.HausMStart.ListViewObjNr.Items(0).Selected))
     End Sub
-
-    ''' <summary>Druckvorschau: takes the preview dialog's document and closes the dialog (Mono's
-    ''' preview needs an installed printer), then draws the document's pages through its own
-    ''' BeginPrint and PrintPage on a bitmap. Returns the number of pages; meldungen gets the messages.</summary>
-    Private Shared Function Vorschau(meldungen As List(Of String)) As Integer
-        Dim doc As PrintDocument = Nothing
-        TuMit(Sub() F.H5PManA.Druckvorschau.PerformClick(),
-              Function(f)
-                  Dim d = TryCast(f, PrintPreviewDialog)
-                  If d Is Nothing Then Return False
-                  doc = d.Document
-                  d.Document = Nothing
-                  d.DialogResult = DialogResult.Cancel
-                  Return True
-              End Function)
-        Assert.Same(Hole(Function() F.H5PManA.PrintDocument1), doc)
-        Dim seiten = 0
-        meldungen.AddRange(Tu(Sub()
-                                  Dim an = BindingFlags.NonPublic Or BindingFlags.Instance
-                                  GetType(PrintDocument).GetMethod("OnBeginPrint", an).Invoke(doc, {New PrintEventArgs()})
-                                  Using bild As New System.Drawing.Bitmap(827, 1169), g = System.Drawing.Graphics.FromImage(bild)
-                                      Dim e As PrintPageEventArgs
-                                      Do
-                                          e = New PrintPageEventArgs(g, New System.Drawing.Rectangle(50, 50, 727, 1069), New System.Drawing.Rectangle(0, 0, 827, 1169), New PageSettings())
-                                          GetType(PrintDocument).GetMethod("OnPrintPage", an).Invoke(doc, {e})
-                                          seiten += 1
-                                      Loop While e.HasMorePages AndAlso seiten < 10
-                                  End Using
-                              End Sub))
-        Return seiten
-    End Function
-
     <Fact>
     Public Sub DruckvorschauZeigtDieAufteilungAufSeiteEins()
         Starten(AddressOf Daten)
         Tu(Sub() F.HausMStart.MnuAbrManA.PerformClick())
         ' ohne Konto keine Zeilen
         Dim m As New List(Of String)
-        Vorschau(m)
+        Vorschau(Sub() F.H5PManA.Druckvorschau.PerformClick(), m)
+        Assert.Same(Hole(Function() F.H5PManA.PrintDocument1), VorschauDokument)
         Assert.Equal({"Keine Zeilen zum Druck vorhanden !"}, m)
 
         Tu(Sub() F.H5PManA.ListViewVKtoNr.Items(0).Selected = True)
         For Each runde In {1, 2}
             m.Clear()
-            Assert.Equal(1, Vorschau(m))
+            Assert.Equal(1, Vorschau(Sub() F.H5PManA.Druckvorschau.PerformClick(), m).Count)
+            Assert.Same(Hole(Function() F.H5PManA.PrintDocument1), VorschauDokument)
             Assert.Empty(m)
             ' jede Vorschau beginnt mit Seite 1 und druckt alle Zeilen
             Assert.Equal(1, H5PKonst.SZ)

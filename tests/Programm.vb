@@ -77,4 +77,47 @@ Friend Module Programm
                    Return True
                End Function
     End Function
+
+
+    ''' <summary>Draws the pages of a print job through the document's own BeginPrint and PrintPage on bitmaps of 1 pixel per mm.</summary>
+    Public Function Seiten(doc As Drawing.Printing.PrintDocument) As List(Of Drawing.Bitmap)
+        Dim liste As New List(Of Drawing.Bitmap)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(Drawing.Printing.PrintDocument).GetMethod("OnBeginPrint", flags).Invoke(doc, {New Drawing.Printing.PrintEventArgs()})
+        Do
+            Dim bild As New Drawing.Bitmap(210, 297)
+            bild.SetResolution(25.4F, 25.4F)
+            liste.Add(bild)
+            Using g = Drawing.Graphics.FromImage(bild)
+                g.Clear(Drawing.Color.White)
+                Dim e As New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(15, 10, 185, 272), New Drawing.Rectangle(0, 0, 210, 297), New Drawing.Printing.PageSettings())
+                GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", flags).Invoke(doc, {e})
+                If Not e.HasMorePages Then Exit Do
+            End Using
+        Loop While liste.Count < 10
+        Return liste
+    End Function
+
+    ''' <summary>The document of the last print preview that Vorschau closed.</summary>
+    Public VorschauDokument As Drawing.Printing.PrintDocument
+
+    ''' <summary>Runs the action, which opens a print preview; closes the preview and draws its
+    ''' document's pages through Seiten. Returns the pages and, in meldungen, the messages of the pages.</summary>
+    Public Function Vorschau(aktion As Action, Optional meldungen As List(Of String) = Nothing) As List(Of Drawing.Bitmap)
+        Dim doc As Drawing.Printing.PrintDocument = Nothing
+        Dim liste As List(Of Drawing.Bitmap) = Nothing
+        TuMit(aktion, Function(f)
+                          Dim d = TryCast(f, PrintPreviewDialog)
+                          If d Is Nothing Then Return False
+                          doc = d.Document
+                          d.PrintPreviewControl.Document = Nothing
+                          d.DialogResult = DialogResult.Cancel
+                          Return True
+                      End Function)
+        Assert.NotNull(doc)
+        VorschauDokument = doc
+        Dim m = Tu(Sub() liste = Seiten(doc))
+        If meldungen IsNot Nothing Then meldungen.AddRange(m)
+        Return liste
+    End Function
 End Module

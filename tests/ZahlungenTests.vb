@@ -115,35 +115,6 @@ Public Class ZahlungenTests
     Private Sub Spaltenklick(lv As Func(Of ListView), spalte As Integer)
         Tu(Sub() GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv(), {New ColumnClickEventArgs(spalte)}))
     End Sub
-
-    ''' <summary>Opens the print preview (no printer here, so it draws no page) and then draws the
-    ''' document's pages on a bitmap the way the preview does; returns the pages drawn.</summary>
-    Private Function Vorschauseiten(aktion As Action, dokument As Func(Of Drawing.Printing.PrintDocument)) As Integer
-        Dim vorschau As Boolean
-        TuMit(aktion, Function(f)
-                          If Not TypeOf f Is PrintPreviewDialog Then Return False
-                          vorschau = True
-                          f.Close()
-                          Return True
-                      End Function)
-        Assert.True(vorschau)
-        Return Hole(Function()
-                        Dim art = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                        Dim d = dokument()
-                        GetType(Drawing.Printing.PrintDocument).GetMethod("OnBeginPrint", art).Invoke(d, {New Drawing.Printing.PrintEventArgs()})
-                        Dim seiten As Integer
-                        Using bild As New Drawing.Bitmap(827, 1169), g = Drawing.Graphics.FromImage(bild)
-                            Dim e As Drawing.Printing.PrintPageEventArgs
-                            Do
-                                e = New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(60, 40, 720, 1080), New Drawing.Rectangle(0, 0, 827, 1169), Nothing)
-                                GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", art).Invoke(d, {e})
-                                seiten += 1
-                            Loop While e.HasMorePages And seiten < 10
-                        End Using
-                        Return seiten
-                    End Function)
-    End Function
-
     Private Sub ZahlungenErfassenOeffnen(Optional kontoZeile As Integer = 2)
         Tu(Sub() F.HausMStart.MnuBuchZahl.PerformClick())
         Tu(Sub() F.H5PZahl.ListViewVKto1.Items(kontoZeile).Selected = True)
@@ -384,7 +355,7 @@ Public Class ZahlungenTests
     Public Sub ZahlungenLoeschenDruckvorschau()
         Daten(haus7:=True, zahlungen:=AddressOf Standardzahlungen)
         Tu(Sub() F.HausMStart.MnuBuchLoe.PerformClick())
-        Assert.Equal(1, Vorschauseiten(Sub() F.H5PBuLoe.Druckvorschau.PerformClick(), Function() F.H5PBuLoe.PrintDocument1))
+        Assert.Equal(1, Vorschau(Sub() F.H5PBuLoe.Druckvorschau.PerformClick()).Count)
     End Sub
 
     Private Sub EinzahlungenOeffnen()
@@ -433,6 +404,6 @@ Public Class ZahlungenTests
         Assert.Equal({" 1 Zahlungen löschen ?"}, Tu(Sub() F.H5PEinz.MnuEinzLoe.PerformClick(), DialogResult.Yes))
         Assert.StartsWith("ZAL60", Satz(1))
         Assert.Equal({"600,00|2", "600,00|"}, Zeilen(Function() F.H5PEinz.ListViewAnzeige, 26, 29))
-        Assert.Equal(1, Vorschauseiten(Sub() F.H5PEinz.Druckvorschau.PerformClick(), Function() F.H5PEinz.PrintDocument1))
+        Assert.Equal(1, Vorschau(Sub() F.H5PEinz.Druckvorschau.PerformClick()).Count)
     End Sub
 End Class
