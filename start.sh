@@ -6,5 +6,7 @@ exe=src/bin/Debug/net48/H30Test.exe
 if [ ! -f "$exe" ] || [ -n "$(find src -newer "$exe" \( -name '*.vb' -o -name '*.resx' -o -name '*.vbproj' \))" ]; then
   dotnet build src/H30Test.vbproj -clp:ErrorsOnly -v q -nologo
 fi
+# The printer stand-in (a CUPS PDF printer named PDF) for the program's print jobs.
+./printer.sh
 export LANG=de_DE.UTF-8 MONO_IOMAP=all
 exec mono "$exe" "$@"

@@ -5,13 +5,8 @@ cd "$(dirname "$0")"
 if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth >/dev/null
 fi
-# The printer stand-in: a CUPS PDF printer, so that print previews and page setup have a printer.
-if ! command -v cupsd >/dev/null || [ ! -d /usr/lib/cups/backend ] || [ ! -e /usr/lib/cups/backend/cups-pdf ]; then
-  apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq cups cups-pdf >/dev/null
-fi
-pgrep -x cupsd >/dev/null || cupsd
-for i in $(seq 1 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
-lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null; lpadmin -d PDF; }
+# The printer stand-in (a CUPS PDF printer), so that print previews and page setup have a printer.
+./printer.sh
 dotnet build tests/H30Test.Tests.vbproj -clp:ErrorsOnly -v q -nologo
 export LANG=de_DE.UTF-8 MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)

@@ -254,12 +254,8 @@ Partial Friend Class H5PAbr1
             HAbrLblOben1 = "Haus Nr. " & H6ObjNr & Space(2) & VB.Trim(HObjStr) & ",  Abrechnungszeitraum " & HAbrVonDatumString & " - " & HAbrBisDatumString _
                 & " (" & HObjAbrTT & " Tage),  Abrechnungsmonate " & HAbrVonAbMoString & " - " & HAbrBisAbMoString
 130:
-            'Konten und die verwendeten Verarbeitungsarten
+            'Konten
             SubVKtoTLaden()
-            Array.Clear(TVerArt, 0, TVerArt.Length)
-            For ZVKto1 = 1 To 99
-                If TVKto51(ZVKto1) And TVKtoVer(ZVKto1) >= 1 And TVKtoVer(ZVKto1) <= KVerMax Then TVerArt(TVKtoVer(ZVKto1)) = 1
-            Next
 140:
             'Ausgaben je Konto im Abrechnungszeitraum und die Zahlungen mit Lohnanteilen (§ 35a)
             Array.Clear(TVKtoAbr2, 0, TVKtoAbr2.Length)
@@ -282,6 +278,11 @@ Partial Friend Class H5PAbr1
                     Z3 = Z3 + 1
                     T35aLohnanteileZalSatzNr(Z3) = HZalSatzNr
                 End If
+            Next
+            'die Verarbeitungsarten der Konten mit Ausgaben des Hauses
+            Array.Clear(TVerArt, 0, TVerArt.Length)
+            For ZVKto1 = 1 To 99
+                If TVKto51(ZVKto1) And TVKtoAbr2(ZVKto1, 1) <> 0 And TVKtoVer(ZVKto1) >= 1 And TVKtoVer(ZVKto1) <= KVerMax Then TVerArt(TVKtoVer(ZVKto1)) = 1
             Next
 150:
             FileClose()

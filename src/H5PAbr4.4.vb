@@ -376,16 +376,13 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers1cEnd)
                     End If
                     If HEhtPers1cAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
                         ' Rückgabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
                         If HWohAbrVonDatumDate < HAbrVonDatumDate Then
-                            ' From type 1c on, the overlap test uses HAbrVonAbMoString and
-                            ' HAbrBisAbMoString, while clipping here still uses HAbrVonDatumDate
-                            ' and HAbrBisDatumDate.
                             HWohAbrVonDatumString = HAbrVonDatumString
                             HWohAbrVonDatumDate = CDate(HAbrVonDatumString)
                         End If
@@ -430,8 +427,8 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers2aEnd)
                     End If
                     If HEhtPers2aAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
@@ -481,8 +478,8 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers2bEnd)
                     End If
                     If HEhtPers2bAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
@@ -532,8 +529,8 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers2cEnd)
                     End If
                     If HEhtPers2cAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
@@ -584,8 +581,8 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers3aEnd)
                     End If
                     If HEhtPers3aAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
@@ -635,8 +632,8 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers3bEnd)
                     End If
                     If HEhtPers3bAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate
@@ -688,8 +685,8 @@ Partial Friend Class H5PAbr4
                         HWohAbrBisDatumDate = CDate(HEhtPers3cEnd)
                     End If
                     If HEhtPers3cAnz > 0 And
-                    CDate(HWohAbrVonDatumString) <= CDate(HAbrBisAbMoString) And
-                    CDate(HWohAbrBisDatumString) >= CDate(HAbrVonAbMoString) Then
+                    HWohAbrVonDatumDate <= HAbrBisDatumDate And
+                    HWohAbrBisDatumDate >= HAbrVonDatumDate Then
                         'Datum-Felder im LV-setzen
                         ' Überprüfung des Beginn-Datums Wohnung / Abrechnungszeitraums
                         ' Übergabewerte: HWohAbrVonDatumString, HWohAbrVonDatumDate

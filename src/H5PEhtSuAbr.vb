@@ -90,8 +90,8 @@ Partial Friend Class H5PEhtSuAbr
                     Dim Werte() As Decimal = {HEhtEhtAnz, HEhtQM, HEhtNFl, HEhtGarAnz, HEhtStpAnz,
                                               HEhtPers1aAnz, HEhtPers2aAnz, HEhtPers3aAnz, HEhtProz1, HEhtProz2,
                                               HEhtZus1, HEhtZus2, HEhtZus3, HEhtZus4, HEhtZus5, HEhtZus6, HEhtZus7,
-                                              HEhtZ1End - HEhtZ1Anf, HEhtZ2End - HEhtZ2Anf, HEhtZ3End - HEhtZ3Anf,
-                                              HEhtZ4End - HEhtZ4Anf, HEhtZ5End - HEhtZ5Anf}
+                                              If(HEhtZ1End > 0, HEhtZ1End - HEhtZ1Anf, 0), If(HEhtZ2End > 0, HEhtZ2End - HEhtZ2Anf, 0), If(HEhtZ3End > 0, HEhtZ3End - HEhtZ3Anf, 0),
+                                              If(HEhtZ4End > 0, HEhtZ4End - HEhtZ4Anf, 0), If(HEhtZ5End > 0, HEhtZ5End - HEhtZ5Anf, 0)}
                     LVItemEhtSuAbr = ListViewEhtSuAbr.Items.Add(FunAnzEhtNr12(HEhtNr1, HEhtNr2))
                     LVItemEhtSuAbr.SubItems.Add(VB.Trim(HEhtName1))
                     For Z1 = 0 To 21

@@ -10,8 +10,10 @@ Partial Friend Class H5PEinUeb
     ''' Sums the payments of the house H6ObjNr whose booking date lies in the range of the two
     ''' pickers per HausM account into TAus and shows one row per account and a "Summe EUR" row in
     ''' ListViewAnzeige, and the summary for the VAT return (Ist-Versteuerung) in ListViewUSt.
-    ''' A tenant payment (ZAL62) is income: its rent parts, plus HZalMMwSt when it carries MwSt,
-    ''' which makes it taxable. An expense (ZAL61) is HZalAus; it is taxable when it carries
+    ''' Amounts are taken as Zahlungen erfassen stores them: gross, the MwSt inside the rent
+    ''' parts, expenses with a minus sign and the Vorsteuer positive.
+    ''' A tenant payment (ZAL62) is income: its rent parts, taxable when it carries MwSt
+    ''' (HZalMMwSt). An expense (ZAL61) is HZalAus; it is taxable when it carries
     ''' Vorsteuer (HZalAusVSt). So the MwSt and Vorsteuer here are the totals of the two
     ''' Einzelnachweise for the same range.
     ''' TAus(Konto, n): 0 income tax-free, 1 income taxable (gross), 2 MwSt, 3 expenses tax-free,
@@ -97,12 +99,12 @@ Partial Friend Class H5PEinUeb
                         TAus(HZalVKtoNr, 0) = TAus(HZalVKtoNr, 0) + Hilf2
                         HSuBruStFrei = HSuBruStFrei + Hilf2
                     Else
-                        TAus(HZalVKtoNr, 1) = TAus(HZalVKtoNr, 1) + Hilf2 + HZalMMwSt
+                        TAus(HZalVKtoNr, 1) = TAus(HZalVKtoNr, 1) + Hilf2
                         TAus(HZalVKtoNr, 2) = TAus(HZalVKtoNr, 2) + HZalMMwSt
-                        HSuBruStPfli = HSuBruStPfli + Hilf2 + HZalMMwSt
+                        HSuBruStPfli = HSuBruStPfli + Hilf2
                         HSuMWStBetr = HSuMWStBetr + HZalMMwSt
                     End If
-                    TAus(HZalVKtoNr, 6) = TAus(HZalVKtoNr, 6) + Hilf2 + HZalMMwSt
+                    TAus(HZalVKtoNr, 6) = TAus(HZalVKtoNr, 6) + Hilf2
                 Else
                     If HZalAusVSt = 0 Then
                         TAus(HZalVKtoNr, 3) = TAus(HZalVKtoNr, 3) + HZalAus
@@ -112,7 +114,7 @@ Partial Friend Class H5PEinUeb
                         HSuVStBru = HSuVStBru + HZalAus
                         HSuVStBetr = HSuVStBetr + HZalAusVSt
                     End If
-                    TAus(HZalVKtoNr, 6) = TAus(HZalVKtoNr, 6) - HZalAus
+                    TAus(HZalVKtoNr, 6) = TAus(HZalVKtoNr, 6) + HZalAus
                 End If
 
             Next IndZalAnf
@@ -146,10 +148,10 @@ Partial Friend Class H5PEinUeb
             Next Z2
 
 190:
-            ' Umsatzsteuer: the net amounts are the gross ones less the tax they carry, the
-            ' Zahllast is MwSt less Vorsteuer.
+            ' Umsatzsteuer: the net amounts are the gross ones without the tax they carry (the
+            ' negative expenses plus their Vorsteuer), the Zahllast is MwSt less Vorsteuer.
             HEinnahmen = HSuBruStPfli - HSuMWStBetr
-            HAusgaben = HSuVStBru - HSuVStBetr
+            HAusgaben = HSuVStBru + HSuVStBetr
             LVItemAnzeige = ListViewUSt.Items.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("Summe EUR")
             HNumD = HSuBruStFrei

@@ -793,7 +793,7 @@ Partial Class H5PManA
             For Z1 = 6 To 15
                 ListViewEhtNr.Columns.Add(vbNullString, 0)
             Next
-            ListViewEhtNr.Columns.Add("HEhtSatzNr", 0)
+            ListViewEhtNr.Columns.Add(vbNullString, 0)
 
             SubManAEingabefelderFalse()
             If ListViewObjNr.SelectedItems.Count = 0 Then Exit Sub

@@ -602,7 +602,7 @@ Friend Class H5PSich2
                         ' is: number, street, reversed number, HObjlZahl, sort form of the street,
                         ' HObjlSich, HObjlNKAbr, then three day counts from HDate1900 and three to
                         ' HDate2100. Inserting or moving one shifts every later column.
-                        HausMStart.LVItemObjNr.SubItems.Add(Z1.ToString)
+                        HausMStart.LVItemObjNr.SubItems.Add(FunAnz3N(HFunAnz1))
 230:
                         HausMStart.LVItemObjNr.SubItems.Add(VB.Trim(HObjStr))
                         '

@@ -216,6 +216,38 @@ Public Class AbrechnungTests
         Assert.Equal(0, Hole(Function() F.H5PAbr4.ListViewZus.Items.Count))
     End Sub
     <Fact>
+    Public Sub PersonenAbDemLetztenMonatUndNurDieVerteilungsartenDesHauses()
+        ' Aufzug 774 by Personen 2: A 2 persons all year (730 days), B 2 persons from 10.12.2025
+        ' (44 days); Kaltwasser (meter 2) has expenses only in house 6, so house 5's empty meter 2 is not checked
+        Starten(Sub()
+                    Haus()
+                    SubVKtoMOpen()
+                    Konto(6, "Aufzug", 6)
+                    Konto(7, "Kaltwasser", 23)
+                    SubZalOpen()
+                    Zahlung(9, "ZAL61", 6, "06.2025", 774)
+                    Zahlung(10, "ZAL61", 7, "06.2025", 90)
+                    H5PKonst.HZalObjNr = 6
+                    SubZalPutH()
+                    SubEhtOpen()
+                    For Each p In {New With {.Satz = 1, .Beg = "01.01.2020"}, New With {.Satz = 2, .Beg = "10.12.2025"}}
+                        H5PKonst.HEhtSatzNr = p.Satz
+                        SubEhtGetH()
+                        H5PKonst.HEhtPers2aAnz = 2
+                        H5PKonst.HEhtPers2aBeg = p.Beg
+                        SubEhtPutH()
+                    Next
+                    DateienSchliessen()
+                End Sub)
+        Tu(Sub() F.HausMStart.MnuAbrAbr.PerformClick())
+        Dim meldungen = Tu(Sub() F.H5PAbr1.ButtonAbr1Start.PerformClick())
+        Assert.Equal(1, meldungen.Count)
+        Assert.Contains("Wohnung der Nr. 12 werden 184 Tage", meldungen(0))
+        Waehle(1)
+        Assert.Contains("Aufzug|774,00|774,00|Person 2|44,00|184|44,00|", Zeilen(Function() F.H5PAbr4.ListViewNKAbr))
+    End Sub
+
+    <Fact>
     Public Sub GewerblicherMieterMitVorsteuerUndMehrwertsteuer()
         Abrechnen(gewerbeB:=True)
         Waehle(1)

@@ -20,7 +20,8 @@ Public Class AuswertungenTests
     End Sub
 
     ''' <summary>Writes a payment through SubZalForm/SubZalPutH as the next record of H6DZALM;
-    ''' ZAL61 takes betrag/steuer as HZalAus/HZalAusVSt, ZAL62 as cold rent and MwSt.</summary>
+    ''' ZAL61 takes betrag/steuer as HZalAus/HZalAusVSt, ZAL62 as cold rent and MwSt. As Zahlungen
+    ''' erfassen stores them: gross amounts with the tax inside, expenses with a minus sign.</summary>
     Private Shared Sub Zahlung(skz As String, haus As Short, kto As Short, datum As String, text1 As String,
                                betrag As Decimal, steuer As Decimal, Optional text2 As String = "")
         SubZalForm()
@@ -64,13 +65,13 @@ Public Class AuswertungenTests
         H5PKonst.HZalSatzNr = 1
         SubZalPutH()
         DateienSchliessen()
-        Zahlung("ZAL61", 12, 1, "15.01.2026", "Strom", 119D, 19D, "Zaehler 4711")
-        Zahlung("ZAL61", 12, 2, "10.02.2026", "Police", 300D, 0D)
-        Zahlung("ZAL62", 12, 32, "03.01.2026", "Miete Jan", 500D, 95D)
+        Zahlung("ZAL61", 12, 1, "15.01.2026", "Strom", -119D, 19D, "Zaehler 4711")
+        Zahlung("ZAL61", 12, 2, "10.02.2026", "Police", -300D, 0D)
+        Zahlung("ZAL62", 12, 32, "03.01.2026", "Miete Jan", 595D, 95D)
         Zahlung("ZAL62", 12, 32, "03.02.2026", "Miete Feb", 400D, 0D)
-        Zahlung("ZAL61", 12, 1, "15.12.2025", "Strom alt", 50D, 8D)
-        Zahlung("ZAL61", 12, 2, "01.01.2099", "Zukunft", 70D, 0D)
-        Zahlung("ZAL61", 7, 1, "20.01.2026", "Strom H7", 238D, 38D)
+        Zahlung("ZAL61", 12, 1, "15.12.2025", "Strom alt", -50D, 8D)
+        Zahlung("ZAL61", 12, 2, "01.01.2099", "Zukunft", -70D, 0D)
+        Zahlung("ZAL61", 7, 1, "20.01.2026", "Strom H7", -238D, 38D)
     End Sub
 
     ''' <summary>Starts the program on the test data and opens an evaluation from the main menu.</summary>
@@ -115,7 +116,7 @@ Public Class AuswertungenTests
         Oeffnen(Function() F.HausMStart.MnuAusMwSt)
         HausWaehlen(Function() F.H5PMwSt.ListViewObjNr, "12")
         Assert.Equal("01.01.2026", Hole(Function() F.H5PMwSt.DTPMwStVon.Value.ToString("dd.MM.yyyy")))
-        Assert.Equal({"03.01.2026|Miete Jan|500,00|95,00|32", "|Summe EUR|500,00|95,00|"},
+        Assert.Equal({"03.01.2026|Miete Jan|595,00|95,00|32", "|Summe EUR|595,00|95,00|"},
                      Zeilen(Function() F.H5PMwSt.ListViewAnzeige, 1, 4, 6, 8, 16))
         ' sorting by MwSt. descending keeps the totals row last
         For n = 1 To 2
@@ -130,7 +131,7 @@ Public Class AuswertungenTests
     Public Sub VorStEinzelnachweisZeigtDieAusgabenMitVorsteuerUndPrueftDenZeitraum()
         Oeffnen(Function() F.HausMStart.MnuAusVorSt)
         HausWaehlen(Function() F.H5PVorSt.ListViewObjNr, "12")
-        Assert.Equal({"15.01.2026|Strom|119,00|19,00|1", "|Zaehler 4711|||", "|Summe EUR|119,00|19,00|"},
+        Assert.Equal({"15.01.2026|Strom|-119,00|19,00|1", "|Zaehler 4711|||", "|Summe EUR|-119,00|19,00|"},
                      Zeilen(Function() F.H5PVorSt.ListViewAnzeige, 1, 4, 6, 10, 16))
         Tu(Sub() F.H5PVorSt.DTPVorStVon.Value = New Date(2026, 6, 1))
         Tu(Sub() F.H5PVorSt.DTPVorStBis.Value = New Date(2026, 5, 1))
@@ -149,11 +150,11 @@ Public Class AuswertungenTests
         Assert.Equal("Zahlungen nach dem bis-Datum 1", Hole(Function() F.H5PJourAlle.LblNachBisDatum.Text))
         Assert.Equal("Summe EUR|95,00|65,00", Zeilen(Function() F.H5PJourAlle.ListViewAnzeige, 4, 8, 10).Last())
         ' sorted by Betrag, up and down; the totals row stays last
-        For Each richtung In {"Strom alt|Strom H7|Police|Miete Feb|Miete Jan|Summe EUR", "Miete Jan|Strom alt|Summe EUR"}
+        For Each richtung In {"Police|Strom alt|Miete Feb|Miete Jan|Summe EUR", "Miete Jan|Police|Summe EUR"}
             Tu(Sub() GetType(ListView).GetMethod("OnColumnClick", BindingFlags.Instance Or BindingFlags.NonPublic).
                      Invoke(F.H5PJourAlle.ListViewAnzeige, {New ColumnClickEventArgs(6)}))
             Dim texte = Zeilen(Function() F.H5PJourAlle.ListViewAnzeige, 4)
-            Assert.Equal(richtung, String.Join("|", If(richtung.StartsWith("Strom"), {texte(0)}.Concat(texte.Skip(3)), {texte(0), texte(6), texte(7)})))
+            Assert.Equal(richtung, String.Join("|", If(richtung.StartsWith("Police"), {texte(0)}.Concat(texte.Skip(4)), {texte(0), texte(6), texte(7)})))
         Next
         Tu(Sub() F.H5PJourAlle.DTPVon.Value = New Date(2026, 1, 1))
         Tu(Sub() F.H5PJourAlle.ButtonAnzNeu.PerformClick())
@@ -165,8 +166,8 @@ Public Class AuswertungenTests
     Public Sub JournalEinHausLoeschtDieMarkierteZahlung()
         Oeffnen(Function() F.HausMStart.MnuJourHaus)
         HausWaehlen(Function() F.H5PJourHaus.ListViewObjNr, "12")
-        Assert.Equal({"03.01.2026|Miete Jan|500,00", "15.01.2026|Strom|119,00", "|Zaehler 4711|", "03.02.2026|Miete Feb|400,00",
-                      "10.02.2026|Police|300,00", "|Summe EUR|"}, Zeilen(Function() F.H5PJourHaus.ListViewAnzeige, 1, 4, 6))
+        Assert.Equal({"03.01.2026|Miete Jan|595,00", "15.01.2026|Strom|-119,00", "|Zaehler 4711|", "03.02.2026|Miete Feb|400,00",
+                      "10.02.2026|Police|-300,00", "|Summe EUR|"}, Zeilen(Function() F.H5PJourHaus.ListViewAnzeige, 1, 4, 6))
         Assert.Equal("Zahlungen vor dem von-Datum 1", Hole(Function() F.H5PJourHaus.LblJourHausVorVonDatum.Text))
         Dim satz = Hole(Function() F.H5PJourHaus.ListViewAnzeige.Items(4).SubItems(31).Text)
         Tu(Sub() F.H5PJourHaus.ListViewAnzeige.Items(4).Selected = True)
@@ -182,12 +183,13 @@ Public Class AuswertungenTests
     Public Sub EinnahmenueberschussrechnungFasstDieKontenUndDieUmsatzsteuerZusammen()
         Oeffnen(Function() F.HausMStart.MnuAusEinUeb)
         HausWaehlen(Function() F.H5PEinUeb.ListViewObjNr, "12")
-        Assert.Equal({"1|Hausstrom|1|0,00|0,00|0,00|0,00|119,00|19,00|-119,00",
-                      "2|Versicherung|1|0,00|0,00|0,00|300,00|0,00|0,00|-300,00",
+        ' by hand: surplus 400 + 595 - 300 - 119 = 576; net income 595 - 95 = 500; net expenses -119 + 19 = -100
+        Assert.Equal({"1|Hausstrom|1|0,00|0,00|0,00|0,00|-119,00|19,00|-119,00",
+                      "2|Versicherung|1|0,00|0,00|0,00|-300,00|0,00|0,00|-300,00",
                       "32|Mieten|2|400,00|595,00|95,00|0,00|0,00|0,00|995,00",
-                      "|Summe EUR|4|400,00|595,00|95,00|300,00|119,00|19,00|576,00"},
+                      "|Summe EUR|4|400,00|595,00|95,00|-300,00|-119,00|19,00|576,00"},
                      Zeilen(Function() F.H5PEinUeb.ListViewAnzeige, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10))
-        Assert.Equal({"Summe EUR|400,00|500,00|95,00|100,00|19,00|76,00"},
+        Assert.Equal({"Summe EUR|400,00|500,00|95,00|-100,00|19,00|76,00"},
                      Zeilen(Function() F.H5PEinUeb.ListViewUSt, 1, 2, 3, 4, 5, 6, 7))
     End Sub
 
@@ -196,11 +198,11 @@ Public Class AuswertungenTests
         Oeffnen(Function() F.HausMStart.MnuAusObjAu)
         HausWaehlen(Function() F.H5PObjAu.ListViewObjNr, "12")
         Assert.Equal({"1", "2"}, Zeilen(Function() F.H5PObjAu.ListViewVKtoNr, 1))
-        Assert.Equal({"1||", "1|15.01.2026|119,00", "1||", "1||119,00"}, Zeilen(Function() F.H5PObjAu.ListViewAnzeige, 0, 1, 4))
+        Assert.Equal({"1||", "1|15.01.2026|-119,00", "1||", "1||-119,00"}, Zeilen(Function() F.H5PObjAu.ListViewAnzeige, 0, 1, 4))
         Assert.Equal("Summe EUR", Hole(Function() F.H5PObjAu.ListViewAnzeige.Items(3).SubItems(3).Text))
         Tu(Sub() F.H5PObjAu.RadioObjAuAlleKonten.Checked = True)
         Tu(Sub() F.H5PObjAu.ButtonObjAuDatumAnzNeu.PerformClick())
-        Assert.Equal({"1||", "1|15.01.2026|119,00", "1||", "1||119,00", "2||", "2|10.02.2026|300,00", "2||300,00"},
+        Assert.Equal({"1||", "1|15.01.2026|-119,00", "1||", "1||-119,00", "2||", "2|10.02.2026|-300,00", "2||-300,00"},
                      Zeilen(Function() F.H5PObjAu.ListViewAnzeige, 0, 1, 4))
         ' billing months 02.2026 to 02.2026 leave only the expense of February
         Tu(Sub()
@@ -208,7 +210,7 @@ Public Class AuswertungenTests
                F.H5PObjAu.DTPObjAuAbMoBis.Value = New Date(2026, 2, 1)
            End Sub)
         Tu(Sub() F.H5PObjAu.ButtonObjAuAbMoAnzNeu.PerformClick())
-        Assert.Equal({"1||", "1||0,00", "2||", "2|10.02.2026|300,00", "2||300,00"},
+        Assert.Equal({"1||", "1||0,00", "2||", "2|10.02.2026|-300,00", "2||-300,00"},
                      Zeilen(Function() F.H5PObjAu.ListViewAnzeige, 0, 1, 4))
         Assert.Equal({"keine Zahlung zum Löschen markiert !" & vbCrLf & "Die Zahlung wird in der Datums-Zeile zum Löschen markiert !"},
                      Tu(Sub() F.H5PObjAu.MnuObjAuLoe.PerformClick()))
@@ -240,7 +242,7 @@ Public Class AuswertungenTests
         Tu(Sub() F.H5PZahl.ListViewVKto1.Items.Cast(Of ListViewItem).First(Function(z) z.SubItems(1).Text.Trim() = "1").Selected = True)
         Tu(Sub() F.H5PZahl.MnuAnzObjAu.PerformClick())
         ' the settlement ends with 31.12.2025, so the bookings of January 2026 are the first shown
-        Assert.Equal({"15.01.2026|119,00|19,00", "|119,00|19,00"}, Zeilen(Function() F.H5PObjAuAnz.ListViewAnzeige, 3, 6, 7))
+        Assert.Equal({"15.01.2026|-119,00|19,00", "|-119,00|19,00"}, Zeilen(Function() F.H5PObjAuAnz.ListViewAnzeige, 3, 6, 7))
         Tu(Sub() F.H5PObjAuAnz.MnuObjAuAnzEnde.PerformClick())
         Assert.True(Hole(Function() F.H5PZahl.Enabled))
     End Sub

@@ -106,7 +106,17 @@ Public Class HauptfensterTests
 
     <Fact>
     Public Sub StammdatenHausUndSummenGebenDasHauptfensterWiederFrei()
-        Starten(AddressOf Daten)
+        Starten(Sub()
+                    Daten()
+                    ' Huber's first meter has a start reading and no end reading yet
+                    H5PKonst.H6ObjNr = 2
+                    H5PKonst.HEhtSatzNr = 2
+                    SubEhtOpen()
+                    SubEhtGetH()
+                    H5PKonst.HEhtZ1Anf = 10
+                    SubEhtPutH()
+                    DateienSchliessen()
+                End Sub)
         Tu(Sub() F.HausMStart.MnuAnzStObj.PerformClick())
         Assert.False(Hole(Function() F.HausMStart.Enabled))
         Assert.Contains(Hole(Function() F.H5PObj1Anz.LstObj1Anzeige.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToList()), Function(s) s.Contains("Am Markt 1"))
@@ -118,6 +128,8 @@ Public Class HauptfensterTests
         Dim zeilen = Hole(Function() F.H5PEhtSuAbr.ListViewEhtSuAbr.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(2).Text.Trim() & "|" & i.SubItems(3).Text.Trim()).ToList())
         Assert.Equal(4, zeilen.Count)
         Assert.StartsWith("Summe|2,000|100,000", zeilen(2))
+        ' that meter adds no consumption, to Huber or to the sum
+        Assert.Equal({"0,000", "0,000"}, Hole(Function() {1, 2}.Select(Function(z) F.H5PEhtSuAbr.ListViewEhtSuAbr.Items(z).SubItems(19).Text.Trim()).ToArray()))
         Tu(Sub() F.H5PEhtSuAbr.MnuEhtSuAbrEnde.PerformClick())
         Assert.True(Hole(Function() F.HausMStart.Enabled))
     End Sub

@@ -214,6 +214,20 @@ Public Class ManATests
     End Sub
 
     <Fact>
+    Public Sub DruckkopfOhneDieNamenDerVerdecktenSpalten()
+        StartenMitKonto27()
+        Dim gedruckt = Vorschau(Sub() F.H5PManA.Druckvorschau.PerformClick())(0)
+        ' the same page once every hidden column's header is blank
+        Tu(Sub()
+               For Each spalte As ColumnHeader In F.H5PManA.ListViewEhtNr.Columns
+                   If spalte.Width = 0 Then spalte.Text = vbNullString
+               Next
+           End Sub)
+        Dim ohne = Vorschau(Sub() F.H5PManA.Druckvorschau.PerformClick())(0)
+        Assert.True(Enumerable.Range(0, 297).All(Function(y) Enumerable.Range(0, 210).All(Function(x) gedruckt.GetPixel(x, y) = ohne.GetPixel(x, y))))
+    End Sub
+
+    <Fact>
     Public Sub SortierenHaelltDieSummenzeileAmEnde()
         StartenMitKonto27()
         Dim lv = Hole(Function() F.H5PManA.ListViewEhtNr)

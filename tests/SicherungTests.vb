@@ -91,6 +91,11 @@ Public Class SicherungTests
         Assert.Equal({"7|Lindenstr. 1|          ", "12|Gartenweg 5a|          ", "20|Bleibt 1|          ", "|alle Zahlungen   |          ", "|alle HausM-Konten|          "}, Zeilen(Function() F.H5PSich2.ListViewEchtObjNr))
         Dim haupt = Hole(Function() F.HausMStart.ListViewObjNr.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text & "/" & i.SubItems.Count).ToList())
         Assert.Equal({"Lindenstr. 1/14", "Gartenweg 5a/14", "Bleibt 1/14"}, haupt)
+        ' sorted by Nr. (▼, then ▲) the numbers keep their order: 7 before 12
+        For n = 1 To 2
+            Tu(Sub() GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F.HausMStart.ListViewObjNr, {New ColumnClickEventArgs(1)}))
+        Next
+        Assert.Equal({"7", "12", "20"}, Hole(Function() F.HausMStart.ListViewObjNr.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text.Trim()).ToArray()))
     End Sub
 
     <Fact>
