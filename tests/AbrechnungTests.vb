@@ -8,15 +8,6 @@
 ''' </summary>
 Public Class AbrechnungTests
 
-    Private Shared Sub Konto(nr As Short, kurz As String, ver As Short)
-        H5PKonst.HVKtoSatzNr = nr
-        SubVKtoMForm()
-        H5PKonst.HVKtoSKZ = "KTO61"
-        H5PKonst.HVKtoKurz = kurz
-        H5PKonst.HVKtoVer = ver
-        SubVKtoMPutH()
-    End Sub
-
     Private Shared Sub Zahlung(satz As Integer, skz As String, kto As Short, abMo As String, Optional aus As Decimal = 0,
                                Optional eht1 As Short = 0, Optional mnk As Decimal = 0, Optional arbeit2 As Decimal = 0,
                                Optional vst As Decimal = 0)
@@ -77,16 +68,11 @@ Public Class AbrechnungTests
         H5PKonst.HObjIhrAnsprechZ1 = "Frau Berg"
         SubObjOpen()
         SubObjPutH()
-        SubVKtoMOpen()
-        For H5PKonst.HVKtoSatzNr = 1 To 99
-            SubVKtoMForm()
-            SubVKtoMPutH()
-        Next
-        Konto(1, "Grundsteuer", 3)
-        Konto(2, "Müllabfuhr", 1)
-        Konto(3, "Wasser", 5)
-        Konto(4, "Hausmeister", 27)
-        Konto(10, "Vorauszahlung", 32)
+        NeuesKonto(1, "Grundsteuer", 3)
+        NeuesKonto(2, "Müllabfuhr", 1)
+        NeuesKonto(3, "Wasser", 5)
+        NeuesKonto(4, "Hausmeister", 27)
+        NeuesKonto(10, "Vorauszahlung", 32)
         SubEhtOpen()
         Mieter(1, 1, "Anna Alt", 60, 2, "01.01.2020", 80, 100, 160)
         Mieter(2, 12, "Bernd Neu", 40, 1, "01.07.2025", 0, 50, 70, gewerbeB)
@@ -221,9 +207,8 @@ Public Class AbrechnungTests
         ' (44 days); Kaltwasser (meter 2) has expenses only in house 6, so house 5's empty meter 2 is not checked
         Starten(Sub()
                     Haus()
-                    SubVKtoMOpen()
-                    Konto(6, "Aufzug", 6)
-                    Konto(7, "Kaltwasser", 23)
+                    NeuesKonto(6, "Aufzug", 6)
+                    NeuesKonto(7, "Kaltwasser", 23)
                     SubZalOpen()
                     Zahlung(9, "ZAL61", 6, "06.2025", 774)
                     Zahlung(10, "ZAL61", 7, "06.2025", 90)

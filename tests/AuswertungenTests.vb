@@ -9,16 +9,6 @@ Imports System.Drawing
 ''' </summary>
 Public Class AuswertungenTests
 
-    Private Shared Sub Konto(nr As Short, kurz As String, ver As Short, mwst As Decimal)
-        H5PKonst.HVKtoSatzNr = nr
-        SubVKtoMForm()
-        H5PKonst.HVKtoSKZ = "KTO61"
-        H5PKonst.HVKtoKurz = kurz
-        H5PKonst.HVKtoVer = ver
-        H5PKonst.HVKtoMwStProz = mwst
-        SubVKtoMPutH()
-    End Sub
-
     ''' <summary>Writes a payment through SubZalForm/SubZalPutH as the next record of H6DZALM;
     ''' ZAL61 takes betrag/steuer as HZalAus/HZalAusVSt, ZAL62 as cold rent and MwSt. As Zahlungen
     ''' erfassen stores them: gross amounts with the tax inside, expenses with a minus sign.</summary>
@@ -50,16 +40,9 @@ Public Class AuswertungenTests
         NeueHausverwaltung(3, "Muster")
         NeuesHaus(12, "Gartenweg 5")
         NeuesHaus(7, "Lindenstr. 1")
-        SubVKtoMOpen()
-        For nr As Short = 1 To 99
-            H5PKonst.HVKtoSatzNr = nr
-            SubVKtoMForm()
-            SubVKtoMPutH()
-        Next
-        Konto(1, "Hausstrom", 1, 19)
-        Konto(2, "Versicherung", 1, 0)
-        Konto(32, "Mieten", 32, 19)
-        DateienSchliessen()
+        NeuesKonto(1, "Hausstrom", 1, 19)
+        NeuesKonto(2, "Versicherung", 1)
+        NeuesKonto(32, "Mieten", 32, 19)
         SubZalOpen()
         SubZalForm()
         H5PKonst.HZalSatzNr = 1

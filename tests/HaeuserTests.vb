@@ -16,29 +16,6 @@ Public Class HaeuserTests
     ''' <summary>Mono's own message when a preview is shown without an installed printer.</summary>
     Friend Const KeinDrucker As String = "No printers are installed."
 
-    ''' <summary>Writes account nr of H6DKTOM through SubVKtoMForm/SubVKtoMPutH and loads the
-    ''' account table (payments are checked against it).</summary>
-    Friend Shared Sub NeuesKonto(nr As Short, kurz As String, ver As Short, Optional mwst As Decimal = 0)
-        If Not File.Exists(Ordner & "H6DKTOM") Then
-            SubVKtoMOpen()
-            For H5PKonst.HVKtoSatzNr = 1 To 99
-                SubVKtoMForm()
-                SubVKtoMPutH()
-            Next
-            DateienSchliessen()
-        End If
-        SubVKtoMForm()
-        H5PKonst.HVKtoSKZ = "KTO61"
-        H5PKonst.HVKtoKurz = kurz
-        H5PKonst.HVKtoVer = ver
-        H5PKonst.HVKtoMwStProz = mwst
-        H5PKonst.HVKtoSatzNr = nr
-        SubVKtoMOpen()
-        SubVKtoMPutH()
-        DateienSchliessen()
-        SubVKtoTLaden()
-    End Sub
-
     ''' <summary>Writes payment record satz (ZAL61, 100 EUR, 01.03.2025) of house haus on account
     ''' konto through SubZalForm/SubZalPutH.</summary>
     Friend Shared Sub NeueZahlung(satz As Integer, haus As Short, konto As Short)

@@ -179,14 +179,7 @@ Public Class HauptfensterTests
     Public Sub AbrechnungErstellenPrueftDenZeitraumUndOeffnetDieAbrechnung()
         Starten(Sub()
                     Daten()
-                    SubVKtoMOpen()
-                    H5PKonst.HVKtoSatzNr = 5
-                    SubVKtoMForm()
-                    H5PKonst.HVKtoSKZ = "KTO61"
-                    H5PKonst.HVKtoKurz = "Wasser"
-                    H5PKonst.HVKtoVer = 3
-                    SubVKtoMPutH()
-                    DateienSchliessen()
+                    NeuesKonto(5, "Wasser", 3)
                     Ausgabe(2, 5, "03.2025", 1000)
                     Ausgabe(2, 5, "12.2024", 77)
                     Ausgabe(4, 5, "03.2025", 55)

@@ -8,8 +8,8 @@ Public Class KontenTests
     Private Shared Sub ZweiKonten()
         NeueHausverwaltung(1, "Muster")
         NeuesHaus(7, "Lindenstr. 1")
-        HaeuserTests.NeuesKonto(3, "Wasser", 1)
-        HaeuserTests.NeuesKonto(12, "Miete", 32, 19D)
+        NeuesKonto(3, "Wasser", 1)
+        NeuesKonto(12, "Miete", 32, 19D)
     End Sub
 
     Private Shared Function KontenOeffnen() As H5PVKto1

@@ -15,19 +15,9 @@ Public Class ManATests
         NeueHausverwaltung(1, "Muster")
         NeuesHaus(5, "Gartenweg 5")
         NeuesHaus(9, "Lindenstr. 1")
-        SubVKtoMOpen()
-        For nr = 1 To 99
-            H5PKonst.HVKtoSatzNr = nr
-            SubVKtoMForm()
-            If nr = 3 Or nr = 27 Or nr = 28 Then
-                H5PKonst.HVKtoSKZ = "KTO61"
-                H5PKonst.HVKtoVer = If(nr = 3, 1, 27)
-                H5PKonst.HVKtoKurz = If(nr = 3, "Wasser", If(nr = 27, "Aufzug", "Garten"))
-                H5PKonst.HVKtoMwStProz = 19
-            End If
-            SubVKtoMPutH()
-        Next
-        DateienSchliessen()
+        NeuesKonto(3, "Wasser", 1, 19)
+        NeuesKonto(27, "Aufzug", 27, 19)
+        NeuesKonto(28, "Garten", 27, 19)
         H5PKonst.H6ObjNr = 5
         Mieter(1, 1, "MAIER", "Maier Anna", "01.01.2020", "", 100D, 15.97D)
         Mieter(2, 2, "SCHULZ", "Schulz Ede", "01.01.2020", "31.12.2025", 50D, 0D)

@@ -41,19 +41,6 @@ Public Class MieterTests
         DateienSchliessen()
     End Sub
 
-    ''' <summary>The accounts file with account 5 "Miete" (rent payments, KTO61).</summary>
-    Private Shared Sub Konto5()
-        SubVKtoMOpen()
-        For H5PKonst.HVKtoSatzNr = 1 To 99
-            SubVKtoMForm()
-            If H5PKonst.HVKtoSatzNr = 5 Then
-                H5PKonst.HVKtoSKZ = "KTO61" : H5PKonst.HVKtoKurz = "Miete" : H5PKonst.HVKtoVer = 32
-            End If
-            SubVKtoMPutH()
-        Next
-        DateienSchliessen()
-    End Sub
-
     ''' <summary>Writes payment record satzNr of house 4 on account 5: a rent of tenant nr1/nr2
     ''' (ZAL62), or an expense of the house (ZAL61, nr1 = 0).</summary>
     Private Shared Sub Zahlung(satzNr As Integer, nr1 As Short, nr2 As Short)
@@ -342,7 +329,7 @@ Public Class MieterTests
                     Haus4()
                     Mieter(1, 0, "ALT", "Alt")
                     Mieter(2, 0, "BERG", "Berg")
-                    Konto5()
+                    NeuesKonto(5, "Miete", 32)
                     Zahlung(1, 1, 0)
                     Zahlung(2, 2, 0)
                     Zahlung(3, 0, 0)
@@ -421,7 +408,7 @@ Public Class MieterTests
     Public Sub StammdatenMieterAnzeigenAusZahlungenLoeschen()
         Starten(Sub()
                     Haus4()
-                    Konto5()
+                    NeuesKonto(5, "Miete", 32)
                     Mieter(1, 0, "ALT", "Alt", Sub()
                                                    H5PKonst.HEhtZ1Nr = "W-17" : H5PKonst.HEhtZ1Anf = 100 : H5PKonst.HEhtZ1End = 112.5D
                                                End Sub)

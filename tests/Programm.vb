@@ -57,6 +57,29 @@ Friend Module Programm
         DateienSchliessen()
     End Sub
 
+    ''' <summary>Writes account nr of H6DKTOM through SubVKtoMForm/SubVKtoMPutH and loads the
+    ''' account table (payments are checked against it).</summary>
+    Public Sub NeuesKonto(nr As Short, kurz As String, ver As Short, Optional mwst As Decimal = 0)
+        If Not File.Exists(Ordner & "H6DKTOM") Then
+            SubVKtoMOpen()
+            For H5PKonst.HVKtoSatzNr = 1 To 99
+                SubVKtoMForm()
+                SubVKtoMPutH()
+            Next
+            DateienSchliessen()
+        End If
+        SubVKtoMForm()
+        H5PKonst.HVKtoSKZ = "KTO61"
+        H5PKonst.HVKtoKurz = kurz
+        H5PKonst.HVKtoVer = ver
+        H5PKonst.HVKtoMwStProz = mwst
+        H5PKonst.HVKtoSatzNr = nr
+        SubVKtoMOpen()
+        SubVKtoMPutH()
+        DateienSchliessen()
+        SubVKtoTLaden()
+    End Sub
+
     ''' <summary>A handler for TuMit: puts the value into the colour, font or save dialog and
     ''' confirms it (Mono shows these dialogs as forms whose field "owner" is the dialog).</summary>
     Public Function Waehle(wert As Object) As Func(Of Form, Boolean)

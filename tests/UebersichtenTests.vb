@@ -48,7 +48,7 @@ Public Class UebersichtenTests
     ''' tenant; the dates 2024 are due, the one of 2099 is not.</summary>
     Private Shared Sub Daten()
         NeueHausverwaltung(1, "Verwaltung")
-        HaeuserTests.NeuesKonto(1, "Miete", 32)
+        NeuesKonto(1, "Miete", 32)
         Haus(1, "Gartenweg 5", "01.01.2024", "Dach prüfen", "Meier")
         Haus(2, "Lindenstr. 1", "01.02.2024", "Heizung warten", "Albrecht")
         Mieter(1, 1, 0, "ALBE", "Albers", "01.01.2020", Sub()
@@ -301,7 +301,7 @@ Public Class UebersichtenTests
     <Fact>
     Public Sub OhneMieterUndOhneMarkierungGibtEsDieMeldungen()
         Starten(Sub()
-                    HaeuserTests.NeuesKonto(1, "Miete", 32)
+                    NeuesKonto(1, "Miete", 32)
                     Haus(1, "Gartenweg 5")
                 End Sub)
         Tu(Sub() F.HausMStart.MnuStWordgO.PerformClick())

@@ -15,18 +15,9 @@ Public Class ZahlungenTests
         Dim m = Starten(Sub()
                             NeueHausverwaltung(1, "Muster")
                             NeuesHaus(12, "Gartenweg 5", NKAbr)
-                            SubVKtoMOpen()
-                            For H5PKonst.HVKtoSatzNr = 1 To 99
-                                SubVKtoMForm()
-                                Select Case H5PKonst.HVKtoSatzNr
-                                    Case 1 : H5PKonst.HVKtoKurz = "Hausstrom" : H5PKonst.HVKtoVer = 1 : H5PKonst.HVKtoMwStProz = 19
-                                    Case 31 : H5PKonst.HVKtoKurz = "Vortrag" : H5PKonst.HVKtoVer = 31
-                                    Case 32 : H5PKonst.HVKtoKurz = "Miete" : H5PKonst.HVKtoVer = 32
-                                End Select
-                                If H5PKonst.HVKtoVer > 0 Then H5PKonst.HVKtoSKZ = "KTO61"
-                                SubVKtoMPutH()
-                            Next
-                            DateienSchliessen()
+                            NeuesKonto(1, "Hausstrom", 1, 19)
+                            NeuesKonto(31, "Vortrag", 31)
+                            NeuesKonto(32, "Miete", 32)
                             Mieter(12, 1, 1, "MAIER", 500, 50, 150, 30, 120)
                             Mieter(12, 2, 2, "SCHULZ", 600, 0, 200, 0, 0)
                             If haus7 Then
