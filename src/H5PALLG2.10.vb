@@ -82,7 +82,7 @@ Partial Module H5PALLG2
                 Exit Sub
             End If
             HSubFehlerText1 = "Fehler in der Routine SubSys6GetH !" & vbCrLf _
-                             & "Fehlerzeile = " & Err.Erl
+                             & "Fehlerzeile = " & ZErl
             SubFehlerMeldung()
             ' FileClose with no argument closes every file opened with FileOpen. End then
             ' terminates the program, so no caller continues after an error.
@@ -104,7 +104,7 @@ Partial Module H5PALLG2
             ' separator. The record length of 4096 bytes must hold the whole H6DSysSatz structure.
             FileOpen(DNr6Sys, HausMDatenLw & "H6DSYSM", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, 4096)
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine SubSys6Open !, Fehlerzeile = " & Err.Erl
+            HSubFehlerText1 = "Fehler in der Routine SubSys6Open !, Fehlerzeile = " & ZErl
             SubFehlerMeldung()
             FileClose()
             End
@@ -166,7 +166,7 @@ Partial Module H5PALLG2
             FilePut(DNr6Sys, H6DSysSatz, 1)
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine SubSys6PutH !" & vbCrLf _
-                             & "Fehlerzeile = " & Err.Erl
+                             & "Fehlerzeile = " & ZErl
             SubFehlerMeldung()
             FileClose()
             End
@@ -181,7 +181,7 @@ Partial Module H5PALLG2
             FileOpen(DNrMVKto, HausMDatenLw & "H6DKTOM", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, 500)
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine SubVKtoMOpen !" & vbCrLf _
-                             & "Fehlerzeile = " & Err.Erl
+                             & "Fehlerzeile = " & ZErl
             SubFehlerMeldung()
             FileClose()
             End
@@ -203,7 +203,7 @@ Partial Module H5PALLG2
             FilePut(DNrMVKto, H6DVKtoSatz, HVKtoSatzNr)
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine SubVKtoMPutH !" & vbCrLf _
-                             & "Fehlerzeile = " & Err.Erl
+                             & "Fehlerzeile = " & ZErl
             SubFehlerMeldung()
             FileClose()
             End
@@ -370,7 +370,7 @@ LESEVKTOENDE:
             Next IndVKtoAnf
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine SubVKtoTLaden !" & vbCrLf _
-                             & "Fehlerzeile = " & Err.Erl
+                             & "Fehlerzeile = " & ZErl
             SubFehlerMeldung()
             FileClose()
             End
