@@ -538,6 +538,14 @@ Partial Module H5PALLG2
             ' From here each listed rent amount follows the same rule as above: below 0 or above
             ' 9999999.99 becomes 0 and marks the record for saving. Each check stands alone, so
             ' their order does not matter.
+            If HEhtMKMiete1 < 0 Or HEhtMKMiete1 > 9999999.99D Then
+                HEhtMKMiete1 = 0
+                HSatzSpeichern = True
+            End If
+            If HEhtMGMiete1 < 0 Or HEhtMGMiete1 > 9999999.99D Then
+                HEhtMGMiete1 = 0
+                HSatzSpeichern = True
+            End If
             If HEhtMSMiete1 < 0 Or HEhtMSMiete1 > 9999999.99D Then
                 HEhtMSMiete1 = 0
                 HSatzSpeichern = True
