@@ -34,6 +34,7 @@ Partial Module H5PALLG2
             Dim FH6DEht As New FileInfo(HausMDatenLw & HDatei36 & "EHT")
             If FH6DEht.Exists = False Then
                 MsgBox("Datei " & FH6DEht.FullName & " fehlt !")
+                FileClose(DNRH6DZwEht)
                 Exit Sub
             End If
             ' Whole records only: a file of 25000 bytes gives 2 records, and the trailing 5000
