@@ -166,7 +166,7 @@ Partial Module H5PALLG2
 
 320:
     Try
-      If HNumD < -99.9 Or HNumD > 99.9 Then
+      If HNumD < -99.99D Or HNumD > 99.99D Then
         FunNumDru22 = New String("?"c, 5)
         ' Exit Try jumps past End Try, so the function returns the filler set here.
         Exit Try
@@ -332,9 +332,9 @@ Partial Module H5PALLG2
 30:
     Try
       If HNumI < -999999 Or HNumI > 999999 Then
-        ' This filler is six characters, while in-range results are padded to eight, e.g. 42 gives
+        ' This filler is eight characters, the same width as in-range results, e.g. 42 gives
         ' "     42 ".
-        FunNumDru60 = New String("?"c, 6)
+        FunNumDru60 = New String("?"c, 8)
         Exit Try
       End If
       FunNumDru60 = Format(HNumI, "#####0 ;-#####0 ")
