@@ -76,7 +76,10 @@ Partial Friend Class H5PAbr4
             '
 50:         HWohAbrVonDatumString = LVItemEhtNr.SubItems.Item(8).Text
 60:         HWohAbrBisDatumString = LVItemEhtNr.SubItems.Item(9).Text
-            HWohAbrTT = CInt(LVItemEhtNr.SubItems.Item(10).Text)
+            HWohAbrTT = 0
+            If IsNumeric(LVItemEhtNr.SubItems.Item(10).Text) = True Then
+                HWohAbrTT = CInt(LVItemEhtNr.SubItems.Item(10).Text)
+            End If
             '
             Call SubDruAnschriftWohBilden()
             '
@@ -450,6 +453,7 @@ FehlerSub:
             Exit Sub
         End If
         '
+        HArbeitIhrAnteil = 0
         For Z1 = 0 To ListViewNKAbr.Items.Count - 1
             '
             LVItemNKAbr = ListViewNKAbr.Items.Item(Z1)
