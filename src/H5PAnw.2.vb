@@ -86,12 +86,12 @@ Partial Friend Class H5PAnw
 				HFehlKz = False
 				Exit Sub
 			End If
-			H6AnwNr = CShort(TxtAnwNr.Text)
-			If H6AnwNr < 1 Or H6AnwNr > 99 Then
+			If Math.Round(CDbl(TxtAnwNr.Text)) < 1 Or Math.Round(CDbl(TxtAnwNr.Text)) > 99 Then
 				MsgBox("Hausverwaltung-Nr. nur von 1 bis 99 !", MsgBoxStyle.Critical, HProgBez)
 				HFehlKz = False
 				Exit Sub
 			End If
+			H6AnwNr = CShort(TxtAnwNr.Text)
 			' The duplicate check runs only in entry mode "E".
 			If HAnwErfAend = "E" Then
 				For Z4 = 0 To ListViewAnwNr.Items.Count - 1
@@ -236,7 +236,7 @@ Partial Friend Class H5PAnw
 
 			' Edits that are still unsaved lead to a prompt before closing.
 			If ZKeyPress > 0 Then
-				result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNo, HProgBez)
+				result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNoCancel, HProgBez)
 				If result = MsgBoxResult.Cancel Then
 					ZKeyPress = 0
 					e.Cancel = True
