@@ -56,12 +56,13 @@ Partial Friend Class H5PAnzSt
 				End If
 			Next Z1
 310:
-			' Item(0) needs a selected row; any exception here goes to the Catch, which ends the
-			' application.
-			HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-			If HListViewObjNrIndex >= 0 Then
+			' Only a selected row is scrolled into view.
+			If ListViewObjNr.SelectedItems.Count > 0 Then
+				HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+				If HListViewObjNrIndex >= 0 Then
 312:
-				ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+					ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+				End If
 			End If
 
 		Catch ex As Exception
