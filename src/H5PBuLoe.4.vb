@@ -40,6 +40,7 @@ Partial Friend Class H5PBuLoe
                     MsgBox("Fehler in ListViewObjNr, SubBuLoeListViewAufbauMieter", 0)
                     Exit For
                 End If
+                H6ObjNr = HText1
                 ' An out-of-range house number cancels the whole build, whereas a non-numeric
                 ' entry only ends this loop.
                 If H6ObjNr < 1 Or H6ObjNr > 999 Then
