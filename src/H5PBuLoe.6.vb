@@ -276,7 +276,7 @@ Fehler:
         HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, DruckFontfett, 0, StringFormat.GenericTypographic).Width
 
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.4F), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+        DruckLinie(e.Graphics, 0.4F, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
         XPos = XPosDatumSeite
         SZ = SZ + 1
@@ -285,7 +285,7 @@ Fehler:
 40:     On Error GoTo Fehler
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe + 2
-        e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        DruckLinie(e.Graphics, 0.3F, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos + 0.5
 
         XPos = HSysDruRandLinks
@@ -313,13 +313,14 @@ Fehler:
                 SF.Alignment = StringAlignment.Near
                 e.Graphics.DrawString(HText1, DruckFontmager, System.Drawing.Brushes.Black, XPos, YPos, SF)
             End If
+            SF.Dispose()
             XPos = XPos + HDruFeldWeite
         Next
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
 
-        e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        DruckLinie(e.Graphics, 0.3F, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos - HDruZeilenhoehe
         YPos = YPos + 0.5
 
@@ -330,6 +331,7 @@ Fehler:
             ' The bottom limit is checked after YPos has already moved down one line. A row may
             ' therefore start up to 8 mm below HDruBlattHoeheGes.
             If YPos > HDruBlattHoeheGes + 8 Then
+                DruckFontfett.Dispose() : DruckFontmager.Dispose()
                 e.HasMorePages = True
                 HDruZ2 = HDruZ1         '   Blockende 
                 Exit Sub
@@ -343,7 +345,7 @@ Fehler:
             ' a heavier rule below them.
             If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Or LVItemAnzeige.BackColor = System.Drawing.Color.Gainsboro Then
                 XPos = HSysDruRandLinks
-                e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                DruckLinie(e.Graphics, 0.3F, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 YPos = YPos + 0.5
             End If
 
@@ -362,19 +364,20 @@ Fehler:
                     SF.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(HText1, DruckFontmager, System.Drawing.Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
                 XPos = XPos + HDruFeldWeite
             Next
             If LVItemAnzeige.BackColor = System.Drawing.Color.Gainsboro Then
                 XPos = HSysDruRandLinks
                 YPos = YPos + HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.5F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                DruckLinie(e.Graphics, 0.5F, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 YPos = YPos + 1
             End If
         Next
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.4F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        DruckLinie(e.Graphics, 0.4F, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos - HDruZeilenhoehe
         YPos = YPos + 0.5
 
@@ -383,10 +386,11 @@ Fehler:
         If LVItemAnzeige.BackColor = System.Drawing.Color.Gainsboro Then
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.5F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            DruckLinie(e.Graphics, 0.5F, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
         End If
 
+        DruckFontfett.Dispose() : DruckFontmager.Dispose()
         Exit Sub                    ' Ende der internen Druckroutine
 
 Fehler:
@@ -395,6 +399,12 @@ Fehler:
         FileClose()
         End
 
+    End Sub
+
+    Private Sub DruckLinie(ByVal g As System.Drawing.Graphics, ByVal Breite As Single, ByVal X1 As Single, ByVal Y1 As Single, ByVal X2 As Single, ByVal Y2 As Single)
+        Using P As New System.Drawing.Pen(System.Drawing.Color.Black, Breite)
+            g.DrawLine(P, X1, Y1, X2, Y2)
+        End Using
     End Sub
 
     Private Sub MnuJourHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuJourHaus.Click
