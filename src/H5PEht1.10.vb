@@ -31,7 +31,7 @@ Partial Class H5PEht1
 288:    Try
             Me.ListViewEhtNr.BackColor = HausMStart.LblColorLeave.BackColor
             Me.ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-310:        HListViewEhtNrIndex = Me.ListViewEhtNr.SelectedIndices(0)
+310:        If Me.ListViewEhtNr.SelectedIndices.Count > 0 Then HListViewEhtNrIndex = Me.ListViewEhtNr.SelectedIndices(0) Else HListViewEhtNrIndex = -1
             If HListViewEhtNrIndex >= 0 Then
 312:            Me.ListViewEhtNr.Items.Item(HListViewEhtNrIndex).EnsureVisible()
             End If
@@ -61,7 +61,7 @@ Partial Class H5PEht1
 277:    Try
             Me.ListViewObjNr.BackColor = HausMStart.LblColorLeave.BackColor
             Me.ListViewObjNr.Height = HListViewObjNrHoeheKlein
-310:        HListViewObjNrIndex = Me.ListViewObjNr.SelectedIndices(0)
+310:        If Me.ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = Me.ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1
             If HListViewObjNrIndex >= 0 Then
 312:            Me.ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
             End If
@@ -88,7 +88,7 @@ Partial Class H5PEht1
             ' collapsed.
             If Me.ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 Me.ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-310:            HListViewEhtNrIndex = Me.ListViewEhtNr.SelectedIndices(0)
+310:            If Me.ListViewEhtNr.SelectedIndices.Count > 0 Then HListViewEhtNrIndex = Me.ListViewEhtNr.SelectedIndices(0) Else HListViewEhtNrIndex = -1
                 If HListViewEhtNrIndex >= 0 Then
 312:                Me.ListViewEhtNr.Items.Item(HListViewEhtNrIndex).EnsureVisible()
                 End If
