@@ -403,7 +403,7 @@ Partial Friend Class H5PEht1
       ' A ZKeyPress count above zero leads to the save prompt. Yes saves through the save button's
       ' handler, called with no sender.
       If ZKeyPress > 0 Then
-        result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNo, HProgBez)
+        result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNoCancel, HProgBez)
         If result = MsgBoxResult.Cancel Then
           ZKeyPress = 0
           e.Cancel = True
