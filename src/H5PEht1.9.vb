@@ -604,7 +604,7 @@ Partial Friend Class H5PEht1
                 ' After shrinking, the selected row is kept in HListViewObjNrIndex and scrolled
                 ' into view, because the short list may show only a few rows.
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+310:            HListViewObjNrIndex = If(ListViewObjNr.SelectedIndices.Count > 0, ListViewObjNr.SelectedIndices(0), -1)
                 If HListViewObjNrIndex >= 0 Then
 312:                ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
                 End If
