@@ -157,9 +157,11 @@ A999:
             Next
 
             'TopItem
-310:        HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-            If HListViewObjNrIndex >= 0 Then
-312:            ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+            If ListViewObjNr.SelectedItems.Count > 0 Then
+310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                If HListViewObjNrIndex >= 0 Then
+312:                ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+                End If
             End If
 
             '--
