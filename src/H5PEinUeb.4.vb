@@ -423,10 +423,12 @@ Partial Class H5PEinUeb
                 ' selected row into the small view so the chosen house stays in sight.
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
 
-310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-                If HListViewObjNrIndex < 0 Then
-                Else
-312:                ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+310:            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+                    If HListViewObjNrIndex < 0 Then
+                    Else
+312:                    ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
 
             Else
