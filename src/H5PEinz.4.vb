@@ -43,6 +43,9 @@ Partial Friend Class H5PEinz
             DruFontUeberschrift = New Font(HausMStart.LblDruSchriftFontBold.Font.Name, HausMStart.LblDruSchriftFontBold.Font.Size, HausMStart.LblDruSchriftFontBold.Font.Style)
             Dim DruFontText As System.Drawing.Font
             DruFontText = New Font(HausMStart.LblDruSchriftFontStandard.Font.Name, HausMStart.LblDruSchriftFontStandard.Font.Size, HausMStart.LblDruSchriftFontStandard.Font.Style)
+            Dim DruStift03 As New Pen(Color.Black, 0.3)
+            Dim DruStift04 As New Pen(Color.Black, 0.4)
+            Dim DruStift05 As New Pen(Color.Black, 0.5)
             e.Graphics.DrawString(H5PKonst.HAnwName1, DruFontText, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
             e.Graphics.DrawString(H5PKonst.HAnwPLZ & " " & H5PKonst.HAnwOrt, DruFontText, System.Drawing.Brushes.Black, 110, H5PKonst.YPos)
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
@@ -63,7 +66,7 @@ Partial Friend Class H5PEinz
             e.Graphics.DrawString(H5PKonst.HTagesDatumTTMMJJJJ, DruFontText, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
             H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HTextUeb1, DruFontUeberschrift, 0, StringFormat.GenericTypographic).Width
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
+            e.Graphics.DrawLine(DruStift04, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
             H5PKonst.XPos = H5PKonst.XPosDatumSeite
             ' SZ counts pages across PrintPage calls and is only incremented here.
             H5PKonst.SZ = H5PKonst.SZ + 1
@@ -71,13 +74,13 @@ Partial Friend Class H5PEinz
             'Spaltenüberschriften aufbauen-------------------------------------
 40:         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe + 2
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(DruStift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + 2
             e.Graphics.DrawString("Haus Nr. " & H5PKonst.H6ObjNr & Space(1) & H5PKonst.HObjPLZ & Space(1) & Trim(H5PKonst.HObjOrt) & Space(1) & Trim(H5PKonst.HObjStr), DruFontText, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(DruStift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             H5PKonst.YPos = H5PKonst.YPos + 1
             '------------- die Anzeige enthält die HausNr. deshalb muss auch die Überschrift 1 raus
 45:         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -102,7 +105,7 @@ Partial Friend Class H5PEinz
             '--------------------------------------------------------------
 30:         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(DruStift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             '-Die Unterstreichung der Spalten um eine Zeile höher legen
             H5PKonst.YPos = H5PKonst.YPos - H5PKonst.HDruZeilenhoehe
             ' With the step back above, the first row's increment puts it just under the header
@@ -117,6 +120,11 @@ Partial Friend Class H5PEinz
                     ' the next PrintPage call starts its loop at this row, so it becomes the first
                     ' row of the next page.
                     H5PKonst.HDruZ2 = H5PKonst.HDruZ1
+                    DruStift03.Dispose()
+                    DruStift04.Dispose()
+                    DruStift05.Dispose()
+                    DruFontUeberschrift.Dispose()
+                    DruFontText.Dispose()
                     Exit Sub
                 End If
 60:             LVItemAnzeige = ListViewAnzeige.Items(H5PKonst.HDruZ1)      'diese Schleife größer als ein Bildschirm
@@ -124,7 +132,7 @@ Partial Friend Class H5PEinz
                 ' texts, a heavier 0.5 mm rule below with extra spacing.
                 If LVItemAnzeige.BackColor = Color.Gainsboro Then
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                    e.Graphics.DrawLine(DruStift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                     H5PKonst.YPos = H5PKonst.YPos + 0.5
                 End If
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -150,10 +158,15 @@ Partial Friend Class H5PEinz
                 If LVItemAnzeige.BackColor = Color.Gainsboro Then   'Zeile als Summenzeile gekennzeichnet
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                     H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.5), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                    e.Graphics.DrawLine(DruStift05, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                     H5PKonst.YPos = H5PKonst.YPos + 1
                 End If
             Next H5PKonst.HDruZ1
+            DruStift03.Dispose()
+            DruStift04.Dispose()
+            DruStift05.Dispose()
+            DruFontUeberschrift.Dispose()
+            DruFontText.Dispose()
         Catch MyEx As Exception
             ' Err.Erl reports the numeric labels in this routine, so changing or removing them
             ' changes the reported line. After the message all files are closed and End stops the
@@ -319,12 +332,14 @@ Partial Friend Class H5PEinz
                     ' A non-numeric unit key aborts the whole load.
                     If IsNumeric(H5PKonst.HText1) = False Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr1 !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                     H5PKonst.ZEhtNr1 = H5PKonst.HText1
 190:                H5PKonst.HText1 = LVItemEhtNr.SubItems(10).Text
                     If IsNumeric(H5PKonst.HText1) = False Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr2!", MsgBoxStyle.Critical, H5PKonst.HProgBez)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                     H5PKonst.ZEhtNr2 = H5PKonst.HText1
