@@ -361,7 +361,7 @@ Partial Class H5PEinz
         Try
 22:         If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-310:            HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+310:            If ListViewEhtNr.SelectedIndices.Count > 0 Then HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0) Else HListViewEhtNrIndex = -1
                 If Not HListViewEhtNrIndex < 0 Then
 312:                ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
                 End If
