@@ -72,10 +72,12 @@ Partial Friend Class H5PJourHaus
                 End If
             Next Z1
 
-310:        HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If ListViewObjNr.SelectedItems.Count > 0 Then    'wenn ein Eintrag gewählt wurde
+310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
 
-            If HListViewObjNrIndex >= 0 Then
-312:            ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                If HListViewObjNrIndex >= 0 Then
+312:                ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                End If
             End If
 
             Exit Sub
