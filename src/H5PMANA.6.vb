@@ -122,14 +122,16 @@ Partial Friend Class H5PManA
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
 310:
-                ' This assumes a selection exists. Any exception here ends the program through the
+                ' Runs only when a selection exists. Any exception here ends the program through the
                 ' Catch block.
+                If ListViewObjNr.SelectedIndices.Count > 0 Then
                 HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
                 If HListViewObjNrIndex >= 0 Then
 312:
                     ' After shrinking, this scrolls so the selected row stays inside the small
                     ' view.
                     ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                End If
                 End If
             Else
                 If ListViewObjNr.Items.Count > HListViewObjNrMaxAnz Then
@@ -267,10 +269,12 @@ Partial Friend Class H5PManA
             If ListViewVKtoNr.Height = HListViewVKtoNrHoeheVoll Then
                 ListViewVKtoNr.Height = HListViewVKtoNrHoeheKlein
 310:
+                If ListViewVKtoNr.SelectedIndices.Count > 0 Then
                 HListViewVKtoNrIndex = ListViewVKtoNr.SelectedIndices(0)
                 If HListViewVKtoNrIndex >= 0 Then
 312:
                     ListViewVKtoNr.Items(HListViewVKtoNrIndex).EnsureVisible()
+                End If
                 End If
             Else
                 If ListViewVKtoNr.Items.Count > HListViewVKtoNrMaxAnz Then
