@@ -201,7 +201,7 @@ FehlerRoutine:
         ' ZKeyPress counts keys typed since the last store. Any count above zero means there are
         ' edits that have not been stored.
         If H5PKonst.ZKeyPress > 0 Then
-            H5PKonst.result = MsgBox("Soll der Betrag noch gespeichert werden ?", MsgBoxStyle.YesNo, H5PKonst.HProgBez)
+            H5PKonst.result = MsgBox("Soll der Betrag noch gespeichert werden ?", MsgBoxStyle.YesNoCancel, H5PKonst.HProgBez)
             If H5PKonst.result = MsgBoxResult.Cancel Then
                 H5PKonst.ZKeyPress = 0
                 e.Cancel = True
