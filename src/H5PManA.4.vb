@@ -12,6 +12,8 @@ Partial Friend Class H5PManA
         '-------------------------------------------------------------------------------
         Dim Fontb As Font
         Dim Fontd As Font
+        Dim Stift03 As Pen = Nothing
+        Dim Stift04 As Pen = Nothing
 
 100:
         Try
@@ -46,6 +48,8 @@ Partial Friend Class H5PManA
             Fontb = New Drawing.Font(HausMStart.LblDruSchriftFontBold.Font.Name, HausMStart.LblDruSchriftFontBold.Font.Size, HausMStart.LblDruSchriftFontBold.Font.Style)
 
             Fontd = New Drawing.Font(HausMStart.LblDruSchriftFontStandard.Font.Name, HausMStart.LblDruSchriftFontStandard.Font.Size, HausMStart.LblDruSchriftFontStandard.Font.Style)
+            Stift03 = New Pen(System.Drawing.Color.Black, 0.3)
+            Stift04 = New Pen(System.Drawing.Color.Black, 0.4)
 
             e.Graphics.DrawString(H5PKonst.HAnwName1, Fontd, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos) 'Anwender-Name1
             e.Graphics.DrawString(H5PKonst.HAnwPLZ + " " + H5PKonst.HAnwOrt, Fontd, System.Drawing.Brushes.Black, 110, H5PKonst.YPos) 'PLZ+Ort
@@ -75,7 +79,7 @@ Partial Friend Class H5PManA
             H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HTextUeb1, Fontb, 0, System.Drawing.StringFormat.GenericTypographic).Width
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
 
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.4), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
+            e.Graphics.DrawLine(Stift04, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
 
 
             H5PKonst.XPos = H5PKonst.XPosDatumSeite
@@ -91,7 +95,7 @@ Partial Friend Class H5PManA
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(Stift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 
             H5PKonst.YPos = H5PKonst.YPos + 1
@@ -109,7 +113,7 @@ Partial Friend Class H5PManA
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(Stift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 
             H5PKonst.YPos = H5PKonst.YPos + 1
@@ -118,7 +122,7 @@ Partial Friend Class H5PManA
             e.Graphics.DrawString(H5PKonst.HText1, Fontd, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(Stift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 
             H5PKonst.YPos = H5PKonst.YPos + 1
@@ -149,7 +153,7 @@ Partial Friend Class H5PManA
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(Stift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
             ' This steps back one line because the row loop adds a line height before each row.
             ' The first row then lands 0.5 mm below the rule drawn just above.
@@ -178,7 +182,7 @@ Partial Friend Class H5PManA
                 'Hgrundfarbe
                 If LVItemEhtNr.BackColor = System.Drawing.Color.Gainsboro Then
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                    e.Graphics.DrawLine(Stift03, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                     H5PKonst.YPos = H5PKonst.YPos + 0.5
                 End If
 
@@ -217,7 +221,7 @@ Partial Friend Class H5PManA
 260:
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.4), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(Stift04, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 
             'neu
@@ -232,6 +236,11 @@ Partial Friend Class H5PManA
             H5PALLG2.SubFehlerMeldung()
             FileClose()
             End
+        Finally
+            If Fontb IsNot Nothing Then Fontb.Dispose()
+            If Fontd IsNot Nothing Then Fontd.Dispose()
+            If Stift03 IsNot Nothing Then Stift03.Dispose()
+            If Stift04 IsNot Nothing Then Stift04.Dispose()
         End Try
 
 
@@ -242,9 +251,9 @@ Partial Friend Class H5PManA
     '-------------------------------------------------------------------------------
     Private Sub Drucken_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Drucken.Click
 
-        PrintDialog1.AllowSelection = True
+        PrintDialog1.AllowSelection = False
         PrintDialog1.AllowPrintToFile = True
-        PrintDialog1.AllowSomePages = True
+        PrintDialog1.AllowSomePages = False
         ' The dialog is bound to PrintDocument1, so the printer chosen there is the one Print
         ' uses.
         PrintDialog1.Document = PrintDocument1
