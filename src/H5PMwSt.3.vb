@@ -435,11 +435,13 @@ Partial Class H5PMwSt
 
 310:
             ' The chosen property row is scrolled into view.
+            If ListViewObjNr.SelectedIndices.Count > 0 Then
             HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
             If HListViewObjNrIndex >= 0 Then
 312:
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
 
+            End If
             End If
 
         Catch excep As Exception
