@@ -53,7 +53,7 @@ Partial Friend Class H5PObj1
             ' may be unsaved input. Yes saves through the save button handler, and No closes
             ' without saving.
             If ZKeyPress > 0 Then
-                result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNo, HProgBez)
+                result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNoCancel, HProgBez)
                 If result = MsgBoxResult.Cancel Then
                     ZKeyPress = 0
                     eventArgs.Cancel = True
@@ -364,7 +364,7 @@ Partial Friend Class H5PObj1
 
         Try
 
-            If ListViewObjNr.Items.Count = 0 Then
+            If ListViewObjNr.Items.Count = 0 Or ListViewObjNr.SelectedItems.Count = 0 Then
                 Exit Sub
             End If
 
