@@ -22,16 +22,16 @@ Partial Friend Class H5PObj1
 		TxtObj1Tab0ObjNr.BackColor = HausMStart.LblColorLeave.BackColor
 		H6ObjNr = 0
 		' Anything longer than three characters after trimming is cleared and refused. A number
-		' that passes is therefore at most three characters, e.g. "999" or "-99", which fits in a
-		' Short.
+		' that passes is therefore at most three characters, e.g. "999" or "-99", though exponent
+		' notation can still exceed a Short.
 		If Len(Trim(TxtObj1Tab0ObjNr.Text)) > 3 Then
 			TxtObj1Tab0ObjNr.Text = vbNullString
 			MsgBox("falsche Eingabe im Feld " & LblObj1Tab0ObjNr.Text, MsgBoxStyle.Critical, HProgBez)
 			Exit Sub
 		End If
-		' Text that is not numeric gets the message but stays in the box, unlike the length error
-		' above, which clears it. H6ObjNr stays 0 in both cases.
-		If IsNumeric(TxtObj1Tab0ObjNr.Text) Then
+		' Text that is not numeric or does not fit in a Short gets the message but stays in the box,
+		' unlike the length error above, which clears it. H6ObjNr stays 0 in both cases.
+		If IsNumeric(TxtObj1Tab0ObjNr.Text) AndAlso CDbl(TxtObj1Tab0ObjNr.Text) >= Short.MinValue AndAlso CDbl(TxtObj1Tab0ObjNr.Text) <= Short.MaxValue Then
 			' CShort rounds instead of cutting off, so an entry like "1.5" becomes a whole house
 			' number.
 			H6ObjNr = CShort(TxtObj1Tab0ObjNr.Text)
