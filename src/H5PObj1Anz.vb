@@ -259,9 +259,9 @@ H5PObjAnz_KeyPress_EXIT:
         Me.LblObj1AnzUeb1.Width = Me.MenuStrip1.Width
         Me.LblObj1AnzUeb1.BackColor = HausMStart.LblUeb1.BackColor
         Me.LblObj1AnzUeb1.ForeColor = HausMStart.LblUeb1.ForeColor
-        ' The number printed here comes from H6ObjNr, which is read before SubObjAnzLstAufbau runs
-        ' further below.
-        Me.LblObj1AnzUeb1.Text = "Kurze Anzeige der Stammdaten für das Haus Nr. " & H6ObjNr.ToString
+        ' The number printed here comes from HUebergabeObjNr, which the caller sets before the
+        ' form is shown.
+        Me.LblObj1AnzUeb1.Text = "Kurze Anzeige der Stammdaten für das Haus Nr. " & HUebergabeObjNr.ToString
 
         Me.LblObj1AnzUeb2.Left = 0
         Me.LblObj1AnzUeb2.Top = Me.LblObj1AnzUeb1.Top + Me.LblObj1AnzUeb1.Height
