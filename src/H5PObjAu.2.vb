@@ -215,9 +215,11 @@ Partial Public Class H5PObjAu
                 End If
             Next
 
-310:        HListViewObjNrIndex = ListViewObjNr.SelectedIndices()(0)
-            If HListViewObjNrIndex >= 0 Then
-312:            ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+            If ListViewObjNr.SelectedItems.Count > 0 Then
+310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices()(0)
+                If HListViewObjNrIndex >= 0 Then
+312:                ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                End If
             End If
 
         Catch ex As Exception
