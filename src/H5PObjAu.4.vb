@@ -64,6 +64,8 @@ Partial Public Class H5PObjAu
             Dim FontNormal = New Font(HausMStart.LblDruSchriftFontStandard.Font.Name,
                                       HausMStart.LblDruSchriftFontStandard.Font.Size,
                                       HausMStart.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftDuenn = New Pen(Color.Black, 0.3)
+            Dim StiftDick = New Pen(Color.Black, 0.4)
 
             '==============================================================================================================================
             ' Adresse
@@ -94,7 +96,7 @@ Partial Public Class H5PObjAu
             ' --- Linie unter der Überschrift
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, FontUeberschrift, 0, StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(StiftDick, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
             ' --- Seitenzähler
             XPos = XPosDatumSeite
             ' Incremented on every call, so each page shows the next number.
@@ -107,13 +109,13 @@ Partial Public Class H5PObjAu
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe * 2
             ' The extra millimetre keeps the following text from touching the rule.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 1
+            e.Graphics.DrawLine(StiftDuenn, XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 1
             XPos = HSysDruRandLinks
             YPos = YPos
             e.Graphics.DrawString("Haus Nr. " & CStr(H6ObjNr) & Space(1) & HObjPLZ & Space(1) & Trim(HObjOrt) & Space(1) & Trim(HObjStr), FontNormal, Brushes.Black, XPos, YPos)
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 1
+            e.Graphics.DrawLine(StiftDuenn, XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 1
 
 
             '==============================================================================================================================
@@ -140,7 +142,7 @@ Partial Public Class H5PObjAu
             Next Z1
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftDuenn, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
 
             '==============================================================================================================================
@@ -158,6 +160,7 @@ Partial Public Class H5PObjAu
                 If YPos > HDruBlattHoeheGes Then        ' Abfrage, wann neue Seite !!!
                     e.HasMorePages = True
                     HDruZ2 = HDruZ1
+                    FontUeberschrift.Dispose() : FontNormal.Dispose() : StiftDuenn.Dispose() : StiftDick.Dispose()
                     Exit Sub
                 End If
 120:
@@ -168,7 +171,7 @@ Partial Public Class H5PObjAu
                 ' a 0.4 mm shift, and a thicker rule below.
                 If LVItemAnzeige.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftDuenn, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.4
                 End If
 130:
@@ -194,12 +197,13 @@ Partial Public Class H5PObjAu
                 If LVItemAnzeige.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
                     YPos = YPos + HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftDick, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 End If
             Next HDruZ1
             ' Reset after the last row so the next print or preview run starts again at the first
             ' row.
             HDruZ2 = 0
+            FontUeberschrift.Dispose() : FontNormal.Dispose() : StiftDuenn.Dispose() : StiftDick.Dispose()
             Exit Sub
 
         Catch ex As Exception
