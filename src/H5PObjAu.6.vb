@@ -329,7 +329,11 @@ Partial Public Class H5PObjAu
                 ' visible.
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
 
-310:            H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+310:            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                    H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                Else
+                    H5PKonst.HListViewObjNrIndex = -1
+                End If
                 If H5PKonst.HListViewObjNrIndex >= 0 Then
 
 312:                ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
@@ -459,7 +463,11 @@ Partial Public Class H5PObjAu
 
                 ListViewVKtoNr.Height = HListViewVKtoNrHoeheKlein
 
-310:            H5PKonst.HListViewVKtoNrIndex = ListViewVKtoNr.SelectedIndices(0)
+310:            If ListViewVKtoNr.SelectedIndices.Count > 0 Then
+                    H5PKonst.HListViewVKtoNrIndex = ListViewVKtoNr.SelectedIndices(0)
+                Else
+                    H5PKonst.HListViewVKtoNrIndex = -1
+                End If
                 If H5PKonst.HListViewVKtoNrIndex >= 0 Then
 
 312:                ListViewVKtoNr.Items(H5PKonst.HListViewVKtoNrIndex).EnsureVisible()
