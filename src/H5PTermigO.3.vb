@@ -325,7 +325,8 @@ Partial Class H5PTermigO
                     Exit For
                 End If
             Next
-310:        HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+310:        HListViewObjNrIndex = -1
+            If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
             If Not HListViewObjNrIndex < 0 Then
 312:            ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
             End If
