@@ -252,7 +252,11 @@ Partial Friend Class H5PVorSt
             ' view.
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+310:            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                Else
+                    HListViewObjNrIndex = -1
+                End If
                 If HListViewObjNrIndex >= 0 Then
 312:                ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
                 End If
