@@ -106,9 +106,11 @@ Friend Class H5PWordgO
 				End If
 			Next Z1
 
+			If ListViewObjNr.SelectedIndices.Count > 0 Then
 310:		HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
 			If HListViewObjNrIndex >= 0 Then
 312:			ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+			End If
 			End If
 
 		Catch ex As Exception
@@ -183,7 +185,7 @@ Friend Class H5PWordgO
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			For Each LVItemAnzeige In ListViewAnzeige.SelectedItems
 				HText1 = LVItemAnzeige.SubItems(3).Text 'Feld-EhtSatznr
-				MsgBox("hier ÜbergabeMarkierteEht, EhtSatzNr = " & HText1)
+				'MsgBox("hier ÜbergabeMarkierteEht, EhtSatzNr = " & HText1)
 				If IsNumeric(HText1) = False Then
 					MsgBox("falsche Eht-SatzNr., interner Fehler !", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, HProgBez)
 					Exit Sub
@@ -1287,9 +1289,11 @@ Friend Class H5PWordgO
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
                 'wird für SelectedIndexChanged benötigt, 'An' soll unterdrückt werden
+                If ListViewObjNr.SelectedIndices.Count > 0 Then
 310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
                 If HListViewObjNrIndex >= 0 Then
 312:                ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+                End If
                 End If
             Else
                 If ListViewObjNr.Items.Count > HListViewObjNrMaxAnz Then
