@@ -53,6 +53,7 @@ Partial Class H5PZahl
                 H5PKonst.HNumD = H5PKonst.Hilf1 / (CDec(100) + H5PKonst.HTVKtoMwStProz) * H5PKonst.HTVKtoMwStProz
                 H5PKonst.HNumD = Math.Round(H5PKonst.HNumD, 2)
                 TxtZahlMwStBetr.Text = H5PALLG2.FunNumDru72(H5PKonst.HNumD)
+                TxtZahlMwStBetr.Enabled = True
             Else
                 'Kein Steuerschuldner Mieter:
                 'Mieter, Gewerbemieter usw.
@@ -170,6 +171,7 @@ Partial Class H5PZahl
                 Next
                 ' The tenant is shown as "Nr1 / Nr2", followed by two spaces and the alpha code.
                 H5PKonst.HText2 = CStr(H5PKonst.HEhtNr1) & " / " & CStr(H5PKonst.HEhtNr2) & Space(2) & Trim(H5PKonst.HEhtAlphaCode)
+                MnuAnzEhtStamm.Visible = True
                 MnuAnzEhtStamm.Enabled = True
                 MnuAnzEhtStamm.Text = "Stammdaten für den Mieter Nr. " & H5PKonst.HText2 & " anzeigen"
                 MnuAnzObjAu.Text = Nothing
