@@ -34,6 +34,7 @@ Partial Friend Class H5PZahl
 			End If 
 			' Only the last selected row survives this loop. Its second column must hold the
 			' account number.
+			H5PKonst.HText1 = ""
 			For	Each LVItemVKtoNr In ListViewVKto1.SelectedItems
 				H5PKonst.HText1 = LVItemVKtoNr.SubItems(1).Text
 			Next 
