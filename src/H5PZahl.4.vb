@@ -44,7 +44,7 @@ Partial Friend Class H5PZahl
             FileClose()
 
 112:        If ZKeyPress > 0 Then
-                result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNo, HProgBez)
+                result = MsgBox("Soll der Bildschirm noch gespeichert werden ?", MsgBoxStyle.YesNoCancel, HProgBez)
 115:            If result = MsgBoxResult.Cancel Then
                     ZKeyPress = 0
                     e.Cancel = True : Exit Sub
