@@ -29,7 +29,7 @@ Partial Friend Class H5PZahl
         Hilfe = "Das Feld 'Vorsteuer EUR' wird nur angezeigt, wenn auch Vorsteuer nach der Verarbeitungsart des Kontos möglich ist."
         Hilfe = Hilfe & vbCrLf & "Der errechnete Vorsteuerbetrag kann von Ihnen geändert werden."
         Hilfe = Hilfe & vbCrLf & "Die Vorsteuer-Erfassung ist nur sinnvoll bei gewerblichen Mietern im gewählten Haus."
-        Help.ShowPopup(Me, Hilfe, TxtZahlVStProz.PointToScreen(New Point(100, 20)))
+        Help.ShowPopup(Me, Hilfe, TxtZahlMwStBetr.PointToScreen(New Point(100, 20)))
 
     End Sub
 
