@@ -22,10 +22,12 @@ Partial Friend Class H5PZahl
                 ListViewEhtNr.Top = HListViewEhtNrTopKlein         'nur anders HButtonListViewEhtNr.Top muss mitgendert werden !
 
                 'falls ein Wert im ListView vorhanden und angeklickt wurde
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                If ListViewEhtNr.SelectedIndices.Count > 0 Then
+                    HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
 
-                If HListViewEhtNrIndex >= 0 Then                        'falls ein Wert im ListView vorhanden und angeklickt wurde
-                    ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible() 'Stelle den Index sichtbar
+                    If HListViewEhtNrIndex >= 0 Then                        'falls ein Wert im ListView vorhanden und angeklickt wurde
+                        ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible() 'Stelle den Index sichtbar
+                    End If
                 End If
             Else
                 ' The full height is only used when there are more tenants than
@@ -66,10 +68,12 @@ Partial Friend Class H5PZahl
                 ' Unlike the tenant list, this list keeps its Top when its height changes.
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
 
-310:            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) 'falls ein Wert im ListView vorhanden und angeklickt wurde
+                If ListViewObjNr.SelectedIndices.Count > 0 Then
+310:                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) 'falls ein Wert im ListView vorhanden und angeklickt wurde
 
-                If HListViewObjNrIndex >= 0 Then                        'falls ein Wert im ListView vorhanden und angeklickt wurde
-312:                ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible() 'Stelle den Index sichtbar
+                    If HListViewObjNrIndex >= 0 Then                        'falls ein Wert im ListView vorhanden und angeklickt wurde
+312:                    ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible() 'Stelle den Index sichtbar
+                    End If
                 End If
             Else
 
@@ -592,7 +596,7 @@ Partial Friend Class H5PZahl
         Hilfe = "Der Betrag aus den Stammdaten, Bildschirm >" & MnuStEht.Text & "<, " & _
                 " wird vorgegeben, evtl. ist eine Änderung erforderlich"
         Hilfe = Hilfe & vbCrLf & "Beträge immer einschl. MwSt."
-        Help.ShowPopup(Me, Hilfe, TxtZahlLKMiete.PointToScreen(New Point(100, 20)))
+        Help.ShowPopup(Me, Hilfe, TxtZahlVNK.PointToScreen(New Point(100, 20)))
 
     End Sub
     Private Sub ButtonZahlAbbruch_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonZahlAbbruch.MouseEnter
