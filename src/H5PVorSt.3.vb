@@ -192,10 +192,12 @@ Partial Friend Class H5PVorSt
                 End If
             Next Z1
 310:
+            If ListViewObjNr.SelectedIndices.Count > 0 Then
             HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
             If HListViewObjNrIndex >= 0 Then
 312:
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+            End If
             End If
 
         Catch excep As Exception
