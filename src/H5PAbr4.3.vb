@@ -16,9 +16,9 @@ Partial Class H5PAbr4
         PrintDialog1.Document = PrintDocumentZus
 
         'Display the dialog
-        PrintDialog1.AllowSelection = True
+        PrintDialog1.AllowSelection = False
         PrintDialog1.AllowPrintToFile = True
-        PrintDialog1.AllowSomePages = True
+        PrintDialog1.AllowSomePages = False
 
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocumentZus.Print()

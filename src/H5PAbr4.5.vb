@@ -300,9 +300,9 @@ Partial Class H5PAbr4
                 End If
             End If
             PrintDialog1.Document = PrintDocumentAbr
-            PrintDialog1.AllowSelection = True
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
             If PrintDialog1.ShowDialog() = DialogResult.OK Then
                 PrintDocumentAbr.Print()
             End If
@@ -332,9 +332,9 @@ Partial Class H5PAbr4
                 End If
             End If
             PrintDialog1.Document = PrintDocumentAbr
-            PrintDialog1.AllowSelection = True
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
             If PrintDialog1.ShowDialog() = DialogResult.OK Then
                 ' Item 0 is deselected first because setting Selected to True on an item that is
                 ' already selected raises no change event, so the handler would not run for the

@@ -7,9 +7,9 @@ Partial Friend Class H5PAnzSt
     Private Sub Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Drucken.Click
 111:    Try
             PrintDialog1.Document = PrintDocument1
-            PrintDialog1.AllowSelection = True
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
 
             If PrintDialog1.ShowDialog() = DialogResult.OK Then
                 HDruZ2 = 0              ' Index Ausgabebereich ListView

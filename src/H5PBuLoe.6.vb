@@ -98,9 +98,9 @@ Fehler:
 
 111:    On Error GoTo Fehler
         PrintDialog1.Document = PrintDocument1
-        PrintDialog1.AllowSelection = True
+        PrintDialog1.AllowSelection = False
         PrintDialog1.AllowPrintToFile = True
-        PrintDialog1.AllowSomePages = True
+        PrintDialog1.AllowSomePages = False
 
         ' BeginPrint resets HDruZ2 as well, so every print starts at row 0.
         If PrintDialog1.ShowDialog() = DialogResult.OK Then

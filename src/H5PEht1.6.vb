@@ -197,12 +197,12 @@ ErrorHandler:
 
     Private Sub Drucken_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Drucken.Click
         On Error GoTo ErrorHandler
-        ' The document is assigned before the dialog opens, so the printer, page range and
-        ' selection chosen there are written into PrintDocument1's printer settings used by Print.
+        ' The document is assigned before the dialog opens, so the printer chosen there is
+        ' written into PrintDocument1's printer settings used by Print.
         PrintDialog1.Document = PrintDocument1
-        PrintDialog1.AllowSelection = True
+        PrintDialog1.AllowSelection = False
         PrintDialog1.AllowPrintToFile = True
-        PrintDialog1.AllowSomePages = True
+        PrintDialog1.AllowSomePages = False
         If (PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             PrintDocument1.Print()
         End If

@@ -251,9 +251,9 @@ Partial Friend Class H5PEinz
 
 111:    On Error GoTo Fehler
         PrintDialog1.Document = PrintDocument1
-        PrintDialog1.AllowSelection = True
+        PrintDialog1.AllowSelection = False
         PrintDialog1.AllowPrintToFile = True
-        PrintDialog1.AllowSomePages = True
+        PrintDialog1.AllowSomePages = False
 
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             HDruZ2 = 0              ' Index Ausgabebereich ListView

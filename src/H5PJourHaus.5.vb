@@ -630,9 +630,9 @@ Partial Friend Class H5PJourHaus
     Private Sub Drucken_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Drucken.Click
 111:    Try
             PrintDialog1.Document = PrintDocument1
-            PrintDialog1.AllowSelection = True
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
             If PrintDialog1.ShowDialog() = DialogResult.OK Then
                 HDruZ2 = 0
                 PrintDocument1.DefaultPageSettings.Landscape = False

@@ -331,11 +331,10 @@ Partial Class H5PObj1
         Dim ZErr As Integer = 12
         Try
             PrintDialog1.Document = PrintDocument1
-            ' These flags only enable the choices in the dialog. The chosen range is left in
-            ' PrintDocument1.PrinterSettings.
-            PrintDialog1.AllowSelection = True
+            ' No page range or selection is offered, because the print routine prints every page.
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
             Dim result As DialogResult = PrintDialog1.ShowDialog()
             If result = DialogResult.OK Then
                 PrintDocument1.Print()

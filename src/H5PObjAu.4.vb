@@ -226,9 +226,9 @@ Partial Public Class H5PObjAu
             RadioObjAuEinKonto.Checked = True
             SubListViewAufbauStart()                                    ' Listview aufbauen
 
-            PrintDialog1.AllowSelection = True
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
             If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ' Starts at the first row even if an earlier run stopped part-way.
                 HDruZ2 = 0
@@ -279,9 +279,9 @@ Partial Public Class H5PObjAu
         Try
             RadioObjAuAlleKonten.Checked = True
             SubListViewAufbauStart()                                    ' Listview aufbauen
-            PrintDialog1.AllowSelection = True
+            PrintDialog1.AllowSelection = False
             PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
+            PrintDialog1.AllowSomePages = False
             If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 HDruZ2 = 0
                 PrintDialog1.Document = PrintDocument1

@@ -376,11 +376,10 @@ BearbNZal3Test:
 			' HDruKZ is set before the dialog, so the print run started here uses the "KTO"
 			' setting.
 			PrintDialog1.Document = PrintDocument1
-			PrintDialog1.AllowSelection = True
+			PrintDialog1.AllowSelection = False
 			PrintDialog1.AllowPrintToFile = True
-			' Set the PrintDialog's AllowSomePages property to true 
-			' to enable the Pages button. 
-			PrintDialog1.AllowSomePages = True
+			' No page range: the print routine always prints every page.
+			PrintDialog1.AllowSomePages = False
 			' Display the Print dialog and allow the 
 			' user to specify what to print.
 			If PrintDialog1.ShowDialog() = DialogResult.OK Then
