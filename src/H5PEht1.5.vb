@@ -365,7 +365,7 @@ Partial Friend Class H5PEht1
 			MsgBox("falsche Eingabe im Feld " & LblEht1Tab0EhtNr1.Text)
 			Exit Sub
 		End If
-		If IsNumeric(TxtEht1Tab0EhtNr1.Text) Then
+		If IsNumeric(TxtEht1Tab0EhtNr1.Text) AndAlso CDbl(TxtEht1Tab0EhtNr1.Text) >= Short.MinValue AndAlso CDbl(TxtEht1Tab0EhtNr1.Text) <= Short.MaxValue Then
 			HEhtNr1 = CShort(TxtEht1Tab0EhtNr1.Text)
 			HFunAnz1 = HEhtNr1
 			' The accepted number is written back in the form returned by FunAnz3N.
@@ -390,7 +390,7 @@ Partial Friend Class H5PEht1
 			MsgBox("falsche Eingabe im Feld " & LblEht1Tab0EhtNr2.Text)
 			Exit Sub
 		End If
-		If IsNumeric(TxtEht1Tab0EhtNr2.Text) Then
+		If IsNumeric(TxtEht1Tab0EhtNr2.Text) AndAlso CDbl(TxtEht1Tab0EhtNr2.Text) >= Short.MinValue AndAlso CDbl(TxtEht1Tab0EhtNr2.Text) <= Short.MaxValue Then
 			HEhtNr2 = CShort(TxtEht1Tab0EhtNr2.Text)
 			HFunAnz1 = HEhtNr2
 			TxtEht1Tab0EhtNr2.Text = FunAnz3N(HFunAnz1)
