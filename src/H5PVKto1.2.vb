@@ -153,10 +153,10 @@ BearbNZal3Test:
 		If Not IsNumeric(TxtVKto1Nr.Text) Then
 			Exit Sub
 		End If
-		HVKtoNr = CShort(TxtVKto1Nr.Text)
-		If (HVKtoNr < 1) Or (HVKtoNr > 99) Then
+		If Math.Round(CDbl(TxtVKto1Nr.Text)) < 1 Or Math.Round(CDbl(TxtVKto1Nr.Text)) > 99 Then
 			Exit Sub
 		End If
+		HVKtoNr = CShort(TxtVKto1Nr.Text)
 		SubVKto1LesenAnzeigen()
 		If HSatzGefunden = False Then
 			HVKto1ErfAend = "E"
