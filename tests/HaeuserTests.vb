@@ -353,6 +353,8 @@ Public Class HaeuserTests
         Dim meldungen = Tu(Sub()
                                a.MnuAnwLoe.PerformClick()
                                a.MnuAnwErf.PerformClick()
+                               a.TxtAnwNr.Text = "40000"
+                               a.ButtonAnwSp.PerformClick()
                                a.TxtAnwNr.Text = "3"
                                a.ButtonAnwSp.PerformClick()
                                a.TxtAnwNr.Text = "5"
@@ -361,9 +363,10 @@ Public Class HaeuserTests
                                a.RadioAnwBk.Checked = True
                                a.ButtonAnwSp.PerformClick()
                            End Sub)
-        Assert.Equal(2, meldungen.Count)
+        Assert.Equal(3, meldungen.Count)
         Assert.StartsWith("Löschung nicht möglich !", meldungen(0))
-        Assert.Contains("Hausverwaltung Nr. 3 bereits vorhanden !", meldungen(1))
+        Assert.Equal("Hausverwaltung-Nr. nur von 1 bis 99 !", meldungen(1))
+        Assert.Contains("Hausverwaltung Nr. 3 bereits vorhanden !", meldungen(2))
         Tu(Sub()
                H5PKonst.H6AnwNr = 5
                SubAnwOpen()

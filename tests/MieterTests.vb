@@ -456,6 +456,12 @@ Public Class MieterTests
         Assert.StartsWith("Die Mieter-Nr. ist 2-teilig:", H5PKonst.Hilfe)
         Tu(Sub() Ereignis(eht.LblEht1Tab3Ueb1Hilfe, "OnClick", EventArgs.Empty))
         Assert.StartsWith("Personenschlüssel:", H5PKonst.Hilfe)
+        ' the house list loses the focus with no house marked (a ctrl-click on the marked one)
+        Tu(Sub()
+               eht.ListViewObjNr.SelectedItems.Clear()
+               Ereignis(eht.ListViewObjNr, "OnLeave", EventArgs.Empty)
+           End Sub)
+        Assert.True(Hole(Function() eht.Visible))
         ' another program of the Stammdaten menu closes this one
         Tu(Sub() eht.MnuStObj.PerformClick())
         Assert.False(Hole(Function() eht.Visible))

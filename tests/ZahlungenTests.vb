@@ -199,6 +199,10 @@ Public Class ZahlungenTests
         Eingeben(Function() F.H5PZahl.TxtZahlArbeit2, "-20")
         Eingeben(Function() F.H5PZahl.TxtZahlArbeit4, "-10")
         Assert.Equal({"Der Lohnanteil darf nicht In mehreren Feldern erfasst werden !"}, Tu(Sub() F.H5PZahl.ButtonZahlSp.PerformClick()))
+        ' no account marked any more: nothing is booked to the account marked before
+        Eingeben(Function() F.H5PZahl.TxtZahlArbeit4, "0")
+        Tu(Sub() F.H5PZahl.ListViewVKto1.Items(0).Selected = False)
+        Assert.StartsWith("Interner Fehler", Assert.Single(Tu(Sub() F.H5PZahl.ButtonZahlSp.PerformClick())))
         Assert.Equal(1, Saetze())
     End Sub
 
