@@ -53,8 +53,9 @@ Public Class AbrechnungTests
     End Sub
 
     ''' <summary>Writes the house, its accounts, tenants and payments; B may be a commercial
-    ''' tenant (VAT: 159,66 in the Grundsteuer, 47,50 in each of B's advances).</summary>
-    Private Shared Sub Haus(Optional gewerbeB As Boolean = False)
+    ''' tenant (VAT: 159,66 in the Grundsteuer, 47,50 in each of B's advances); optionally a repair
+    ''' without distribution (account 6) with a wage share.</summary>
+    Private Shared Sub Haus(Optional gewerbeB As Boolean = False, Optional reparatur As Boolean = False)
         NeueHausverwaltung(1, "Muster Verwaltung")
         H5PKonst.H6ObjNr = 5
         SubObjForm()
@@ -73,6 +74,7 @@ Public Class AbrechnungTests
         NeuesKonto(3, "Wasser", 5)
         NeuesKonto(4, "Hausmeister", 27)
         NeuesKonto(10, "Vorauszahlung", 32)
+        If reparatur Then NeuesKonto(6, "Reparatur", 40)
         SubEhtOpen()
         Mieter(1, 1, "Anna Alt", 60, 2, "01.01.2020", 80, 100, 160)
         Mieter(2, 12, "Bernd Neu", 40, 1, "01.07.2025", 0, 50, 70, gewerbeB)
@@ -85,13 +87,14 @@ Public Class AbrechnungTests
         Zahlung(6, "ZAL62", 10, "01.2025", eht1:=1, mnk:=1200)
         Zahlung(7, "ZAL62", 10, "07.2025", eht1:=12, mnk:=250, vst:=If(gewerbeB, 47.5D, 0))
         Zahlung(8, "ZAL62", 10, "10.2025", eht1:=12, mnk:=250, vst:=If(gewerbeB, 47.5D, 0))
+        If reparatur Then Zahlung(9, "ZAL61", 6, "11.2025", 400, arbeit2:=100)
         DateienSchliessen()
     End Sub
 
     ''' <summary>Starts the settlement from the main window for house 5; returns the messages of
     ''' the tenant list's checks.</summary>
-    Private Shared Function Abrechnen(Optional gewerbeB As Boolean = False) As List(Of String)
-        Starten(Sub() Haus(gewerbeB))
+    Private Shared Function Abrechnen(Optional gewerbeB As Boolean = False, Optional reparatur As Boolean = False) As List(Of String)
+        Starten(Sub() Haus(gewerbeB, reparatur))
         Tu(Sub() F.HausMStart.MnuAbrAbr.PerformClick())
         Return Tu(Sub() F.H5PAbr1.ButtonAbr1Start.PerformClick())
     End Function
@@ -151,7 +154,7 @@ Public Class AbrechnungTests
 
     <Fact>
     Public Sub GewaehlteZeilenNeueVorauszahlungZaehlerUndLohnanteile()
-        Abrechnen()
+        Abrechnen(reparatur:=True)
         Tu(Sub()
                F.H5PAbr4.RadioAbr4NeueVorausJ.Checked = True
                F.H5PAbr4.RadioAbr4IhreZaehlerJ.Checked = True
@@ -160,9 +163,10 @@ Public Class AbrechnungTests
         Waehle(0)
         Dim liste = Zeilen(Function() F.H5PAbr4.ListViewNKAbr)
         Assert.Equal({"Ihre neue monatliche Vorauszahlung||||||129,07|", "Ihre Zählerstände|Anfang|Ende||Verbrauch|||", "Wasser Nr. W1|100,00|160,00||60,00|||"}, liste.Skip(7))
-        ' wage share 150 of the Hausmeister account (200) in proportion to A's 80
+        ' wage share 150 of the Hausmeister account (200) in proportion to A's 80; the repair is
+        ' not distributed, so A has no share of its wages
         Assert.True(Hole(Function() F.H5PAbr4.ListViewLohnanteileAnstellungen.Visible))
-        Assert.Equal({"20251215|15.12.2025|Rechnung|200,00|150,00|60,00", "E1||Summe|200,00|150,00|60,00"}, Zeilen(Function() F.H5PAbr4.ListViewLohnanteileAnstellungen))
+        Assert.Equal({"20251115|15.11.2025|Rechnung|400,00|100,00|0,00", "20251215|15.12.2025|Rechnung|200,00|150,00|60,00", "E1||Summe|600,00|250,00|60,00"}, Zeilen(Function() F.H5PAbr4.ListViewLohnanteileAnstellungen))
     End Sub
 
     Private Shared Function Zusatz(menu As Func(Of ToolStripMenuItem)) As List(Of String)
