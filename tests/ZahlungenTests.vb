@@ -10,8 +10,9 @@ Public Class ZahlungenTests
     Private Shared ReadOnly Jan As String = "01.01." & Today.Year
 
     ''' <summary>House 12 with tenants 1/1 MAIER and 2/1 SCHULZ, accounts 1 (Hausstrom, by flats,
-    ''' 19 %), 31 (Vortrag), 32 (Miete); optionally house 7 with tenant 1/1 HUBER.</summary>
-    Private Sub Daten(Optional haus7 As Boolean = False, Optional zahlungen As Action = Nothing, Optional antwort() As DialogResult = Nothing)
+    ''' 19 %), 31 (Vortrag), 32 (Miete); optionally SCHULZ commercial and liable for VAT, and house 7
+    ''' with tenant 1/1 HUBER.</summary>
+    Private Sub Daten(Optional haus7 As Boolean = False, Optional zahlungen As Action = Nothing, Optional antwort() As DialogResult = Nothing, Optional gewerbe As Boolean = False)
         Dim m = Starten(Sub()
                             NeueHausverwaltung(1, "Muster")
                             NeuesHaus(12, "Gartenweg 5", NKAbr)
@@ -19,7 +20,7 @@ Public Class ZahlungenTests
                             NeuesKonto(31, "Vortrag", 31)
                             NeuesKonto(32, "Miete", 32)
                             Mieter(12, 1, 1, "MAIER", 500, 50, 150, 30, 120)
-                            Mieter(12, 2, 2, "SCHULZ", 600, 0, 200, 0, 0)
+                            Mieter(12, 2, 2, "SCHULZ", 600, 0, 200, 0, 0, gewerbe)
                             If haus7 Then
                                 NeuesHaus(7, "Lindenstr. 1", NKAbr)
                                 Mieter(7, 1, 1, "HUBER", 400, 0, 100, 0, 0)
@@ -29,7 +30,8 @@ Public Class ZahlungenTests
         Assert.Empty(m)
     End Sub
 
-    Private Sub Mieter(obj As Short, satz As Integer, nr1 As Short, alpha As String, kMiete As Decimal, gMiete As Decimal, nk As Decimal, hz As Decimal, vnk As Decimal)
+    Private Sub Mieter(obj As Short, satz As Integer, nr1 As Short, alpha As String, kMiete As Decimal, gMiete As Decimal, nk As Decimal, hz As Decimal, vnk As Decimal,
+                       Optional gewerbe As Boolean = False)
         H5PKonst.H6ObjNr = obj
         SubEhtForm()
         H5PKonst.HEhtSKZ = "EHT61"
@@ -37,6 +39,7 @@ Public Class ZahlungenTests
         H5PKonst.HEhtAlphaCode = alpha : H5PKonst.HEhtName1 = alpha
         H5PKonst.HEhtMKMiete1 = kMiete : H5PKonst.HEhtMGMiete1 = gMiete
         H5PKonst.HEhtMLNK = nk : H5PKonst.HEhtMLHz = hz : H5PKonst.HEhtMVNK = vnk
+        H5PKonst.HEhtMGewerbeMwStJN = gewerbe
         SubEhtOpen()
         H5PKonst.HEhtSatzNr = satz
         SubEhtPutH()
@@ -113,12 +116,15 @@ Public Class ZahlungenTests
 
     <Fact>
     Public Sub MieteErfassenSchreibtZAL62UndLetzteZahlung()
-        Daten()
+        Daten(gewerbe:=True)
         ZahlungenErfassenOeffnen()
+        Assert.False(Hole(Function() F.H5PZahl.TxtZahlMwStBetr.Enabled))
         Assert.True(Hole(Function() F.H5PZahl.Visible))
         ' the tenant's rent parts are filled in from the tenant record of MAIER, the first tenant
         Assert.Equal({"500,00", "50,00", "180,00", "730,00"}, Hole(Function() {F.H5PZahl.TxtZahlLKMiete.Text, F.H5PZahl.TxtZahlLGSMiete.Text, F.H5PZahl.TxtZahlLNK.Text, F.H5PZahl.LblZahlSummeBetr.Text}.Select(Function(t) Trim(t)).ToArray()))
         Tu(Sub() F.H5PZahl.ListViewEhtNr.Items(1).Selected = True)
+        ' SCHULZ owes VAT: its amount may be corrected again
+        Assert.True(Hole(Function() F.H5PZahl.TxtZahlMwStBetr.Enabled))
         Eingeben(Function() F.H5PZahl.TxtZahlText1, "Miete")
         Eingeben(Function() F.H5PZahl.TxtZahlLNK, "210")
         Assert.Equal("810,00", Hole(Function() Trim(F.H5PZahl.LblZahlSummeBetr.Text)))
