@@ -619,7 +619,7 @@ Err_Renamed:
                 ' Answering No closes without a backup. Answering Yes runs Start, which asks once
                 ' more for confirmation. The form closes afterwards either way, since e.Cancel is
                 ' never set to True.
-                H5PKonst.result = MsgBox("Die Sicherung wurde noch nicht gestartet !" & vbCrLf & "Wollen Sie noch eine Sicherung vornehmen ?", CType(MsgBoxStyle.YesNo, MsgBoxStyle), H5PKonst.HProgBez)
+                H5PKonst.result = MsgBox("Die Sicherung wurde noch nicht gestartet !" & vbCrLf & "Wollen Sie noch eine Sicherung vornehmen ?", MsgBoxStyle.YesNo, H5PKonst.HProgBez)
                 If H5PKonst.result = MsgBoxResult.No Then
                     HSich1Vorgenommen = True
                     e.Cancel = False
