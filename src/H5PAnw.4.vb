@@ -90,12 +90,12 @@ SubAnwErfError:
 		End If
 		
 		If ListViewAnwNr.Items.Count = 1 Then
-			MsgBox("Löschung nicht möglich !" & vbNewLine & "Mindestens ein einziger Hausverwalter muss vorhanden sein !" & vbNewLine & "Sie können den vorhandenen Hausverwalternamen ändern !", 16, H5PKonst.HProgBez)
+			MsgBox("Löschung nicht möglich !" & vbNewLine & "Mindestens ein einziger Hausverwalter muss vorhanden sein !" & vbNewLine & "Sie können den vorhandenen Hausverwalternamen ändern !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 			Exit Sub
 		End If
 		
 		' Each selected firm is loaded and shown before the question, so the user sees what is
-		' about to be deleted. Answering No (result 7) leaves the whole routine.
+		' about to be deleted. Answering No leaves the whole routine.
 		For	Each LVItemAnwNr In ListViewAnwNr.SelectedItems
 			
 			H5PKonst.HText1 = CStr(LVItemAnwNr.SubItems(1).Text)
@@ -115,9 +115,7 @@ SubAnwErfError:
 			HAnwErfAend = Space(1)
 			SubAnwFuellen()
 			
-			' 36 is Yes/No buttons (4) plus the question icon (32). 7 is the value returned for
-			' No.
-			If MsgBox("Hausverwaltung-Nr. " & CStr(H5PKonst.H6AnwNr) & " löschen ?", 36, H5PKonst.HProgBez) = 7 Then Exit Sub
+			If MsgBox("Hausverwaltung-Nr. " & CStr(H5PKonst.H6AnwNr) & " löschen ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, H5PKonst.HProgBez) = MsgBoxResult.No Then Exit Sub
 
 			H5PKonst.HDatei1 = H5PKonst.H6AnwNr
 			' The file extension is the three characters from position 4 of the generated name,
@@ -137,7 +135,7 @@ SubAnwErfError:
 			End If
 		Next
 		' After several selections this reports only the last number processed.
-		MsgBox("Hausverwaltung Nr. " & CStr(H5PKonst.H6AnwNr) & " ist gelöscht !",64,H5PKonst.HProgBez)
+		MsgBox("Hausverwaltung Nr. " & CStr(H5PKonst.H6AnwNr) & " ist gelöscht !",MsgBoxStyle.Information,H5PKonst.HProgBez)
         ' At least one row is left, because deleting needs two or more. Selecting row 0 fires
         ' SelectedIndexChanged, which loads that firm into the fields.
         ListViewAnwNr.Items.Item(0).Selected = True
@@ -230,7 +228,7 @@ MnuAnwLoeError:
 	Public Sub MnuStEht_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStEht.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 		Else
 			FileClose()
 			Me.Close()
@@ -253,7 +251,7 @@ MnuAnwLoeError:
 	Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnz.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 		Else
 			FileClose()
 			Me.Close()
@@ -266,7 +264,7 @@ MnuAnwLoeError:
 	Public Sub MnuStTermigO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStTermigO.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 		Else
 			FileClose()
 			Me.Close()
@@ -279,7 +277,7 @@ MnuAnwLoeError:
 	Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStWordgO.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 		Else
 			FileClose()
 			Me.Close()
@@ -298,7 +296,7 @@ MnuAnwLoeError:
 		
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 			Exit Sub
 		End If
 		
@@ -338,7 +336,7 @@ MnuBuchError:
 111:	On Error GoTo MnuAusError
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 			Exit Sub
 		End If
 		
@@ -394,7 +392,7 @@ MnuAusError:
 	Private Sub MnuAbr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbr.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 			Exit Sub
 		End If
 		
@@ -411,7 +409,7 @@ MnuAusError:
 	Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 		Else
 			FileClose()
 			Me.Close()
@@ -430,7 +428,7 @@ MnuAusError:
 	Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
 		
 		If HausMStart.ListViewObjNr.Items.Count = 0 Then
-			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", 16, H5PKonst.HProgBez)
+			MsgBox("Noch kein Haus gespeichert !" & vbNewLine & "Nur Programm >Stammdaten Häuser/Mieter/HausM-Konten / " & vbNewLine & " Häuser bearbeiten / Haus erfassen<  zugelassen !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 		Else
 			
 			FileClose()

@@ -452,14 +452,14 @@ Fehler:
 
 20:     For Each LVItemObjNr In ListViewObjNr.SelectedItems
             If Not IsNumeric(LVItemObjNr.SubItems(1).Text) Then
-                MsgBox("Haus Nr. von 1 - 999 !", 16, HProgBez)
+                MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If
             ' CShort rounds numeric text, so "1.5" becomes 2. Text above 32767 raises an error and
             ' goes to Fehler.
             H6ObjNr = CShort(LVItemObjNr.SubItems(1).Text)
             If H6ObjNr < 1 Or H6ObjNr > 999 Then
-                MsgBox("Haus Nr. von 1 - 999 !", 16, HProgBez)
+                MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If
             ' The house number and the caller tag are set before Show, so they are in place when

@@ -145,42 +145,42 @@ FehlerId122:
         If IsNumeric(TxtObj1Tab1EhtAnz.Text) = True Then
             H5PKonst.HObjEhtAnz = CDec(TxtObj1Tab1EhtAnz.Text)
         Else
-            MsgBox(Trim(LblObj1Tab1EhtAnz.Text) & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1EhtAnz.Text) & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         If IsNumeric(TxtObj1Tab1QM.Text) = True Then
             H5PKonst.HObjQM = CDec(TxtObj1Tab1QM.Text)
         Else
-            MsgBox(Trim(LblObj1Tab1QM.Text) & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1QM.Text) & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         If IsNumeric(TxtObj1Tab1NFl.Text) = True Then
             H5PKonst.HObjNFl = CDec(TxtObj1Tab1NFl.Text)
         Else
-            MsgBox(Trim(LblObj1Tab1NFl.Text) & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1NFl.Text) & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         If IsNumeric(TxtObj1Tab1GarAnz.Text) = True Then
             H5PKonst.HObjGarAnz = CDec(TxtObj1Tab1GarAnz.Text)
         Else
-            MsgBox(Trim(LblObj1Tab1GarAnz.Text) & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1GarAnz.Text) & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         If IsNumeric(TxtObj1Tab1StpAnz.Text) = True Then
             H5PKonst.HObjStpAnz = CDec(TxtObj1Tab1StpAnz.Text)
         Else
-            MsgBox(Trim(LblObj1Tab1StpAnz.Text) & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1StpAnz.Text) & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
 131:
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ1.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ1.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ1.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -188,7 +188,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ2.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ2.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ2.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -196,7 +196,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ3.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ3.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ3.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -204,7 +204,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ4.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ4.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ4.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -212,7 +212,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ5.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ5.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ5.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -220,7 +220,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ123.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ123.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ123.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -228,7 +228,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ234.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ234.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ234.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -236,7 +236,7 @@ FehlerId122:
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab1KBezZ345.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab1KBezZ345.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab1KBezZ345.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else

@@ -10,7 +10,7 @@ Partial Friend Class H5PObj1
         H5PKonst.HFehlKz = True
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus1.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus1.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus1.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -20,13 +20,13 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus1.Text) = True Then
             H5PKonst.HObjZus1 = CDec(TxtObj1Tab2Zus1.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus1.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus1.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus2.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus2.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus2.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -35,13 +35,13 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus2.Text) = True Then
             H5PKonst.HObjZus2 = CDec(TxtObj1Tab2Zus2.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus2.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus2.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus3.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus3.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus3.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -50,13 +50,13 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus3.Text) = True Then
             H5PKonst.HObjZus3 = CDec(TxtObj1Tab2Zus3.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus3.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus3.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus4.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus4.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus4.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -65,13 +65,13 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus4.Text) = True Then
             H5PKonst.HObjZus4 = CDec(TxtObj1Tab2Zus4.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus4.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus4.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus5.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus5.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus5.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -80,13 +80,13 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus5.Text) = True Then
             H5PKonst.HObjZus5 = CDec(TxtObj1Tab2Zus5.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus5.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus5.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus6.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus6.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus6.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -95,13 +95,13 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus6.Text) = True Then
             H5PKonst.HObjZus6 = CDec(TxtObj1Tab2Zus6.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus6.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus6.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         H5PKonst.HZwAlphaFeld = TxtObj1Tab2KBezZus7.Text
         If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) = False Then
-            MsgBox(Trim(LblObj1Tab2KBezZus7.Text) & "-Bezeichnung fehlt !", 16, H5PKonst.HProgBez)
+            MsgBox(Trim(LblObj1Tab2KBezZus7.Text) & "-Bezeichnung fehlt !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         Else
@@ -110,7 +110,7 @@ Partial Friend Class H5PObj1
         If IsNumeric(TxtObj1Tab2Zus7.Text) = True Then
             H5PKonst.HObjZus7 = CDec(TxtObj1Tab2Zus7.Text)
         Else
-            MsgBox(LblObj1Tab2KBezZus7.Text & " falsch !", 16, H5PKonst.HProgBez)
+            MsgBox(LblObj1Tab2KBezZus7.Text & " falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
@@ -134,14 +134,14 @@ FehlerId122:
         If IsNumeric(TxtObj1Tab0ObjNr.Text) = True Then
             H5PKonst.H6ObjNr = TxtObj1Tab0ObjNr.Text
         Else
-            MsgBox("Haus Nr. von 1 - 999 !", 16, H5PKonst.HProgBez)
+            MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
         ' The 1 to 999 range keeps 1000 - number between 1 and 999 for the reverse-order column
         ' added on save.
         If H5PKonst.H6ObjNr < 1 Or H5PKonst.H6ObjNr > 999 Then
-            MsgBox("Haus Nr. von 1 - 999 !", 16, H5PKonst.HProgBez)
+            MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
             H5PKonst.HFehlKz = False
             Exit Sub
         End If
@@ -150,7 +150,7 @@ FehlerId122:
             For H5PKonst.Z4 = 0 To ListViewObjNr.Items.Count - 1
                 LVItemObjNr = ListViewObjNr.Items(H5PKonst.Z4)
                 If CDbl(LVItemObjNr.SubItems(1).Text) = H5PKonst.H6ObjNr Then
-                    MsgBox("keine Erfassung möglich !" & vbNewLine & LblObj1Tab0ObjNr.Text & TxtObj1Tab0ObjNr.Text & " bereits vergeben !", 16, H5PKonst.HProgBez)
+                    MsgBox("keine Erfassung möglich !" & vbNewLine & LblObj1Tab0ObjNr.Text & TxtObj1Tab0ObjNr.Text & " bereits vergeben !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
                     H5PKonst.HFehlKz = False
                     Exit For
                 End If
@@ -228,7 +228,7 @@ FehlerId120:
 20:
         ' Requires entry mode "E" or edit mode "A". Any other value means neither was started.
         If HObjErfAend <> "E" And HObjErfAend <> "A" Then
-            MsgBox("Haus-Stammdaten erfassen oder ändern ?", 32, H5PKonst.HProgBez)
+            MsgBox("Haus-Stammdaten erfassen oder ändern ?", MsgBoxStyle.Question, H5PKonst.HProgBez)
             Exit Sub
         End If
 30:
@@ -381,7 +381,7 @@ FehlerId120:
             If IsNumeric(H5PKonst.HText1) = False Then
                 ' A non-numeric number cell ends the handler here, so no row gets selected or
                 ' scrolled into view.
-                MsgBox("Haus-Nr. falsch !", 16, H5PKonst.HProgBez)
+                MsgBox("Haus-Nr. falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
                 Exit Sub
             End If
 456:
