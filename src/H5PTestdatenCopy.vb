@@ -400,9 +400,8 @@ Friend Class H5PTestdatenCopy
                 Z1 = Z1 + 1
             Loop Until Z1 > 999
 
-            ' Needs at least one row in the rebuilt main list, since selecting item 0 of an empty
-            ' list raises an error.
-            HausMStart.ListViewObjNr.Items(0).Selected = True
+            ' The first row of the rebuilt main list is marked when the list holds one.
+            If HausMStart.ListViewObjNr.Items.Count > 0 Then HausMStart.ListViewObjNr.Items(0).Selected = True
             ' Resets the cursor before the final message.
             Me.Cursor = System.Windows.Forms.Cursors.Default
             MsgBox("alle Daten übernommen !", MsgBoxStyle.Information, HProgBez)
