@@ -162,21 +162,25 @@ Public Class SicherungTests
 
     <Fact>
     Public Sub OhneTestdatenWirdNichtsUebernommen()
-        Starten(Sub()
-                    H5PKonst.HausMDatenLw = Ordner & "HausMDaten/"
-                    Directory.CreateDirectory(H5PKonst.HausMDatenLw)
-                End Sub)
+        Starten(Sub() NeuesHaus(5, "Echtweg 2"))
         Tu(Sub() F.HausMStart.MnuStTestDatenCopy.PerformClick())
         Assert.Empty(Zeilen(Function() F.H5PTestdatenCopy.ListViewTestdatenObjNr))
         Dim meldungen = Tu(Sub() F.H5PTestdatenCopy.ButtonTestdatenCopyStart.PerformClick())
         Assert.Equal({"Kein Haus in den Testdaten vorhanden !"}, meldungen)
-        ' only the accounts in the test folder and no house on either side: they are taken over
-        ' and the main list stays empty
+        Assert.Equal(1, Hole(Function() F.HausMStart.ListViewObjNr.Items.Count))
+    End Sub
+
+    <Fact>
+    Public Sub NurKontenOhneHausWerdenUebernommenUndDieHauptlisteBleibtLeer()
+        Starten(Sub()
+                    H5PKonst.HausMDatenLw = Ordner & "HausMDaten/"
+                    Directory.CreateDirectory(H5PKonst.HausMDatenLw)
+                End Sub)
         Directory.CreateDirectory(Ordner & "HausMDatenTest/")
         File.Copy(H5PKonst.HausMDatenLw & "H6DKTOM", Ordner & "HausMDatenTest/H6DKTOM")
-        Tu(Sub() F.H5PTestdatenCopy.MnuTestdatenCopyEnde.PerformClick())
         Tu(Sub() F.HausMStart.MnuStTestDatenCopy.PerformClick())
-        meldungen = Tu(Sub() F.H5PTestdatenCopy.ButtonTestdatenCopyStart.PerformClick(), DialogResult.Yes)
+        Assert.Equal({"|alle HausM-Konten"}, Zeilen(Function() F.H5PTestdatenCopy.ListViewTestdatenObjNr))
+        Dim meldungen = Tu(Sub() F.H5PTestdatenCopy.ButtonTestdatenCopyStart.PerformClick(), DialogResult.Yes)
         Assert.Equal("alle Daten übernommen !", meldungen.Last())
         Assert.Equal(0, Hole(Function() F.HausMStart.ListViewObjNr.Items.Count))
     End Sub
